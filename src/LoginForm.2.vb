@@ -1,0 +1,56 @@
+Imports System.IO
+Imports System.Reflection
+
+Public NotInheritable Class LoginForm
+    ''' <summary>
+    ''' Registers the trimmed name from GetFirstInputBox. It adds the name to the comma-separated
+    ''' My.Settings.userNames, creates the user's folders and copies Lib.sqlite from the program
+    ''' folder as the user's database.
+    ''' </summary>
+    Private Sub RegisterUser(sender As Object, e As EventArgs)
+        Try
+            Dim lResult = MsgBox("将创建用户数据库", MsgBoxStyle.OkCancel)
+            If lResult = MsgBoxResult.Cancel Then
+                Exit Sub
+            End If
+            ''''add username to list
+            Dim lstNames As New List(Of String)
+            If Not String.IsNullOrEmpty(My.Settings.userNames) Then
+                Dim sArr = My.Settings.userNames.Split(",")
+                lstNames.AddRange(sArr)
+            End If
+            ' The comparison is case-sensitive, so registering the same name again adds no
+            ' duplicate.
+            If Not lstNames.Contains(GetFirstInputBox.Text.Trim()) Then
+                lstNames.Add(GetFirstInputBox.Text.Trim())
+            End If
+            Dim strUserNames As String = String.Join(",", lstNames)
+            My.Settings.userNames = strUserNames
+            My.Settings.Save()
+
+            Dim userFolder As String = StringTable.yl(-2089878790) & GetFirstInputBox.Text.Trim & StringTable.yl(-2089878848)
+            ' Subfolders are created only together with a new user folder.
+            If Not Directory.Exists(userFolder) Then
+                Directory.CreateDirectory(userFolder)
+                Directory.CreateDirectory(userFolder & StringTable.yl(-2089878821))
+                Directory.CreateDirectory(userFolder & StringTable.yl(-2089879000))
+            End If
+            Dim mainPath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
+            Dim srcDbPath As String = mainPath & "\Lib.sqlite"
+            Dim destDbPath As String = userFolder & StringTable.yl(-2089878930) & GetFirstInputBox.Text.Trim & ".sqlite"
+            ' An existing database is never overwritten; a repeat registration only reports that
+            ' it exists.
+            If Not File.Exists(destDbPath) Then
+                File.Copy(srcDbPath, destDbPath)
+                MsgBox("库创建成功")
+            Else
+                MsgBox("库已存在")
+            End If
+            GetFirstInputBox.Text = String.Empty
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            ErrorLogger.LogException(ex)
+        End Try
+    End Sub
+
+End Class

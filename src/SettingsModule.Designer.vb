@@ -1,0 +1,15 @@
+Option Strict On
+Option Explicit On
+
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Friend Module SettingsModule
+
+    <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+    Friend ReadOnly Property Settings() As Global.My.MySettings
+        Get
+            Return Global.My.MySettings.GetInstance()
+        End Get
+    End Property
+End Module
