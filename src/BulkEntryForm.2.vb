@@ -19,14 +19,14 @@ Partial Public NotInheritable Class BulkEntryForm
                     ' only on CR LF.
                     Dim array() As String = mybuff.Split(New String() {Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries) ' Split Into Rows 
 
-                    Dim selectR As Integer = Me.GetDataGrid.CurrentCell.RowIndex '应该填写到的行
-                    Dim selectC As Integer = Me.GetDataGrid.CurrentCell.ColumnIndex '应该填写到的列
+                    Dim selectR As Integer = Me._dataGrid.CurrentCell.RowIndex '应该填写到的行
+                    Dim selectC As Integer = Me._dataGrid.CurrentCell.ColumnIndex '应该填写到的列
                     '填写每一行
                     For i As Integer = 0 To array.Length - 1
                         Dim tempStr() As String = array(i).Split(vbTab) '把每行的每列分开，索引0是第一列，依此类推
                         ' Lines past the last grid row are skipped. No rows are added for them.
-                        If selectR + i < Me.GetDataGrid.RowCount And selectC < Me.GetDataGrid.ColumnCount Then
-                            Me.GetDataGrid.Rows(selectR + i).Cells(selectC).Value = tempStr(0)
+                        If selectR + i < Me._dataGrid.RowCount And selectC < Me._dataGrid.ColumnCount Then
+                            Me._dataGrid.Rows(selectR + i).Cells(selectC).Value = tempStr(0)
                         End If
 
                     Next
@@ -63,7 +63,7 @@ Partial Public NotInheritable Class BulkEntryForm
             Dim excel As ExcelPackage = New ExcelPackage(fi)
 
             excel.Workbook.Worksheets.Add("数据")
-            Dim cellData As Object(,) = DataHelper.GridToArray(GetDataGrid, True)
+            Dim cellData As Object(,) = DataHelper.GridToArray(_dataGrid, True)
 
             ' GridToArray returns a 0-based array while sheet cells are 1-based, so UBound + 1 is
             ' the last row and column.
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class BulkEntryForm
             Dim mydata = New SQLite.SQLiteCommandBuilder(mydataadapter)
             Dim mytable As New DataTable
             mydataadapter.Fill(mytable)
-            GetDataGrid.DataSource = mytable
+            _dataGrid.DataSource = mytable
             mytable.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -114,7 +114,7 @@ Partial Public NotInheritable Class BulkEntryForm
         Try
             Me.SuspendLayout()
 
-            Dim dt As DataTable = GetDataGrid.DataSource
+            Dim dt As DataTable = _dataGrid.DataSource
 
             Dim lineCount2 As Integer '空白行数
             If dt IsNot Nothing Then
@@ -128,7 +128,7 @@ Partial Public NotInheritable Class BulkEntryForm
             ' One blank row is kept for entry. Only two or more trigger the trim.
             If lineCount2 >= 2 Then
                 Dim adt = DataHelper.RemoveEmptyRows(dt)
-                GetDataGrid.DataSource = adt
+                _dataGrid.DataSource = adt
 
             End If
             Me.ResumeLayout()
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class BulkEntryForm
             Me.SuspendLayout()
 
 
-            For Each r As DataGridViewRow In Me.GetDataGrid.Rows
+            For Each r As DataGridViewRow In Me._dataGrid.Rows
                 ' A row with a value in column 4 must also have column 6.
                 If r.Cells(4).Value IsNot DBNull.Value Then
                     If r.Cells(6).Value Is DBNull.Value Then
@@ -165,16 +165,16 @@ Partial Public NotInheritable Class BulkEntryForm
             Next
 
             ' Blanks are filled before the date check, so the filled rows are checked too.
-            DataHelper.FillBlankDates(GetDataGrid, GetDataGrid.Columns(3).Name, GetDatePicker.Value)
-            DataHelper.FillBlankTexts(GetDataGrid, GetDataGrid.Columns(16).Name, MainForm.OperatorBox.Text)
+            DataHelper.FillBlankDates(_dataGrid, _dataGrid.Columns(3).Name, _datePicker.Value)
+            DataHelper.FillBlankTexts(_dataGrid, _dataGrid.Columns(16).Name, MainForm.OperatorBox.Text)
 
             Dim latestDate As Date = CDate(DataHelper.GetLatestDate())
-            If DataHelper.HasDateBefore(GetDataGrid, latestDate) Then
+            If DataHelper.HasDateBefore(_dataGrid, latestDate) Then
                 MsgBox("主表入库编号重复")
                 Exit Sub
             End If
 
-            For Each row As DataGridViewRow In Me.GetDataGrid.Rows
+            For Each row As DataGridViewRow In Me._dataGrid.Rows
                 If row.Cells(6).Value IsNot DBNull.Value Then
                     ' 数量 and 单价 are looked up by name. If a column with that name is missing, this
                     ' throws, and the catch shows the message.
@@ -185,7 +185,7 @@ Partial Public NotInheritable Class BulkEntryForm
                 End If
             Next
 
-            Dim mydt As DataTable = GetDataGrid.DataSource
+            Dim mydt As DataTable = _dataGrid.DataSource
 
 
             ' Column 3 is written back as yyyy-MM-dd text so stored dates share one format.
@@ -205,9 +205,9 @@ Partial Public NotInheritable Class BulkEntryForm
             Dim newdt = New DataTable
             mydataadapter.Fill(newdt)
 
-            GetDataGrid.DataSource = newdt
+            _dataGrid.DataSource = newdt
 
-            GetBusyLabel.Visible = False
+            _busyLabel.Visible = False
             MsgBox("数据已经提交成功")
 
             Me.ResumeLayout()
@@ -248,7 +248,7 @@ Partial Public NotInheritable Class BulkEntryForm
                 Dim dr As DataRow = dt.NewRow()
                 dt.Rows.Add(dr)
             Next
-            GetDataGrid.DataSource = dt
+            _dataGrid.DataSource = dt
 
             dt.Dispose()
         Catch ex As Exception

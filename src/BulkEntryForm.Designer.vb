@@ -30,6 +30,7 @@ Partial Class BulkEntryForm
         Me._titleLabel = New System.Windows.Forms.Label()
         Me._filterPanel = New System.Windows.Forms.Panel()
         Me._datePicker = New System.Windows.Forms.DateTimePicker()
+        Me.FractionsTextBox = New System.Windows.Forms.TextBox()
         Me._filterLabel = New System.Windows.Forms.Label()
         Me._leftButton = New System.Windows.Forms.Button()
         Me._dataGrid = New System.Windows.Forms.DataGridView()
@@ -119,6 +120,10 @@ Partial Class BulkEntryForm
         '
         Me._mainLayout.SetColumnSpan(Me._filterPanel, 3)
         Me._filterPanel.Controls.Add(Me._datePicker)
+        Me._filterPanel.Controls.Add(Me.FractionsTextBox)
+        Me.FractionsTextBox.Location = New System.Drawing.Point(712, 5)
+        Me.FractionsTextBox.Name = "FractionsTextBox"
+        Me.FractionsTextBox.Size = New System.Drawing.Size(76, 21)
         Me._filterPanel.Controls.Add(Me._filterLabel)
         Me._filterPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me._filterPanel.Location = New System.Drawing.Point(3, 42)
@@ -294,6 +299,7 @@ Partial Class BulkEntryForm
     Friend WithEvents _filterPanel As Panel
     Friend WithEvents _filterLabel As Label
     Friend WithEvents _datePicker As DateTimePicker
+    Friend WithEvents FractionsTextBox As TextBox
     Friend WithEvents _leftButton As Button
     Friend WithEvents _rightButton As Button
     Friend WithEvents _middleButton As Button

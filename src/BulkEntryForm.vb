@@ -1,7 +1,7 @@
 Imports System.Data.SQLite
 
 Public NotInheritable Class BulkEntryForm
-    Private _adapter As SQLiteDataAdapter
+    Private mydataadapter As SQLiteDataAdapter
 
     Public Sub New()
         InitializeComponent()
@@ -26,7 +26,7 @@ Public NotInheritable Class BulkEntryForm
     End Sub
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        _adapter.Dispose()
+        mydataadapter.Dispose()
         ApplicationHost.MainForm.HomeForm.Show()
     End Sub
 

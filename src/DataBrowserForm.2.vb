@@ -3,56 +3,6 @@ Imports System.Data.SQLite
 Partial Class DataBrowserForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents dataGrid13 As DataGridView
-    Friend WithEvents dataGrid14 As DataGridView
-    Friend WithEvents dataGrid15 As DataGridView
-    Friend WithEvents dataGrid16 As DataGridView
-    Friend WithEvents dataGrid17 As DataGridView
-    Friend WithEvents dataGrid18 As DataGridView
-    Friend WithEvents dataGrid19 As DataGridView
-    Friend WithEvents dataGrid20 As DataGridView
-    Friend WithEvents dataGrid21 As DataGridView
-    Friend WithEvents dataGrid22 As DataGridView
-    Friend WithEvents dataGrid23 As DataGridView
-    Friend WithEvents dataGrid24 As DataGridView
-    Friend WithEvents dataGrid25 As DataGridView
-    Friend WithEvents dataGrid26 As DataGridView
-    Friend WithEvents dataGrid27 As DataGridView
-    Friend WithEvents dataGrid28 As DataGridView
-    Friend WithEvents dataGrid29 As DataGridView
-    Friend WithEvents dataGrid30 As DataGridView
-    Friend WithEvents dataGrid31 As DataGridView
-    Friend WithEvents dataGrid32 As DataGridView
-    Friend WithEvents dataGrid33 As DataGridView
-    Friend WithEvents dataGrid34 As DataGridView
-    Friend WithEvents dataGrid35 As DataGridView
-    Friend WithEvents dataGrid36 As DataGridView
-    Friend WithEvents dataGrid37 As DataGridView
-    Friend WithEvents dataGrid38 As DataGridView
-    Friend WithEvents dataGrid39 As DataGridView
-    Friend WithEvents dataGrid40 As DataGridView
-    Friend WithEvents dataGrid41 As DataGridView
-    Friend WithEvents dataGrid42 As DataGridView
-    Friend WithEvents dataGrid43 As DataGridView
-    Friend WithEvents dataGrid44 As DataGridView
-    Friend WithEvents dataGrid45 As DataGridView
-    Friend WithEvents dataGrid46 As DataGridView
-    Friend WithEvents dataGrid47 As DataGridView
-    Friend WithEvents dataGrid48 As DataGridView
-    Friend WithEvents dataGrid49 As DataGridView
-    Friend WithEvents dataGrid50 As DataGridView
-    Friend WithEvents dataGrid51 As DataGridView
-    Friend WithEvents dataGrid52 As DataGridView
-    Friend WithEvents dataGrid53 As DataGridView
-    Friend WithEvents dataGrid54 As DataGridView
-    Friend WithEvents dataGrid55 As DataGridView
-    Friend WithEvents dataGrid56 As DataGridView
-    Friend WithEvents dataGrid57 As DataGridView
-    Friend WithEvents dataGrid58 As DataGridView
-    Friend WithEvents dataGrid59 As DataGridView
-    Friend WithEvents dataGrid60 As DataGridView
-    Friend WithEvents dataGrid61 As DataGridView
-    Friend WithEvents footerLabel As Label
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
@@ -61,11 +11,11 @@ Partial Class DataBrowserForm
     End Sub
 
     Sub FormatDateColumn()
-        For Each row As DataGridViewRow In materialGrid.Rows
+        For Each row As DataGridViewRow In dgvTani.Rows
             ' Only rows with an outbound quantity get a time. The other steps use the same test,
             ' so they touch the same rows.
             If Not row.Cells("出库净数").Value Is DBNull.Value Then
-                row.Cells("落料时间").Value = datePicker.Value.ToString(21)
+                row.Cells("落料时间").Value = dtpYearMonth.Value.ToString(21)
             End If
         Next
     End Sub
@@ -87,13 +37,13 @@ Partial Class DataBrowserForm
                         record.Id = CLng(reader(0))
                         record.Name = CStr(reader("落料日期"))
                         If Not reader("in") Is DBNull.Value Then
-                            record.Amount = DirectCast(reader("in"), Date?)
+                            record.Date = DirectCast(reader("in"), Date?)
                         End If
                         record.Balance = DirectCast(reader(3), Double?)
                         records.Add(record)
                     Loop
 
-                    For Each row As DataGridViewRow In materialGrid.Rows
+                    For Each row As DataGridViewRow In dgvTani.Rows
 
                         If Not row.Cells("出库净数").Value Is DBNull.Value Then
                             ' Picks the newest purchase row whose 落料日期 equals the row's column 1,
@@ -126,7 +76,7 @@ Partial Class DataBrowserForm
     ''' outbound minus a 2.5 balance gives 10 in 净料.
     ''' </summary>
     Sub SubtractColumns()
-        For Each row As DataGridViewRow In materialGrid.Rows
+        For Each row As DataGridViewRow In dgvTani.Rows
             If Not row.Cells("出库净数").Value Is DBNull.Value Then
                 row.Cells("净料").Value = row.Cells("出库净数").Value - row.Cells(4).Value
             End If
@@ -156,7 +106,7 @@ Partial Class DataBrowserForm
 
             ' Reads the bound DataTable, not the grid cells, so the values copied are the ones
             ' stored in the table's rows.
-            With CType(materialGrid.DataSource, DataTable)
+            With CType(dgvTani.DataSource, DataTable)
                 For Each Rw As DataRow In .Rows
                     If Not Rw("出库净数") Is DBNull.Value Then
                         dr = DT.NewRow
@@ -185,7 +135,7 @@ Partial Class DataBrowserForm
     ''' Clears only the four working columns. The material columns stay as they are.
     ''' </summary>
     Public Sub ClearRowValues()
-        For Each Row As DataGridViewRow In materialGrid.Rows
+        For Each Row As DataGridViewRow In dgvTani.Rows
             Row.Cells("出库净数").Value = DBNull.Value
             Row.Cells("落料时间").Value = DBNull.Value
             Row.Cells(4).Value = DBNull.Value
@@ -199,13 +149,13 @@ Partial Class DataBrowserForm
     ''' </summary>
     Public Sub ResetFilledColumn()
         Dim filledCount As Integer = 0
-        For Each row As DataGridViewRow In materialGrid.Rows
+        For Each row As DataGridViewRow In dgvTani.Rows
             If Not row.Cells(7).Value Is DBNull.Value Then
                 filledCount += 1
             End If
         Next
-        If filledCount = materialGrid.Rows.Count Then
-            With CType(materialGrid.DataSource, DataTable)
+        If filledCount = dgvTani.Rows.Count Then
+            With CType(dgvTani.DataSource, DataTable)
                 For Each row As DataRow In .Rows
                     row(7) = DBNull.Value
                 Next
@@ -213,7 +163,7 @@ Partial Class DataBrowserForm
 
             ' The change reaches the database only through _reportAdapter, which is disposed when
             ' the form closes.
-            _reportAdapter.Update(CType(materialGrid.DataSource, DataTable))
+            _reportAdapter.Update(CType(dgvTani.DataSource, DataTable))
 
         End If
     End Sub

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class DataBrowserForm
                     Dim command As New SQLiteCommand(StringTable.GetString(-2089891102),
                         connection)
 
-                    command.Parameters.AddWithValue(StringTable.GetString(-2089885097), GetMonthPicker().Value.ToString(StringTable.GetString(-2089879178)))
+                    command.Parameters.AddWithValue(StringTable.GetString(-2089885097), dtpYearMonth.Value.ToString(StringTable.GetString(-2089879178)))
                     command.ExecuteNonQuery()
                     transaction.Commit()
                 Catch ex As Exception
@@ -41,7 +41,7 @@ Partial Public NotInheritable Class DataBrowserForm
 
     Private Sub ShowPanelOnMouseDown(sender As Object, e As MouseEventArgs)
 
-        GetCaptionLabel().Visible = True
+        CaptionLabel.Visible = True
 
     End Sub
 
@@ -59,24 +59,24 @@ Partial Public NotInheritable Class DataBrowserForm
 
         ' Grid columns are looked up by name below, so the grid must be loaded first.
         LoadGridFromDatabase()
-        GetDataGrid().Columns(StringTable.GetString(-2089886759)).Visible = False
+        dgvTani.Columns(StringTable.GetString(-2089886759)).Visible = False
 
-        GetDataGrid().Columns(StringTable.GetString(-2089888685)).Visible = False
-
-
-        GetDataGrid().Columns(StringTable.GetString(-2089890912)).Visible = False
-        GetDataGrid().Columns(StringTable.GetString(-2089881153)).ReadOnly = True
-        GetDataGrid().Columns(StringTable.GetString(-2089885173)).ReadOnly = True
-        GetDataGrid().Columns(StringTable.GetString(-2089880903)).ReadOnly = True
-        GetDataGrid().Columns(StringTable.GetString(-2089880997)).ReadOnly = True
-        GetDataGrid().Columns(StringTable.GetString(-2089881170)).ReadOnly = True
+        dgvTani.Columns(StringTable.GetString(-2089888685)).Visible = False
 
 
-        GetDataGrid().RowHeadersVisible = False
-        GetDataGrid().AllowUserToAddRows = False
+        dgvTani.Columns(StringTable.GetString(-2089890912)).Visible = False
+        dgvTani.Columns(StringTable.GetString(-2089881153)).ReadOnly = True
+        dgvTani.Columns(StringTable.GetString(-2089885173)).ReadOnly = True
+        dgvTani.Columns(StringTable.GetString(-2089880903)).ReadOnly = True
+        dgvTani.Columns(StringTable.GetString(-2089880997)).ReadOnly = True
+        dgvTani.Columns(StringTable.GetString(-2089881170)).ReadOnly = True
+
+
+        dgvTani.RowHeadersVisible = False
+        dgvTani.AllowUserToAddRows = False
 
         ' Sorting is turned off for every column, so rows keep the order they were loaded in.
-        For Each column As DataGridViewColumn In GetDataGrid().Columns
+        For Each column As DataGridViewColumn In dgvTani.Columns
 
             column.SortMode = DataGridViewColumnSortMode.NotSortable
 

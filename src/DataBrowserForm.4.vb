@@ -13,16 +13,16 @@ Partial Public Class DataBrowserForm
                     Dim rowsArr As String() = clipboardText _
                     .Split(New String() {Environment.NewLine},
                            StringSplitOptions.RemoveEmptyEntries)
-                    Dim startRowIndex As Integer = Me.DataGridView4.CurrentCell.RowIndex
-                    Dim startColIndex As Integer = Me.DataGridView4.CurrentCell.ColumnIndex
+                    Dim startRowIndex As Integer = Me.dgvTani.CurrentCell.RowIndex
+                    Dim startColIndex As Integer = Me.dgvTani.CurrentCell.ColumnIndex
 
                     For r As Integer = 0 To rowsArr.Length - 1
                         ' Only the first tab-separated field of each line is used; the other
                         ' columns are ignored.
                         Dim columnsArr As String() = rowsArr(r).Split(New Char() {Chr(9)})
                         ' Lines that would fall past the last grid row are skipped silently.
-                        If startRowIndex + r < DataGridView4.RowCount And startColIndex < DataGridView4.ColumnCount Then
-                            DataGridView4.Rows(startRowIndex + r).Cells(startColIndex).Value = columnsArr(0)
+                        If startRowIndex + r < dgvTani.RowCount And startColIndex < dgvTani.ColumnCount Then
+                            dgvTani.Rows(startRowIndex + r).Cells(startColIndex).Value = columnsArr(0)
                         End If
                     Next
                 End If
@@ -38,7 +38,7 @@ Partial Public Class DataBrowserForm
     Sub ExportToExcel()
         '创建 ExcelPackage 实例
         Try
-            Dim DBname As String = f进销存types.Box1.SelectedItem.ToString
+            Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
             ' One file per day: Text2 plus the yyyy_MM_dd date, so exporting again the same day
             ' overwrites it.
@@ -57,10 +57,10 @@ Partial Public Class DataBrowserForm
             Dim Worksheet = Excel.Workbook.Worksheets(1)
 
 
-            '将 DataGridView4 中的数据传入工作表
+            '将 dgvTani 中的数据传入工作表
             Dim objData(,) As Object
 
-            objData = DataHelper.GridToArray(DataGridView4, True)
+            objData = DataHelper.GridToArray(dgvTani, True)
             ' The array bounds are 0-based and EPPlus cells are 1-based. Bounds of (9, 4) fill A1
             ' through row 10, column 5.
             Worksheet.Cells(1, 1, UBound(objData, 1) + 1, UBound(objData, 2) + 1).Value = objData
@@ -85,7 +85,7 @@ Partial Public Class DataBrowserForm
     End Sub
     Sub LoadGridFromDatabase()
         Try
-            Dim DBname As String = f进销存types.Box1.SelectedItem.ToString
+            Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"
@@ -97,7 +97,7 @@ Partial Public Class DataBrowserForm
             Dim PLcb As New SQLiteCommandBuilder(_reportAdapter)
             Dim sourceDataset As New DataTable
             _reportAdapter.Fill(sourceDataset)
-            DataGridView4.DataSource = sourceDataset
+            dgvTani.DataSource = sourceDataset
             sourceDataset.Dispose()
 
         Catch ex As Exception
@@ -116,7 +116,7 @@ Partial Public Class DataBrowserForm
             ' Cancel hides the caption label and returns with nothing saved.
             Dim result As MsgBoxResult = MsgBox("是否确认保存？", MsgBoxStyle.OkCancel)
             If result = MsgBoxResult.Cancel Then
-                GetCaptionLabel().Visible = False
+                CaptionLabel.Visible = False
                 Exit Sub
             End If
             sw = New Stopwatch()
@@ -133,10 +133,10 @@ Partial Public Class DataBrowserForm
             ClearRowValues()
             ResetFilledColumn()
 
-            Dim gridTable As DataTable = DataGridView4.DataSource
+            Dim gridTable As DataTable = dgvTani.DataSource
             _reportAdapter.Update(gridTable)
 
-            GetCaptionLabel().Visible = False
+            CaptionLabel.Visible = False
             Dim elapsed As TimeSpan = sw.Elapsed
             ' Minutes, seconds and zero-padded milliseconds. 1 min 5.042 s shows as "1-5-042".
             Dim elapsedTimeString As String = $"{elapsed.Minutes}-{elapsed.Seconds}-{elapsed.Milliseconds.ToString("000")}"

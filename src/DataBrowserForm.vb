@@ -9,55 +9,56 @@ Partial NotInheritable Class DataBrowserForm
     ''' the form's own Controls collection instead.
     ''' </summary>
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents _dataGrid14 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid15 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid16 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid17 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid18 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid19 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid20 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid21 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid22 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid23 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid24 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid25 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid26 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid27 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid28 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid29 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid30 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid31 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid32 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid33 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid34 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid35 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid36 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid37 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid38 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid39 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid40 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid41 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid42 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid43 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid44 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid45 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid46 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid47 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid48 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid49 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid50 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid51 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid52 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid53 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid54 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid55 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid56 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid57 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid58 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid59 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid60 As System.Windows.Forms.DataGridView
-    Friend WithEvents _dataGrid61 As System.Windows.Forms.DataGridView
-    Friend WithEvents _footerLabel As System.Windows.Forms.Label
+    Friend WithEvents Grid02 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid03 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid04 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid05 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid06 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid07 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid08 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid09 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid10 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid11 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid12 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid13 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid14 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid15 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid16 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid17 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid18 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid19 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid20 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid21 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid22 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid23 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid24 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid25 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid26 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid27 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid28 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid29 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid30 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid31 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid32 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid33 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid34 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid35 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid36 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid37 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid38 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid39 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid40 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid41 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid42 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid43 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid44 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid45 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid46 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid47 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid48 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid49 As System.Windows.Forms.DataGridView
+    Friend WithEvents CaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents Text2 As System.Windows.Forms.TextBox
     ''' <summary>
     ''' This adapter is not added to _components, so the Dispose override below never releases it;
     ''' whatever creates it is responsible for disposing it. It is also not declared WithEvents, so
@@ -71,6 +72,21 @@ Partial NotInheritable Class DataBrowserForm
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Text2 names the exported workbook; it sits in the panel beside the month picker.
+        Text2 = New System.Windows.Forms.TextBox With {.Name = "Text2", .Dock = DockStyle.Left}
+        pnlList.Controls.Add(Text2)
+        AddHandler dgvTani.KeyDown, AddressOf PasteClipboardIntoGrid
+        AddHandler btnReload.MouseDown, AddressOf ShowPanelOnMouseDown
+        AddHandler btnReload.Click, AddressOf SaveGridChanges
+        AddHandler btnGoToImport.Click, AddressOf OnUpdateClick
+        AddHandler btnGoToSearch.Click, AddressOf OnRefreshClick
+    End Sub
+
+    ''' <summary>
+    ''' Writes the grid's edits back to 配料 through the adapter of the last load.
+    ''' </summary>
+    Sub UpdateFromGrid()
+        _reportAdapter.Update(CType(dgvTani.DataSource, DataTable))
     End Sub
 
     ''' <summary>

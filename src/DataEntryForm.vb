@@ -199,5 +199,28 @@ Partial Public NotInheritable Class DataEntryForm
 
     End Sub
 
+    ''' <summary>
+    ''' Recomputes the amount and balance of every record after the import.
+    ''' </summary>
+    Private Sub RefreshData()
+        DataHelper.RecalculateBudget()
+    End Sub
 
+    ' The statements of the four table steps below live only in the hidden string table, which is
+    ' not in the source; each stops the import with its own message instead of running made-up SQL.
+    Private Sub SaveData()
+        Throw New NotSupportedException("SaveData: 其 SQL 不在源代码中")
+    End Sub
+
+    Private Sub TruncateTable()
+        Throw New NotSupportedException("TruncateTable: 其 SQL 不在源代码中")
+    End Sub
+
+    Private Sub DropTable()
+        Throw New NotSupportedException("DropTable: 其 SQL 不在源代码中")
+    End Sub
+
+    Private Sub AddIndex()
+        Throw New NotSupportedException("AddIndex: 其 SQL 不在源代码中")
+    End Sub
 End Class

@@ -4,6 +4,10 @@ Imports System.IO
 Module DataHelper
 
     Public LookupItems As List(Of ItemRecord)
+    ''' <summary>
+    ''' 原料库根目录：每个货品专属库在 原料库文件夹 & 库名 & "\数据\" & 库名 & ".db"，导出在 库名 & "\导出"
+    ''' </summary>
+    Public 原料库文件夹 As String = "D:\原料库进销存\"
     Public SettingEntries As List(Of DetailRecord)
 
 
@@ -297,11 +301,11 @@ Module DataHelper
 
 
     Public NotInheritable Class DetailRecord
-        Public Property Code As String
-        Public Property Name As String
-        Public Property Group As String
-        Public Property Kind As String
-        Public Property Note As String
+        Public Property czid As String
+        Public Property czkhid As String
+        Public Property czkhmc As String
+        Public Property czkhdj As String
+        Public Property czkhlxr As String
     End Class
 
 
@@ -332,10 +336,95 @@ Module DataHelper
 
 
     Public NotInheritable Class ItemRecord
-        Public Property Key As String
-        Public Property Title As String
+        Public Property userid As String
+        Public Property usernames As String
+        Public Property employeenames As String
+        Public Property phonenumbers As String
+    End Class
+
+
+    ''' <summary>
+    ''' FillItemRow 的查找条件：按行的编号（Label）匹配 ItemRecord.userid，每个查找列各用一个。
+    ''' </summary>
+    Public NotInheritable Class LabelFilter
         Public Property Label As String
-        Public Property Text As String
+
+        Public Function MatchesLabelFirst(p As ItemRecord) As Boolean
+            Return p.userid = Label
+        End Function
+
+        Public Function MatchesLabelSecond(p As ItemRecord) As Boolean
+            Return p.userid = Label
+        End Function
+
+        Public Function MatchesLabelThird(p As ItemRecord) As Boolean
+            Return p.userid = Label
+        End Function
+    End Class
+
+
+    ''' <summary>
+    ''' FillItemRow 的查找条件：按行的目标值（Target）匹配 DetailRecord.czid。
+    ''' </summary>
+    Public NotInheritable Class FilterState
+        Public Property Target As String
+
+        Public Function MatchesTargetFirst(p As DetailRecord) As Boolean
+            Return p.czid = Target
+        End Function
+
+        Public Function MatchesTargetSecond(p As DetailRecord) As Boolean
+            Return p.czid = Target
+        End Function
+
+        Public Function MatchesTargetThird(p As DetailRecord) As Boolean
+            Return p.czid = Target
+        End Function
+
+        Public Function MatchesTargetFourth(p As DetailRecord) As Boolean
+            Return p.czid = Target
+        End Function
+    End Class
+
+
+    ''' <summary>
+    ''' FillDetailRow 的查找条件：编号（Code）匹配 DetailRecord.czkhid，名称（Title）匹配 DetailRecord.czkhmc。
+    ''' </summary>
+    Public NotInheritable Class CodeTitleFilter
+        Public Property Code As String
+        Public Property Title As String
+
+        Public Function MatchesCodeFirst(p As DetailRecord) As Boolean
+            Return p.czkhid = Code
+        End Function
+
+        Public Function MatchesCodeSecond(p As DetailRecord) As Boolean
+            Return p.czkhid = Code
+        End Function
+
+        Public Function MatchesCodeThird(p As DetailRecord) As Boolean
+            Return p.czkhid = Code
+        End Function
+
+        Public Function MatchesCodeFourth(p As DetailRecord) As Boolean
+            Return p.czkhid = Code
+        End Function
+
+        Public Function MatchesTitleFirst(p As DetailRecord) As Boolean
+            Return p.czkhmc = Title
+        End Function
+
+        Public Function MatchesTitleSecond(p As DetailRecord) As Boolean
+            Return p.czkhmc = Title
+        End Function
+
+        Public Function MatchesTitleThird(p As DetailRecord) As Boolean
+            Return p.czkhmc = Title
+        End Function
+
+        Public Function MatchesTitleFourth(p As DetailRecord) As Boolean
+            Return p.czkhmc = Title
+        End Function
     End Class
 
 End Module

@@ -42,4 +42,57 @@ Partial Public NotInheritable Class ExportForm
             ErrorLogger.LogException(ex)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Set when a cell of 数据表格 changes; 保存入库 then recomputes stock, summary and statistics
+    ''' once and clears it.
+    ''' </summary>
+    Private 需要刷新 As Boolean
+
+    ''' <summary>
+    ''' A row is invalid when some of the three columns are filled and some are blank. The new-row
+    ''' placeholder and fully blank rows are not invalid.
+    ''' </summary>
+    Private Function 存在无效行(表格 As DataGridView, 列1 As String, 列2 As String, 列3 As String) As Boolean
+        For Each 表格行 As DataGridViewRow In 表格.Rows
+            If Not 表格行.IsNewRow Then
+                Dim 已填 As Integer = {列1, 列2, 列3}.Count(Function(列) Not IsDBNull(表格行.Cells(列).Value) AndAlso Not String.IsNullOrEmpty(CStr(表格行.Cells(列).Value)))
+                If 已填 > 0 AndAlso 已填 < 3 Then Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Drops fully blank rows so they are not written as empty records.
+    ''' </summary>
+    Private Sub 整理数据()
+        DataHelper.RemoveEmptyRows(CType(数据表格.DataSource, DataTable))
+    End Sub
+
+    ''' <summary>
+    ''' Recomputes the amount and balance of every record in the selected database.
+    ''' </summary>
+    Private Sub 更新库存()
+        DataHelper.RecalculateBudget()
+    End Sub
+
+    Private Sub 更新汇总()
+        DataHelper.ExecuteSchemaCommand()
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the two lookup lists the entry screens fill rows from.
+    ''' </summary>
+    Private Sub 刷新统计()
+        DataHelper.LoadDetails()
+        DataHelper.LoadItems()
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the day's stock-in rows.
+    ''' </summary>
+    Private Sub 刷新界面()
+        LoadSqliteData()
+    End Sub
 End Class

@@ -147,4 +147,24 @@ Partial Public NotInheritable Class GridEditorForm
             ResumeLayout()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Loads 进货 from the class's database, the same file RecordsForm uses, and keeps the adapter in
+    ''' sa, which SaveRows updates and refills.
+    ''' </summary>
+    Public Sub LoadTable()
+        Try
+            Dim queryClass As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim bz As String = "D:\2019YQ\" + queryClass + "/db"
+            Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
+            sa = New SQLite.SQLiteDataAdapter("Select * from 进货", "data source =" + bzdb + ";")
+            Dim t = New SQLite.SQLiteCommandBuilder(sa)
+            Dim ds As New DataTable
+            sa.Fill(ds)
+            MainDataGrid.DataSource = ds
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            ErrorLogger.LogException(ex)
+        End Try
+    End Sub
 End Class

@@ -1,9 +1,9 @@
 Imports System.IO
 Imports System.Reflection
 
-Public NotInheritable Class LoginForm
+Partial Public NotInheritable Class LoginForm
     ''' <summary>
-    ''' Registers the trimmed name from GetFirstInputBox. It adds the name to the comma-separated
+    ''' Registers the trimmed name from FirstInputBox. It adds the name to the comma-separated
     ''' My.Settings.userNames, creates the user's folders and copies Lib.sqlite from the program
     ''' folder as the user's database.
     ''' </summary>
@@ -21,14 +21,14 @@ Public NotInheritable Class LoginForm
             End If
             ' The comparison is case-sensitive, so registering the same name again adds no
             ' duplicate.
-            If Not lstNames.Contains(GetFirstInputBox.Text.Trim()) Then
-                lstNames.Add(GetFirstInputBox.Text.Trim())
+            If Not lstNames.Contains(FirstInputBox.Text.Trim()) Then
+                lstNames.Add(FirstInputBox.Text.Trim())
             End If
             Dim strUserNames As String = String.Join(",", lstNames)
             My.Settings.userNames = strUserNames
             My.Settings.Save()
 
-            Dim userFolder As String = StringTable.yl(-2089878790) & GetFirstInputBox.Text.Trim & StringTable.yl(-2089878848)
+            Dim userFolder As String = StringTable.yl(-2089878790) & FirstInputBox.Text.Trim & StringTable.yl(-2089878848)
             ' Subfolders are created only together with a new user folder.
             If Not Directory.Exists(userFolder) Then
                 Directory.CreateDirectory(userFolder)
@@ -37,7 +37,7 @@ Public NotInheritable Class LoginForm
             End If
             Dim mainPath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
             Dim srcDbPath As String = mainPath & "\Lib.sqlite"
-            Dim destDbPath As String = userFolder & StringTable.yl(-2089878930) & GetFirstInputBox.Text.Trim & ".sqlite"
+            Dim destDbPath As String = userFolder & StringTable.yl(-2089878930) & FirstInputBox.Text.Trim & ".sqlite"
             ' An existing database is never overwritten; a repeat registration only reports that
             ' it exists.
             If Not File.Exists(destDbPath) Then
@@ -46,7 +46,7 @@ Public NotInheritable Class LoginForm
             Else
                 MsgBox("库已存在")
             End If
-            GetFirstInputBox.Text = String.Empty
+            FirstInputBox.Text = String.Empty
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)

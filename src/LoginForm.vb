@@ -1,4 +1,4 @@
-Public NotInheritable Class LoginForm
+Partial Public NotInheritable Class LoginForm
 
     Public Sub New()
         ' 此调用是设计器所必需的。
@@ -17,6 +17,15 @@ Public NotInheritable Class LoginForm
     Private Sub ShowShellOnClose(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ApplicationHost.MainForm.GetInstance().Show()
     End Sub
+
+    ''' <summary>
+    ''' 所选账户：即 UserListForm 列表中选中的一项
+    ''' </summary>
+    Public ReadOnly Property cbx_UserNames As ListBox
+        Get
+            Return My.Forms.UserListForm.UserList
+        End Get
+    End Property
 
     Private Sub FormLoaded(sender As Object, e As EventArgs) Handles Me.Load
         FormHelper.InitializeForm(Me)

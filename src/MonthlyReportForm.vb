@@ -2,11 +2,13 @@ Imports System.Data.SQLite
 
 ''' <summary>
 ''' Stock-take screen; each database method opens the biz database of the entry currently selected
-''' in 数据库管理.ComboBox1.
+''' in ApplicationHost.MainForm.ComboBox1.
 ''' </summary>
-Public NotInheritable Class MonthlyReportForm
+Partial Public NotInheritable Class MonthlyReportForm
     Public Sub New()
         InitializeComponents()
+        Me.ContextMenuStrip = Me.ContextMenu
+        AddHandler ClearButton.Click, AddressOf RunSyncAndCopy
     End Sub
 
     ''' <summary>
@@ -29,7 +31,7 @@ Public NotInheritable Class MonthlyReportForm
     ''' </summary>
     Public Sub ClearMonthData() Handles ClearButton.Click
         ' An item must be selected; a null SelectedItem makes ToString throw.
-        Dim baseName As String = 数据库管理.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -82,7 +84,7 @@ Public NotInheritable Class MonthlyReportForm
     ''' False otherwise, including when no rows match.
     ''' </summary>
     Public Function ValidateNegativeAmounts() As Boolean
-        Dim baseName As String = 数据库管理.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -131,7 +133,7 @@ Public NotInheritable Class MonthlyReportForm
     ''' Stores the picked day as yyyy-MM-dd, not the month end. Each call adds another row.
     ''' </summary>
     Public Sub SaveMonth()
-        Dim baseName As String = 数据库管理.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -167,7 +169,7 @@ Public NotInheritable Class MonthlyReportForm
     ''' midnight to 23:59:59 on the last day.
     ''' </summary>
     Public Sub ResetMonthData()
-        Dim baseName As String = 数据库管理.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -217,6 +219,6 @@ Public NotInheritable Class MonthlyReportForm
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
-        FormHelper.窗口初始化(Me)
+        FormHelper.InitializeForm(Me)
     End Sub
 End Class

@@ -30,6 +30,7 @@ Partial Class RecordsForm
         Me.FilterButton = New System.Windows.Forms.Button()
         Me.DataGrid = New System.Windows.Forms.DataGridView()
         Me.HintLabel = New System.Windows.Forms.Label()
+        Me.txtno = New System.Windows.Forms.TextBox()
         Me.LayoutPanel.SuspendLayout()
         CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -46,6 +47,7 @@ Partial Class RecordsForm
         Me.LayoutPanel.Controls.Add(Me.FilterButton, 0, 1)
         Me.LayoutPanel.Controls.Add(Me.DataGrid, 0, 2)
         Me.LayoutPanel.Controls.Add(Me.HintLabel, 1, 3)
+        Me.LayoutPanel.Controls.Add(Me.txtno, 2, 3)
         Me.LayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LayoutPanel.Location = New System.Drawing.Point(0, 0)
         Me.LayoutPanel.Name = "LayoutPanel"
@@ -137,6 +139,11 @@ Partial Class RecordsForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 608)
+        '
+        'txtno（导出文件名）
+        '
+        Me.txtno.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.txtno.Name = "txtno"
         Me.Controls.Add(Me.LayoutPanel)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "RecordsForm"
@@ -153,5 +160,6 @@ Partial Class RecordsForm
     Friend WithEvents SaveButton As System.Windows.Forms.Button
     Friend WithEvents FilterButton As System.Windows.Forms.Button
     Friend WithEvents DataGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents txtno As System.Windows.Forms.TextBox
     Friend WithEvents HintLabel As System.Windows.Forms.Label
 End Class

@@ -23,11 +23,11 @@ Public Class RecordsForm
         DataGrid.AllowUserToResizeRows = False
     End Sub
     ''' <summary>
-    ''' Closing this form shows Print_Table_Overview again.
+    ''' Closing this form shows the main menu again.
     ''' </summary>
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         _dataAdapter.Dispose()
-        Print_Table_Overview.Show()
+        ApplicationHost.MainForm.Show()
     End Sub
     Private Sub ShowHint(sender As Object, e As EventArgs) Handles FilterButton.MouseEnter
         Me.HintLabel.Visible = True
@@ -75,8 +75,8 @@ Public Class RecordsForm
         Me.ResumeLayout()
     End Sub
     Public Sub CreateTable()
-        ' Form2.ComboBox1 must have an item selected, or ToString throws.
-        Dim selectedName As String = Form2.ComboBox1.SelectedItem.ToString()
+        ' ApplicationHost.MainForm.ComboBox1 must have an item selected, or ToString throws.
+        Dim selectedName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderPath As String = "" & selectedName & ""
         Dim dbPath As String = folderPath & "" & selectedName & ""
         Dim connectionString As String = "" & dbPath & ""

@@ -2,6 +2,8 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
+
 <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
 Friend Module SettingsModule
@@ -13,3 +15,4 @@ Friend Module SettingsModule
         End Get
     End Property
 End Module
+End Namespace

@@ -40,7 +40,7 @@ Partial Public Class StockListForm
     Sub ExportGridToExcelFormatted()
         '创建 ExcelPackage 实例
         Try
-            Dim DBname As String = f进销存types.Box1.SelectedItem.ToString
+            Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
             Dim exportFile As New FileInfo(dataPath & "\" & Text2.Text & Now.ToString("yyyy_MM_dd") & ".xlsx")
             If Not Directory.Exists(dataPath) Then
@@ -88,7 +88,7 @@ Partial Public Class StockListForm
     Sub LoadStockTable()
         Try
 
-            Dim DBname As String = f进销存types.Box1.SelectedItem.ToString
+            Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"
@@ -157,7 +157,7 @@ Partial Public Class StockListForm
             ' The fill steps run before the date check and before 序号 is rewritten below, so filled
             ' rows go through both.
             DataHelper.FillBlankDates(DataGridView8, "序号", DateTimePicker11.Value)
-            DataHelper.FillBlankTexts(DataGridView8, "录入人", f进销存types.ComboBox2.Text)
+            DataHelper.FillBlankTexts(DataGridView8, "录入人", ApplicationHost.MainForm.ComboBox2.Text)
             Dim currentTime As Date = DataHelper.GetLatestDate()
 
 
@@ -214,7 +214,7 @@ Partial Public Class StockListForm
 
 
         Try
-            Dim DBname As String = f进销存types.Box1.SelectedItem.ToString
+            Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"

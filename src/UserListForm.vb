@@ -27,7 +27,7 @@ Public NotInheritable Class UserListForm
             With Me.UserList
                 ' This runs on every show, so clearing first keeps names from repeating.
                 .Items.Clear()
-                Dim joined As String = SettingsModule.Settings.userNames
+                Dim joined As String = My.Settings.userNames
                 ' An empty setting still yields one blank entry.
                 Dim parts As String() = joined.Split(New Char() {","c})
                 For Each name As String In parts

@@ -31,7 +31,7 @@ Partial Public NotInheritable Class ExportForm
             DataHelper.FillBlankDates(数据表格, "入库日期", DTP_入库日期.Value)
             结算日期 = CDate(DataHelper.GetLatestDate())
             ' Rows dated earlier than the latest date from GetLatestDate cannot be saved.
-            If 存在早于日期的行(数据表格, 结算日期) Then
+            If DataHelper.HasDateBefore(数据表格, 结算日期) Then
                 MsgBox("存在早于结算日期的记录，不能保存")
                 Exit Sub
             End If

@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.Form2
+            Me.MainForm = My.Forms.UserListForm
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _

@@ -2,7 +2,7 @@
 ''' Main menu window. It hides itself while the other forms are shown, and it also runs the year-end
 ''' settlement.
 ''' </summary>
-Public NotInheritable Class MainMenuForm
+Public NotInheritable Class MainForm
     ''' <summary>
     ''' Must be True for the window to close; see ResetPro_FormClosing.
     ''' </summary>

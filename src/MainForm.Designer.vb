@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class MainMenuForm
+Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
     'Form 重写 Dispose，以清理组件列表。
@@ -23,7 +23,7 @@ Partial Class MainMenuForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainMenuForm))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.GiveMeAHintOfStringToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -53,6 +53,7 @@ Partial Class MainMenuForm
         Me.统计报表ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.库存查询ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.年终结算ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cbPayStatus = New System.Windows.Forms.ComboBox()
         Me.ContextMenuStrip1.SuspendLayout()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
@@ -274,7 +275,13 @@ Partial Class MainMenuForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(774, 461)
         Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.Controls.Add(Me.cbPayStatus)
         Me.HelpButton = True
+        '
+        'cbPayStatus（默认付款状态）
+        '
+        Me.cbPayStatus.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.cbPayStatus.Name = "cbPayStatus"
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.MaximizeBox = False
@@ -319,4 +326,5 @@ Partial Class MainMenuForm
     Friend WithEvents 年终结算ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
     Friend WithEvents GiveMeAHintOfStringToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cbPayStatus As ComboBox
 End Class
