@@ -1,0 +1,123 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Closes every message box as soon as it opens and keeps its text, so a test reads what the user
+''' would have read. Answers queues the button to press (OK when empty).
+''' </summary>
+Public Module MessageBoxes
+    Public ReadOnly Texts As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Private _timer As Timer
+
+    Public Sub Watch()
+        Texts.Clear()
+        Answers.Clear()
+        If _timer Is Nothing Then
+            _timer = New Timer With {.Interval = 50}
+            AddHandler _timer.Tick, AddressOf CloseOpenBoxes
+        End If
+        _timer.Start()
+    End Sub
+
+    Private Sub CloseOpenBoxes(sender As Object, e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim textField As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            If textField IsNot Nothing AndAlso box.Visible Then
+                Texts.Add(CStr(textField.GetValue(box)))
+                box.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    Public ReadOnly Property Last As String
+        Get
+            Return Texts.LastOrDefault()
+        End Get
+    End Property
+End Module
+
+''' <summary>
+''' Each test runs in a fresh working folder (the program's relative paths land there), with one
+''' account selected in the account list and an operator typed in.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected Const Account As String = "甲仓"
+    Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "apptest-" & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly Opened As New List(Of Form)
+
+    Protected Sub New()
+        Directory.CreateDirectory(Folder)
+        Environment.CurrentDirectory = Folder
+        MessageBoxes.Watch()
+        My.Settings.userNames = Account & ",乙仓"
+        My.Forms.UserListForm.Hide()
+        My.Forms.UserListForm.Show()
+        My.Forms.UserListForm.UserList.SelectedItem = Account
+        My.Forms.UserListForm.NameTextBox.Text = "张三"
+    End Sub
+
+    ''' <summary>Shows a form as the menu would and remembers it for closing afterwards.</summary>
+    Protected Function Open(Of T As Form)(form As T) As T
+        Opened.Add(form)
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>Creates an SQLite file from one of the shipped schema files.</summary>
+    Protected Shared Function CreateDatabase(dbFile As String, schema As String, Optional password As String = Nothing) As String
+        Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(dbFile))
+        Directory.CreateDirectory(dir)
+        Dim conn As String = "Data Source=" & dbFile & If(password Is Nothing, "", ";Password=" & password)
+        Execute(conn, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema", schema)))
+        Return conn
+    End Function
+
+    Protected Shared Sub Execute(connection As String, sql As String, ParamArray values As Object())
+        Using c As New SQLiteConnection(connection)
+            c.Open()
+            Using cmd As New SQLiteCommand(sql, c)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Protected Shared Function Query(connection As String, sql As String) As DataTable
+        Dim table As New DataTable
+        Using adapter As New SQLiteDataAdapter(sql, connection)
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>Ctrl+V on a grid, as the user presses it.</summary>
+    Protected Shared Sub PasteInto(grid As DataGridView, text As String, row As Integer, column As Integer)
+        Clipboard.SetText(text)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Dim onKeyDown As MethodInfo = GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic)
+        onKeyDown.Invoke(grid, {New KeyEventArgs(Keys.Control Or Keys.V)})
+    End Sub
+
+    ''' <summary>A mouse press on a button: MouseDown, then Click.</summary>
+    Protected Shared Sub Press(button As Control)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(button, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        GetType(Control).GetMethod("OnClick", flags).Invoke(button, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each form In Opened
+            If Not form.IsDisposed Then form.Dispose()
+        Next
+        My.Forms.MainForm.Hide()
+        Environment.CurrentDirectory = Path.GetTempPath()
+    End Sub
+End Class
