@@ -206,9 +206,10 @@ Partial Public NotInheritable Class ErrorLogger
     ''' </summary>
     Private Shared Function GetExecutableDirectory() As String
         Dim codeBase As String = Reflection.Assembly.GetExecutingAssembly().CodeBase
-        ' CodeBase is a file URI. Taking its folder and converting it back gives a local path to
-        ' the executable's own location.
-        Dim appPath As String = New Uri(Path.GetDirectoryName(codeBase)).LocalPath
+        ' CodeBase is a file URI. Converting it to a local path first and then taking its folder
+        ' gives the executable's own location; the folder of the URI text itself is no valid URI
+        ' on Linux ("file:/...").
+        Dim appPath As String = Path.GetDirectoryName(New Uri(codeBase).LocalPath)
         Return appPath
     End Function
 

@@ -271,10 +271,10 @@ Public NotInheritable Class MainForm
                     Dim SSTRTIME As String = New DateTime(CType(YearLater, Integer), 1, 1, 0, 0, 1).ToString("yyyy-MM-dd HH:mm:ss")
                     For Each row As DataRow In SqliteTable.Rows  '进行循环数据录入
                         ' With no column list, values land by position. OutPutListIndex,
-                        ' OutputMoney, OutputPrice, FileName, InofNot, AddTime and UserName fill
-                        ' 序号, 出货总量, 出货总额, 进货总量, 进货总额, 出公司总量 and 录入时间. Reordering the columns in
-                        ' BackTableNowPro changes this mapping.
-                        InserCmdHbd.CommandText = "INSERT INTO 年结算记录 VALUES(@OutPutListIndex,@OutputMoney,@OutputPrice,@FileName,@InofNot,@AddTime,@UserName)"
+                        ' OutputMoney, OutputPrice, FileName, InofNot, UserName and AddTime fill
+                        ' 序号, 出货总量, 出货总额, 进货总量, 进货总额, 出公司总量 and 录入时间, so the settlement time is
+                        ' the 录入时间. Reordering the columns in BackTableNowPro changes this mapping.
+                        InserCmdHbd.CommandText = "INSERT INTO 年结算记录 VALUES(@OutPutListIndex,@OutputMoney,@OutputPrice,@FileName,@InofNot,@UserName,@AddTime)"
                         ' One command is reused for every row; without clearing, each row would
                         ' add another set of parameters with the same names.
                         InserCmdHbd.Parameters.Clear()

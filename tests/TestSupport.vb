@@ -10,26 +10,47 @@ Imports System.Reflection
 Public Module MessageBoxes
     Public ReadOnly Texts As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
-    Private _timer As Timer
+    Private _watcher As Threading.Thread
 
     Public Sub Watch()
-        Texts.Clear()
-        Answers.Clear()
-        If _timer Is Nothing Then
-            _timer = New Timer With {.Interval = 50}
-            AddHandler _timer.Tick, AddressOf CloseOpenBoxes
+        SyncLock Texts
+            Texts.Clear()
+            Answers.Clear()
+        End SyncLock
+        If _watcher Is Nothing Then
+            ' An exception that escapes an event handler is recorded as the unhandled-exception
+            ' dialog would show it on Windows. (Under Mono, with no handler, one that escapes a load
+            ' which maximized its form never returns.)
+            AddHandler Application.ThreadException, Sub(sender, e) Texts.Add("unhandled: " & e.Exception.Message)
+            _watcher = New Threading.Thread(AddressOf CloseOpenBoxes) With {.IsBackground = True}
+            _watcher.Start()
         End If
-        _timer.Start()
     End Sub
 
-    Private Sub CloseOpenBoxes(sender As Object, e As EventArgs)
-        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Dim textField As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            If textField IsNot Nothing AndAlso box.Visible Then
-                Texts.Add(CStr(textField.GetValue(box)))
-                box.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-            End If
-        Next
+    ''' <summary>
+    ''' Polls from its own thread and closes a box through the box's own message queue, so it works
+    ''' inside any modal loop.
+    ''' </summary>
+    Private Sub CloseOpenBoxes()
+        Dim textField As FieldInfo = GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic).GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Do
+            Threading.Thread.Sleep(50)
+            Try
+                For Each box As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                    If box.GetType() Is textField.DeclaringType AndAlso box.IsHandleCreated AndAlso box.DialogResult = DialogResult.None AndAlso box.Tag Is Nothing Then
+                        box.Tag = "closing"
+                        box.BeginInvoke(New Action(Sub()
+                                                       SyncLock Texts
+                                                           Texts.Add(CStr(textField.GetValue(box)))
+                                                           box.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                                                       End SyncLock
+                                                   End Sub))
+                    End If
+                Next
+            Catch ex As Exception
+                ' The list of open forms changed, or a box closed, while it was read; look again.
+            End Try
+        Loop
     End Sub
 
     Public ReadOnly Property Last As String
@@ -69,10 +90,16 @@ Public MustInherit Class ProgramTest
         Return form
     End Function
 
+    ''' <summary>The stock-in database of 室内零售 and 录入入库, beside the program (its literal path).</summary>
+    Protected Shared Function BulkEntryDatabase() As String
+        Return My.Application.Info.DirectoryPath & "\database\" & Account & "\原料入库存管理\" & Account & ".db3"
+    End Function
+
     ''' <summary>Creates an SQLite file from one of the shipped schema files.</summary>
     Protected Shared Function CreateDatabase(dbFile As String, schema As String, Optional password As String = Nothing) As String
         Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(dbFile))
         Directory.CreateDirectory(dir)
+        File.Delete(dbFile)
         Dim conn As String = "Data Source=" & dbFile & If(password Is Nothing, "", ";Password=" & password)
         Execute(conn, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema", schema)))
         Return conn
