@@ -157,7 +157,7 @@ Partial Public Class StockListForm
             ' The fill steps run before the date check and before 序号 is rewritten below, so filled
             ' rows go through both.
             DataHelper.FillBlankDates(DataGridView8, "序号", DateTimePicker11.Value)
-            DataHelper.FillBlankTexts(DataGridView8, "录入人", ApplicationHost.MainForm.ComboBox2.Text)
+            DataHelper.FillBlankTexts(DataGridView8, "录入人", ApplicationHost.MainForm.OperatorBox.Text)
             Dim currentTime As Date = DataHelper.GetLatestDate()
 
 
