@@ -50,7 +50,7 @@ Partial Class SecondaryRecordGridForm2
         '
         Me.Button1.Name = "Button1"
         Me.ButtonBar.Controls.Add(Me.Button1)
-        Me.Button1.Text = "添加5000行"
+        Me.Button1.Text = "添加1000行"
         Me.Button1.AutoSize = True
         '
         'TextBox1
