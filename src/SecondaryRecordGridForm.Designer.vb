@@ -45,7 +45,7 @@ Partial Class SecondaryRecordGridForm
         'tsbAddRecord
         '
         Me.tsbAddRecord.Name = "tsbAddRecord"
-        Me.tsbAddRecord.Text = "添加1000行"
+        Me.tsbAddRecord.Text = "添加5000行"
         '
         'cbNames
         '
