@@ -20,7 +20,7 @@ Public Class MasterDataTests
     <Fact>
     Public Sub ProductsOpenWithTheNewestFirstThenStopAtTheHiddenColumns()
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
-        Assert.Equal({2L, 1L}, form.dgvTani.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("序号").Value))
+        Assert.Equal({2L, 1L}, Values(form.dgvTani, "序号"))
         Assert.Equal("unhandled: Object reference not set to an instance of an object", MessageBoxes.Last)
     End Sub
 
@@ -28,7 +28,7 @@ Public Class MasterDataTests
     Public Sub ProductsPasteACopiedColumnAndExportIt()
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
         PasteInto(form.dgvTani, "L7" & Environment.NewLine & "L8", 0, 2)
-        Assert.Equal({"L7", "L8"}, form.dgvTani.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value))
+        Assert.Equal({"L7", "L8"}, Values(form.dgvTani, "线号"))
 
         form.Text2.Text = "配料"
         form.btnGoToSearch.PerformClick()
@@ -56,7 +56,7 @@ Public Class MasterDataTests
     <Fact>
     Public Sub StockLoadsNewestFirstPastesAndExportsWithADateColumn()
         Dim form As StockListForm = Open(ApplicationHost.MainForm.InventoryForm)
-        Assert.Equal({"花椒", "辣椒"}, form.DataGridView8.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("原料品名").Value))
+        Assert.Equal({"花椒", "辣椒"}, Values(form.DataGridView8, "原料品名"))
         PasteInto(form.DataGridView8, "2026-12-05" & Environment.NewLine & "2026-12-06", 0, 7)
         form.Text2.Text = "库存"
         form.ExportButton.PerformClick()

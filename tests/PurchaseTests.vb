@@ -12,17 +12,13 @@ Public Class PurchaseTests
         Execute(Conn, "insert into 进货 (Name, Total, Date, PayStatus) values ('甲厂', 100, '2026-12-01', '已付'), ('乙厂', 50, '2026-12-02', '未付')")
     End Sub
 
-    Private Shared Function Column(grid As DataGridView, name As String) As Object()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(name).Value).ToArray()
-    End Function
-
     <Fact>
     Public Sub BatchPrintLoadsPastesABlockAppendsTrimsExportsAndClosesToTheMenu()
         Dim form As RecordsForm = Open(ApplicationHost.MainForm.StockInQueryForm)
-        Assert.Equal({"辣椒", "花椒"}, Column(form.DataGrid, "品名"))
+        Assert.Equal({"辣椒", "花椒"}, Values(form.DataGrid, "品名"))
         PasteInto(form.DataGrid, "八角" & vbTab & "9" & Environment.NewLine & "桂皮" & vbTab & "4", 0, 1)
-        Assert.Equal({"八角", "桂皮"}, Column(form.DataGrid, "品名"))
-        Assert.Equal({9R, 4R}, Column(form.DataGrid, "数量"))
+        Assert.Equal({"八角", "桂皮"}, Values(form.DataGrid, "品名"))
+        Assert.Equal({9R, 4R}, Values(form.DataGrid, "数量"))
 
         ' Appending reloads the table first, so the pasted edits go.
         form.SaveButton.PerformClick()
@@ -65,9 +61,9 @@ Public Class PurchaseTests
     <Fact>
     Public Sub PurchasesLoadPasteTrimAndExport()
         Dim form As GridEditorForm = Open(ApplicationHost.MainForm.PurchaseEntryForm)
-        Assert.Equal({"甲厂", "乙厂"}, Column(form.MainDataGrid, "Name"))
+        Assert.Equal({"甲厂", "乙厂"}, Values(form.MainDataGrid, "Name"))
         PasteInto(form.MainDataGrid, "丙厂" & vbTab & "1" & Environment.NewLine & "丁厂", 0, 1)
-        Assert.Equal({"丙厂", "丁厂"}, Column(form.MainDataGrid, "Name"))
+        Assert.Equal({"丙厂", "丁厂"}, Values(form.MainDataGrid, "Name"))
 
         Dim table As DataTable = form.MainDataGrid.DataSource
         table.Rows.Add(table.NewRow())
@@ -119,7 +115,7 @@ Public Class ConsumptionTests
     Public Sub ConsumptionLoadsPastesAppendsTrimsAndExports(product As Boolean, codeColumn As String, dateColumn As Integer, appended As Integer)
         Dim form As Form = Open(If(product, DirectCast(ApplicationHost.MainForm.MonthStatisticsForm, Form), ApplicationHost.MainForm.WholeShipmentForm))
         Dim grid As DataGridView = form.Controls.OfType(Of DataGridView)().Single()
-        Assert.Equal(If(product, {"P1", "P2"}, {"A1", "A2"}), grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(codeColumn).Value))
+        Assert.Equal(If(product, {"P1", "P2"}, {"A1", "A2"}), Values(grid, codeColumn))
         PasteInto(grid, "Z1" & Environment.NewLine & "Z2", 0, 1)
         Assert.Equal("Z2", grid.Rows(1).Cells("物料消费单号").Value)
 

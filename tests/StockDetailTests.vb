@@ -65,7 +65,7 @@ Public Class StockDetailTests
     <Fact>
     Public Sub StockOutLoadsPastesAppendsTrimsAndExports()
         Dim form As DataEntryForm2 = Open(ApplicationHost.MainForm.ShipmentEntryForm)
-        Assert.Equal({"6901", "6902"}, form.数据表格.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("条码").Value))
+        Assert.Equal({"6901", "6902"}, Values(form.数据表格, "条码"))
         PasteInto(form.数据表格, "5" & Environment.NewLine & "6", 0, 5)
         Assert.Equal(6R, form.数据表格.Rows(1).Cells("出库数量").Value)
 

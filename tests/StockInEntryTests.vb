@@ -5,22 +5,18 @@ Public Class StockInEntryTests
     Inherits ProgramTest
 
     Private ReadOnly Conn As String = CreateDatabase(BulkEntryDatabase(), "原料入库存管理.sql")
-    Private ReadOnly Folder As String = Path.GetDirectoryName(BulkEntryDatabase().Replace("\" & Account & ".db3", "/x"))
+    Private ReadOnly ExportFolder As String = Path.GetDirectoryName(BulkEntryDatabase().Replace("\" & Account & ".db3", "/x"))
 
     Public Sub New()
-        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        If Directory.Exists(ExportFolder) Then Directory.Delete(ExportFolder, True)
         Execute(Conn, "insert into itemlist入库检验 (入库日期, 商品编号, 商品名, 数量, 单价, 有效期) values ('2026-12-01', 'A1', '辣椒', 5, 2, '2027-06-30'), ('2026-12-02', 'A2', '花椒', 3, 4, '2027-07-31')")
         Execute(Conn, "insert into 主表入库 (入库日期, 商品编号, 商品名, 生产日期, 数量) values ('2026-12-01', 'B1', '八角', '2026-11-01', 2), ('2026-12-02', 'B2', '桂皮', '2026-11-02', 6)")
     End Sub
 
-    Private Shared Function Names(grid As DataGridView, column As String) As Object()
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(column).Value).ToArray()
-    End Function
-
     <Fact>
     Public Sub BulkEntryShowsItsTableAndReportsItsHiddenSteps()
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
-        Assert.Equal({"辣椒", "花椒"}, Names(form._dataGrid, "商品名"))
+        Assert.Equal({"辣椒", "花椒"}, Values(form._dataGrid, "商品名"))
         ' The load then stops at its blank column names; the two lookup lists stop at hidden strings.
         Assert.Contains("unhandled: Object reference not set to an instance of an object", MessageBoxes.Texts)
         Assert.Empty(DataHelper.LookupItems)
@@ -34,7 +30,7 @@ Public Class StockInEntryTests
     Public Sub BulkEntryPastesAppendsTrimsAndExports()
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
         PasteInto(form._dataGrid, "7" & vbTab & "x" & Environment.NewLine & "8", 0, 9)
-        Assert.Equal({7R, 8R}, Names(form._dataGrid, "数量"))
+        Assert.Equal({7R, 8R}, Values(form._dataGrid, "数量"))
 
         form._middleButton.PerformClick()
         Assert.Equal(5002, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
@@ -43,7 +39,7 @@ Public Class StockInEntryTests
 
         form._rightButton.PerformClick()
         Assert.StartsWith("文件不存在", MessageBoxes.Last)
-        Directory.CreateDirectory(Folder)
+        Directory.CreateDirectory(ExportFolder)
         form.FractionsTextBox.Text = "检验"
         form._rightButton.PerformClick()
         Dim file As String = MessageBoxes.Last.Substring("已保存到".Length)
@@ -98,16 +94,16 @@ Public Class StockInEntryTests
     <Fact>
     Public Sub CellEntryLoadsPastesAppendsTrimsAndExports()
         Dim form As CellEntryForm = Open(ApplicationHost.MainForm.StockInForm)
-        Assert.Equal({"八角", "桂皮"}, Names(form.DataGridView1, "商品名"))
+        Assert.Equal({"八角", "桂皮"}, Values(form.DataGridView1, "商品名"))
         PasteInto(form.DataGridView1, "C1" & Environment.NewLine & "C2" & Environment.NewLine & "C3", 0, 3)
-        Assert.Equal({"C1", "C2"}, Names(form.DataGridView1, "条码"))
+        Assert.Equal({"C1", "C2"}, Values(form.DataGridView1, "条码"))
 
         form.AddRowsButton.PerformClick()
         Assert.Equal(1002, CType(form.DataGridView1.DataSource, DataTable).Rows.Count)
         Press(form.提交按钮)
         Assert.Equal(2, CType(form.DataGridView1.DataSource, DataTable).Rows.Count)
 
-        Directory.CreateDirectory(Folder)
+        Directory.CreateDirectory(ExportFolder)
         form.ExportButton.PerformClick()
         Dim file As String = MessageBoxes.Last.Substring("已保存到".Length)
         Dim cells = New ExcelPackage(New FileInfo(file)).Workbook.Worksheets("数据").Cells
@@ -144,8 +140,8 @@ Public Class StockInEntryTests
         grid.Rows(0).Cells("经办人").Value = "李四"
         DataHelper.FillBlankTexts(grid, "经办人", "王五")
         DataHelper.FillBlankDates(grid, "生产日期", #2026-12-31#)
-        Assert.Equal({"李四", "王五"}, Names(grid, "经办人"))
-        Assert.Equal({#2026-11-01#, #2026-11-02#}, Names(grid, "生产日期"))
+        Assert.Equal({"李四", "王五"}, Values(grid, "经办人"))
+        Assert.Equal({#2026-11-01#, #2026-11-02#}, Values(grid, "生产日期"))
 
         ' HasDateBefore reads a hidden column name: an empty grid passes, a row stops there.
         Assert.Throws(Of ArgumentException)(Sub() DataHelper.HasDateBefore(grid, Date.MinValue))

@@ -125,6 +125,11 @@ Public MustInherit Class ProgramTest
         Return table
     End Function
 
+    ''' <summary>One column of a grid's rows, the new-row placeholder left out.</summary>
+    Protected Shared Function Values(grid As DataGridView, column As String) As Object()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(column).Value).ToArray()
+    End Function
+
     ''' <summary>Ctrl+V on a grid, as the user presses it.</summary>
     Protected Shared Sub PasteInto(grid As DataGridView, text As String, row As Integer, column As Integer)
         Clipboard.SetText(text)
