@@ -127,7 +127,7 @@ Partial Public NotInheritable Class ErrorLogger
 
         If Not String.IsNullOrEmpty(GetLogDirectory()) Then
             '如果找到了写日志目录
-            Dim logpath As String = Path.Combine(GetLogDirectory(), DateTime.Now.ToString("yyyy-MM-dd.log"))
+            Dim logpath As String = Path.Combine(GetLogDirectory(), DateTime.Now.ToString("yyyy-MM-dd") & ".log")
             If _currentWriter IsNot Nothing Then
                 _currentWriter.Dispose()
             End If

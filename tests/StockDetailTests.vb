@@ -25,10 +25,23 @@ Public Class StockDetailTests
     End Function
 
     <Fact>
-    Public Sub StockInLoadStopsAtTheHiddenLatestDate()
+    Public Sub StockInLoadStopsAtTheHiddenLatestDateAndLogsIt()
         Dim form = StockIn()
         Assert.StartsWith("Invalid ConnectionString format", MessageBoxes.Last)
         Assert.Null(form.数据表格.DataSource)
+        ' ExportForm's file defines FAST_LOG, so the error also goes to the day's file under Log/.
+        Dim log As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Log", Now.ToString("yyyy-MM-dd") & ".log")
+        Dim text As String = ""
+        For tries As Integer = 1 To 50
+            If File.Exists(log) Then
+                Using reader As New StreamReader(New FileStream(log, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+                    text = reader.ReadToEnd()
+                End Using
+            End If
+            If text.Contains("WAR System.ArgumentException: Invalid ConnectionString format") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("at ExportForm.LoadSqliteData", text)
     End Sub
 
     <Fact>
