@@ -21,7 +21,7 @@ Public Class MasterDataTests
     Public Sub ProductsOpenWithTheNewestFirstThenStopAtTheHiddenColumns()
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
         Assert.Equal({2L, 1L}, Values(form.dgvTani, "序号"))
-        Assert.Equal("unhandled: Object reference not set to an instance of an object", MessageBoxes.Last)
+        Assert.Equal("Object reference not set to an instance of an object", MessageBoxes.Last)
     End Sub
 
     <Fact>

@@ -18,7 +18,7 @@ Public Class StockInEntryTests
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
         Assert.Equal({"辣椒", "花椒"}, Values(form._dataGrid, "商品名"))
         ' The load then stops at its blank column names; the two lookup lists stop at hidden strings.
-        Assert.Contains("unhandled: Object reference not set to an instance of an object", MessageBoxes.Texts)
+        Assert.Contains("Object reference not set to an instance of an object", MessageBoxes.Texts)
         Assert.Empty(DataHelper.LookupItems)
         Assert.Empty(DataHelper.SettingEntries)
 

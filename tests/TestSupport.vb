@@ -18,10 +18,8 @@ Public Module MessageBoxes
             Answers.Clear()
         End SyncLock
         If _watcher Is Nothing Then
-            ' An exception that escapes an event handler is recorded as the unhandled-exception
-            ' dialog would show it on Windows. (Under Mono, with no handler, one that escapes a load
-            ' which maximized its form never returns.)
-            AddHandler Application.ThreadException, Sub(sender, e) Texts.Add("unhandled: " & e.Exception.Message)
+            ' The program's own handler for exceptions that escape an event handler.
+            Dim app As Object = My.Application
             _watcher = New Threading.Thread(AddressOf CloseOpenBoxes) With {.IsBackground = True}
             _watcher.Start()
         End If
