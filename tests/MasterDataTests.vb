@@ -41,6 +41,15 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub ProductsUpdateWritesTheGridBack()
+        Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
+        form.dgvTani.Rows(1).Cells("线号").Value = "L5"
+        form.btnGoToImport.PerformClick()
+        Assert.Equal("-2089891508", MessageBoxes.Last)
+        Assert.Equal("L5", Query(Conn, "select 线号 from 配料 where 序号 = 1").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub ProductsSaveStopsAtItsFirstHiddenStep()
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
         MessageBoxes.Answers.Enqueue(DialogResult.Cancel)

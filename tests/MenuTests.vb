@@ -70,6 +70,10 @@ Public Class MenuTests
         login.CancelActionButton.PerformClick()
         Assert.False(login.Visible)
         Assert.True(Menu.Visible)
+        Menu.Hide()
+        login.Show()
+        login.Close()
+        Assert.True(Menu.Visible)
     End Sub
 
     Private Function SettlementDatabase(lastShipment As Date) As String
