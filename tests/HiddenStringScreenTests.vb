@@ -15,13 +15,6 @@ Public Class HiddenStringScreenTests
         Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
     End Function
 
-    ''' <summary>A mouse press on a button or a tool-strip button: MouseDown, then Click.</summary>
-    Private Shared Sub PressItem(item As Object)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        item.GetType().GetMethod("OnMouseDown", flags, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(item, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-        item.PerformClick()
-    End Sub
-
     <Theory>
     <InlineData("客户列表ToolStripMenuItem", "BindingGrid", "BS1", "AddRowsButton", "ExportButton")>
     <InlineData("录入进货ToolStripMenuItem", "BindingGrid", "BS1", "AddRowsButton", "ExportButton")>
@@ -52,7 +45,7 @@ Public Class HiddenStringScreenTests
         Assert.Equal("桂皮", grid.Rows(1).Cells(0).Value)
 
         MessageBoxes.Texts.Clear()
-        PressItem(Member(form, save))
+        Press(Member(form, save))
         Assert.Equal(2, CType(grid.DataSource, DataTable).Rows.Count)
         Assert.Matches(HiddenString, MessageBoxes.Last)
         For Each button In {add, export}

@@ -23,7 +23,7 @@ Public Class PurchaseTests
         ' Appending reloads the table first, so the pasted edits go.
         form.SaveButton.PerformClick()
         Assert.Equal(5002, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.FilterButton, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        MouseDownOn(form.FilterButton)
         Assert.Equal(2, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
 
         form.txtno.Text = "批次"
@@ -68,7 +68,7 @@ Public Class PurchaseTests
         Dim table As DataTable = form.MainDataGrid.DataSource
         table.Rows.Add(table.NewRow())
         table.Rows.Add(table.NewRow())
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.SaveButton, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        MouseDownOn(form.SaveButton)
         Assert.Equal(2, CType(form.MainDataGrid.DataSource, DataTable).Rows.Count)
 
         Directory.CreateDirectory(Root & "\")
@@ -121,7 +121,7 @@ Public Class ConsumptionTests
 
         CType(form.Controls.Find("Button1", True)(0), Button).PerformClick()
         Assert.Equal(appended, CType(grid.DataSource, DataTable).Rows.Count)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.Controls.Find("Button3", True)(0), {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        MouseDownOn(form.Controls.Find("Button3", True)(0))
         Assert.Equal(2, CType(grid.DataSource, DataTable).Rows.Count)
 
         CType(form.Controls.Find("Button2", True)(0), Button).PerformClick()

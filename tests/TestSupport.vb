@@ -136,11 +136,16 @@ Public MustInherit Class ProgramTest
         onKeyDown.Invoke(grid, {New KeyEventArgs(Keys.Control Or Keys.V)})
     End Sub
 
-    ''' <summary>A mouse press on a button: MouseDown, then Click.</summary>
-    Protected Shared Sub Press(button As Control)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(button, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-        GetType(Control).GetMethod("OnClick", flags).Invoke(button, {EventArgs.Empty})
+    ''' <summary>The mouse going down on a button or a tool-strip button.</summary>
+    Protected Shared Sub MouseDownOn(item As Object)
+        Dim onMouseDown As MethodInfo = item.GetType().GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(MouseEventArgs)}, Nothing)
+        onMouseDown.Invoke(item, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    End Sub
+
+    ''' <summary>A mouse press on a button or a tool-strip button: MouseDown, then Click.</summary>
+    Protected Shared Sub Press(item As Object)
+        MouseDownOn(item)
+        item.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
