@@ -86,6 +86,8 @@ Partial NotInheritable Class DataBrowserForm
     ''' Writes the grid's edits back to 配料 through the adapter of the last load.
     ''' </summary>
     Sub UpdateFromGrid()
+        dgvTani.EndEdit()
+        BindingContext(dgvTani.DataSource).EndCurrentEdit()
         _reportAdapter.Update(CType(dgvTani.DataSource, DataTable))
     End Sub
 

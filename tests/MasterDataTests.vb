@@ -41,12 +41,15 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
-    Public Sub ProductsUpdateWritesTheGridBack()
+    Public Sub ProductsUpdateWritesTheGridBackTheCurrentRowToo()
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
         form.dgvTani.Rows(1).Cells("线号").Value = "L5"
+        form.dgvTani.CurrentCell = form.dgvTani.Rows(0).Cells("线号")
+        form.dgvTani.BeginEdit(True)
+        form.dgvTani.EditingControl.Text = "L6"
         form.btnGoToImport.PerformClick()
         Assert.Equal("-2089891508", MessageBoxes.Last)
-        Assert.Equal("L5", Query(Conn, "select 线号 from 配料 where 序号 = 1").Rows(0)(0))
+        Assert.Equal({"L6", "L5"}, Query(Conn, "select 线号 from 配料 order by 序号 desc").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray())
     End Sub
 
     <Fact>
