@@ -29,7 +29,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' is set. Earlier months are included, rows with a null quantity are skipped, and the whole
     ''' run commits or rolls back as one.
     ''' </summary>
-    Public Sub ClearMonthData() Handles ClearButton.Click
+    Public Sub ClearMonthData()
         ' An item must be selected; a null SelectedItem makes ToString throw.
         Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"

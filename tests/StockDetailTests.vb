@@ -130,11 +130,16 @@ Public Class MonthlyStockTakeTests
     End Function
 
     <Fact>
-    Public Sub StockTakePricesEveryReceiptUpToMonthEndThatHasStock()
+    Public Sub StockTakeRunsTheMonthEndAloneAndStopsAtItsFirstHiddenStepBeforePricing()
         Form.ClearButton.PerformClick()
+        Assert.Equal({DBNull.Value, DBNull.Value, DBNull.Value, 7.5R, DBNull.Value}, Prices())
+        Assert.StartsWith("处理失败：Invalid ConnectionString format", Assert.Single(MessageBoxes.Texts))
+    End Sub
+
+    <Fact>
+    Public Sub PricingCoversEveryReceiptUpToMonthEndThatHasStock()
+        Form.ClearMonthData()
         Assert.Equal({0R, 0R, DBNull.Value, 7.5R, DBNull.Value}, Prices())
-        ' Then the rest of the month-end run stops at its first hidden step.
-        Assert.StartsWith("处理失败：Invalid ConnectionString format", MessageBoxes.Last)
     End Sub
 
     <Fact>
