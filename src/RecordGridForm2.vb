@@ -181,10 +181,11 @@ Partial Public NotInheritable Class RecordGridForm2
             DataGridView1.DataSource = shop_table2
             Button3.Visible = False
             MsgBox("录入成功")
-            Me.ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            Me.ResumeLayout()
         End Try
 
 

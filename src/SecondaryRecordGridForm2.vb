@@ -160,10 +160,11 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
             Button3.Visible = False
             MsgBox("录入成功")
 
-            Me.ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            Me.ResumeLayout()
         End Try
 
 

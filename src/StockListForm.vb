@@ -205,6 +205,7 @@ Partial Public Class StockListForm
             ResumeLayout()
 
         Catch ex As Exception
+            ResumeLayout()
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
         End Try

@@ -149,10 +149,11 @@ Partial Public NotInheritable Class DataEntryForm2
             数据表格.DataSource = 新表格
             LBL_提示.Visible = False
             MsgBox("保存成功")
-            Me.ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            Me.ResumeLayout()
         End Try
     End Sub
 

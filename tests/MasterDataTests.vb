@@ -106,5 +106,6 @@ Public Class MasterDataTests
         Assert.Equal("张三", table.Rows(2)("录入人"))
         Assert.Equal(form.DateTimePicker11.Value.Date, CDate(table.Rows(2)("序号")).Date)
         Assert.StartsWith("Invalid ConnectionString format", MessageBoxes.Last)
+        AssertGridFollowsAResize(form, form.DataGridView8)
     End Sub
 End Class

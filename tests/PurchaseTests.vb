@@ -146,5 +146,6 @@ Public Class ConsumptionTests
         Press(save)
         Assert.Equal(Account, grid.Rows(0).Cells("仓库编号").Value)
         Assert.StartsWith("Invalid ConnectionString format", MessageBoxes.Last)
+        AssertGridFollowsAResize(form, grid)
     End Sub
 End Class

@@ -109,6 +109,7 @@ Public Class StockDetailTests
         Press(form.SaveButton)
         Assert.Equal("张三", form.数据表格.Rows(0).Cells("经办人").Value)
         Assert.StartsWith("Invalid ConnectionString format", MessageBoxes.Last)
+        AssertGridFollowsAResize(form, form.数据表格)
     End Sub
 End Class
 

@@ -148,6 +148,12 @@ Public MustInherit Class ProgramTest
         item.PerformClick()
     End Sub
 
+    ''' <summary>Widens the window: its grid follows unless the window's layout was left suspended.</summary>
+    Protected Shared Sub AssertGridFollowsAResize(form As Form, grid As DataGridView)
+        form.Width += 40
+        Assert.Equal(form.ClientSize.Width, grid.Width)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form In Opened
             If Not form.IsDisposed Then form.Dispose()
