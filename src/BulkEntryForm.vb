@@ -26,7 +26,7 @@ Public NotInheritable Class BulkEntryForm
     End Sub
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        mydataadapter.Dispose()
+        mydataadapter?.Dispose()
         ApplicationHost.MainForm.HomeForm.Show()
     End Sub
 

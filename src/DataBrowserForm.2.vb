@@ -6,7 +6,7 @@ Partial Class DataBrowserForm
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        _reportAdapter.Dispose()
+        _reportAdapter?.Dispose()
         ApplicationHost.MainForm.GetMenuForm().Show()
     End Sub
 

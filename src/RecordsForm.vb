@@ -26,7 +26,7 @@ Public Class RecordsForm
     ''' Closing this form shows the main menu again.
     ''' </summary>
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        _dataAdapter.Dispose()
+        _dataAdapter?.Dispose()
         ApplicationHost.MainForm.Show()
     End Sub
     Private Sub ShowHint(sender As Object, e As EventArgs) Handles FilterButton.MouseEnter

@@ -30,6 +30,21 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub ScreensWhoseLoadFailedWithNoAccountSelectedCloseToTheMenu()
+        My.Forms.UserListForm.UserList.SelectedItem = Nothing
+        My.Forms.UserListForm.OpenButton.PerformClick()
+        For Each item In {Menu.室内零售ToolStripMenuItem, Menu.入库查询ToolStripMenuItem, Menu.统计报表ToolStripMenuItem}
+            MessageBoxes.Texts.Clear()
+            item.PerformClick()
+            Dim screen As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Visible AndAlso f IsNot My.Forms.UserListForm)
+            Assert.Equal("Object reference not set to an instance of an object", MessageBoxes.Texts.First())
+            screen.Close()
+            Assert.True(screen.IsDisposed, item.Text)
+            Assert.True(Menu.Visible, item.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheMenuCannotBeClosedAndYearEndOpensRegistration()
         Menu.Show()
         Menu.Close()
