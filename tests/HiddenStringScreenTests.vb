@@ -57,4 +57,10 @@ Public Class HiddenStringScreenTests
         form.Close()
         Assert.True(menu.Visible)
     End Sub
+
+    <Fact>
+    Public Sub TheStockReminderExportNameCanBeTyped()
+        Dim form As RecordEditorForm = Open(ApplicationHost.MainForm.DecryptRestoreForm)
+        Assert.True(form.ToolStripTextBox1.Width >= 100, form.ToolStripTextBox1.Width.ToString())
+    End Sub
 End Class
