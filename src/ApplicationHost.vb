@@ -159,82 +159,8 @@ Partial Public NotInheritable Class MainForm
     End Property
 #End Region
 
-#Region "菜单本身"
-    Public Function GetInstance() As MainForm
-        Return Me
-    End Function
-
-    Public Function GetMenuForm() As MainForm
-        Return Me
-    End Function
-
-    Public Function GetSelectorForm() As MainForm
-        Return Me
-    End Function
-
-    Public ReadOnly Property Instance As MainForm
-        Get
-            Return Me
-        End Get
-    End Property
-    Public ReadOnly Property HomeForm As MainForm
-        Get
-            Return Me
-        End Get
-    End Property
-#End Region
-
 #Region "所选账户（UserListForm.UserList）"
-    Public Function GetTableSelector() As ListBox
-        Return My.Forms.UserListForm.UserList
-    End Function
-
     Public ReadOnly Property DatabaseSelector As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property ComboBox1 As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property ComboBox2 As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property ComboBox3 As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property cbClass As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property PeriodComboBox As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property libraryComboBox As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property FractionsComboBox As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property COMBO_货品专属库 As ListBox
-        Get
-            Return My.Forms.UserListForm.UserList
-        End Get
-    End Property
-    Public ReadOnly Property listBox As ListBox
         Get
             Return My.Forms.UserListForm.UserList
         End Get
@@ -243,26 +169,6 @@ Partial Public NotInheritable Class MainForm
 
 #Region "经办人（UserListForm.NameTextBox）"
     Public ReadOnly Property OperatorBox As TextBox
-        Get
-            Return My.Forms.UserListForm.NameTextBox
-        End Get
-    End Property
-    Public ReadOnly Property TXT_经办人 As TextBox
-        Get
-            Return My.Forms.UserListForm.NameTextBox
-        End Get
-    End Property
-    Public ReadOnly Property cbUser As TextBox
-        Get
-            Return My.Forms.UserListForm.NameTextBox
-        End Get
-    End Property
-    Public ReadOnly Property UnitComboBox As TextBox
-        Get
-            Return My.Forms.UserListForm.NameTextBox
-        End Get
-    End Property
-    Public ReadOnly Property ToolStripComboBox1 As TextBox
         Get
             Return My.Forms.UserListForm.NameTextBox
         End Get

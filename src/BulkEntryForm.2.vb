@@ -44,7 +44,7 @@ Partial Public NotInheritable Class BulkEntryForm
 #Region "导出数据至Excel"
     Public Sub ExportToExcel()
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
@@ -87,7 +87,7 @@ Partial Public NotInheritable Class BulkEntryForm
 #Region "删除尾行"
     Public Sub LoadTable()
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
@@ -229,7 +229,7 @@ Partial Public NotInheritable Class BulkEntryForm
     ''' </summary>
     Private Sub AppendBlankRows(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理" '数据库总文件夹
 
             Dim db_file_path = db_str & "\" & sn_str & ".db3" '数据表文件

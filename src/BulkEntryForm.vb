@@ -27,7 +27,7 @@ Public NotInheritable Class BulkEntryForm
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         mydataadapter?.Dispose()
-        ApplicationHost.MainForm.HomeForm.Show()
+        ApplicationHost.MainForm.Show()
     End Sub
 
     Private Sub ShowBusyLabel(sender As Object, e As EventArgs) Handles _leftButton.MouseEnter

@@ -42,7 +42,7 @@ Partial Public NotInheritable Class CellEntryForm
 #Region "导出数据至Excel"
     Public Sub ExportToExcel()
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class CellEntryForm
 #Region "删除尾行"
     Public Sub LoadTable()
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class CellEntryForm
     ''' </summary>
     Private Sub AppendBlankRows(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim sn_str = MainForm.FractionsComboBox.SelectedItem.ToString
+            Dim sn_str = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理" '数据库总文件夹
             Dim db_file_path = db_str & "\" & sn_str & ".db3" '数据表文件
             Dim constr As String = "Data Source=" & db_file_path '数据库连接地址

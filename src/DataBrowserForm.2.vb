@@ -7,7 +7,7 @@ Partial Class DataBrowserForm
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         _reportAdapter?.Dispose()
-        ApplicationHost.MainForm.GetMenuForm().Show()
+        ApplicationHost.MainForm.Show()
     End Sub
 
     Sub FormatDateColumn()
@@ -21,7 +21,7 @@ Partial Class DataBrowserForm
     End Sub
 
     Sub LoadLatestValues()
-        Dim selected As String = ApplicationHost.MainForm.GetSelectorForm().libraryComboBox.SelectedItem.ToString
+        Dim selected As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
 
         Dim connectionString As String = $"Data Source=小料\{selected}\{selected}.db;Version=3;New=False;Compress=True;"
 
@@ -84,7 +84,7 @@ Partial Class DataBrowserForm
     End Sub
 
     Sub SaveRowsToDatabase()
-        Dim selected As String = ApplicationHost.MainForm.GetSelectorForm().libraryComboBox.SelectedItem.ToString
+        Dim selected As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
 
         Dim connectionString As String = $"Data Source=小料\{selected}\{selected}.db;Version=3;New=False;Compress=True;"
 

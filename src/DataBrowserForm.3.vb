@@ -5,7 +5,7 @@ Partial Public NotInheritable Class DataBrowserForm
     Public Sub SaveValueToDatabase()
 
         ' Throws if no table is selected, since SelectedItem is then Nothing.
-        Dim tableName As String = ApplicationHost.MainForm.GetInstance().GetTableSelector().SelectedItem.ToString
+        Dim tableName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
         Dim basePath As String = StringTable.GetString(-2089878790) & tableName & StringTable.GetString(-2089878848)
         Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & tableName & StringTable.GetString(-2089878975)
         Dim connectionString As String = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)

@@ -40,7 +40,7 @@ Partial Public NotInheritable Class DataEntryForm
 
     Public Sub ExportImportGridToExcel()
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878330)
             ' There is no timestamp, so each export replaces the previous file of the same title.
             Dim strFileName As String = strpath & StringTable.GetString(-2089878487) & Me.TitleLabel.Text & StringTable.GetString(-2089878528)
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class DataEntryForm
 
     Public Sub LoadImportGridFromSqlite()
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878848)
             Dim strSqlPath As String = strpath & StringTable.GetString(-2089878930) & w & StringTable.GetString(-2089878975)
             Dim sqliteconstr As String = StringTable.GetString(-2089878453) & strSqlPath & StringTable.GetString(-2089878440)
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class DataEntryForm
 
     Private Sub AppendImportBlankRows(sender As Object, e As EventArgs)
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878848)
             Dim strSqlPath As String = strpath & StringTable.GetString(-2089878930) & w & StringTable.GetString(-2089878975)
             Dim sqliteconstr As String = StringTable.GetString(-2089878453) & strSqlPath & StringTable.GetString(-2089878440)

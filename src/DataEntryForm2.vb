@@ -7,7 +7,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
     Public Sub ExportToExcelReport()
         Try
-            Dim 货品专属库文件夹 = 原料库文件夹 + MainForm.COMBO_货品专属库.SelectedItem.ToString + "\导出"
+            Dim 货品专属库文件夹 = 原料库文件夹 + MainForm.DatabaseSelector.SelectedItem.ToString + "\导出"
             Dim excleStrPath As String = 货品专属库文件夹 + "\"
             ' HH/mm/ss are zero-padded, so 9:05:07 gives "09点05分07秒".
             Dim POFileInfo As New FileInfo(excleStrPath & txt_文件名.Text & Now.ToString("HH点mm分ss秒") & ".xlsx")

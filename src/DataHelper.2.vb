@@ -45,9 +45,9 @@ Partial Module DataHelper
          ' An empty key cell makes ToString throw. The catch then shows the message, and the
          ' lookup cells keep their old values.
          dr2.Label = dr.Cells(StringTable.GetText(-2089894716)).Value.ToString()
-         Dim queryList = cards.Where(AddressOf dr2.MatchesLabelFirst).Select(Function(p) p.usernames).ToList()
-         Dim queryList2 = cards.Where(AddressOf dr2.MatchesLabelSecond).Select(Function(p) p.employeenames).ToList()
-         Dim queryList3 = cards.Where(AddressOf dr2.MatchesLabelThird).Select(Function(p) p.phonenumbers).ToList()
+         Dim queryList = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.usernames).ToList()
+         Dim queryList2 = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.employeenames).ToList()
+         Dim queryList3 = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.phonenumbers).ToList()
          If queryList.Count > 0 Then
             dr.Cells(StringTable.GetText(-2089894886)).Value = queryList(0)
          Else
@@ -107,10 +107,10 @@ Partial Module DataHelper
          Dim dr2 As New FilterState
          dr2.Target = dr.Cells(StringTable.GetText(-2089885173)).Value.ToString()
          ' An empty target skips the search, and all four cells below are cleared.
-         Dim queryList = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTargetFirst).Select(Function(p) p.czkhid).ToList())
-         Dim queryList2 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTargetSecond).Select(Function(p) p.czkhmc).ToList())
-         Dim queryList3 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTargetThird).Select(Function(p) p.czkhdj).ToList())
-         Dim queryList4 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTargetFourth).Select(Function(p) p.czkhlxr).ToList())
+         Dim queryList = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhid).ToList())
+         Dim queryList2 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhmc).ToList())
+         Dim queryList3 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhdj).ToList())
+         Dim queryList4 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhlxr).ToList())
          If queryList.Count > 0 Then
             dr.Cells(StringTable.GetText(-2089880903)).Value = queryList(0)
          Else
@@ -148,10 +148,10 @@ Partial Module DataHelper
          dr2.Title = dr.Cells(StringTable.GetText(-2089890778)).Value.ToString()
          If dr2.Code IsNot Nothing Then
             ' As in FillItemRow, an empty code clears this group instead of searching.
-            Dim queryList = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCodeFirst).Select(Function(p) p.czkhid).ToList())
-            Dim queryList2 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCodeSecond).Select(Function(p) p.czkhmc).ToList())
-            Dim queryList3 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCodeThird).Select(Function(p) p.czkhdj).ToList())
-            Dim queryList4 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCodeFourth).Select(Function(p) p.czkhlxr).ToList())
+            Dim queryList = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhid).ToList())
+            Dim queryList2 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhmc).ToList())
+            Dim queryList3 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhdj).ToList())
+            Dim queryList4 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhlxr).ToList())
             If queryList.Count > 0 Then
                dr.Cells(StringTable.GetText(-2089890074)).Value = queryList(0)
             Else
@@ -175,10 +175,10 @@ Partial Module DataHelper
          End If
          If dr2.Title IsNot Nothing Then
             ' Only the first match per field is written, and later matches are ignored.
-            Dim queryList = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitleFirst).Select(Function(p) p.czkhid).ToList())
-            Dim queryList2 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitleSecond).Select(Function(p) p.czkhmc).ToList())
-            Dim queryList3 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitleThird).Select(Function(p) p.czkhdj).ToList())
-            Dim queryList4 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitleFourth).Select(Function(p) p.czkhlxr).ToList())
+            Dim queryList = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhid).ToList())
+            Dim queryList2 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhmc).ToList())
+            Dim queryList3 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhdj).ToList())
+            Dim queryList4 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhlxr).ToList())
             If queryList.Count > 0 Then
                dr.Cells(StringTable.GetText(-2089890804)).Value = queryList(0)
             Else

@@ -344,20 +344,12 @@ Module DataHelper
 
 
     ''' <summary>
-    ''' FillItemRow 的查找条件：按行的编号（Label）匹配 ItemRecord.userid，每个查找列各用一个。
+    ''' FillItemRow 的查找条件：按行的编号（Label）匹配 ItemRecord.userid。
     ''' </summary>
     Public NotInheritable Class LabelFilter
         Public Property Label As String
 
-        Public Function MatchesLabelFirst(p As ItemRecord) As Boolean
-            Return p.userid = Label
-        End Function
-
-        Public Function MatchesLabelSecond(p As ItemRecord) As Boolean
-            Return p.userid = Label
-        End Function
-
-        Public Function MatchesLabelThird(p As ItemRecord) As Boolean
+        Public Function MatchesLabel(p As ItemRecord) As Boolean
             Return p.userid = Label
         End Function
     End Class
@@ -369,19 +361,7 @@ Module DataHelper
     Public NotInheritable Class FilterState
         Public Property Target As String
 
-        Public Function MatchesTargetFirst(p As DetailRecord) As Boolean
-            Return p.czid = Target
-        End Function
-
-        Public Function MatchesTargetSecond(p As DetailRecord) As Boolean
-            Return p.czid = Target
-        End Function
-
-        Public Function MatchesTargetThird(p As DetailRecord) As Boolean
-            Return p.czid = Target
-        End Function
-
-        Public Function MatchesTargetFourth(p As DetailRecord) As Boolean
+        Public Function MatchesTarget(p As DetailRecord) As Boolean
             Return p.czid = Target
         End Function
     End Class
@@ -394,35 +374,11 @@ Module DataHelper
         Public Property Code As String
         Public Property Title As String
 
-        Public Function MatchesCodeFirst(p As DetailRecord) As Boolean
+        Public Function MatchesCode(p As DetailRecord) As Boolean
             Return p.czkhid = Code
         End Function
 
-        Public Function MatchesCodeSecond(p As DetailRecord) As Boolean
-            Return p.czkhid = Code
-        End Function
-
-        Public Function MatchesCodeThird(p As DetailRecord) As Boolean
-            Return p.czkhid = Code
-        End Function
-
-        Public Function MatchesCodeFourth(p As DetailRecord) As Boolean
-            Return p.czkhid = Code
-        End Function
-
-        Public Function MatchesTitleFirst(p As DetailRecord) As Boolean
-            Return p.czkhmc = Title
-        End Function
-
-        Public Function MatchesTitleSecond(p As DetailRecord) As Boolean
-            Return p.czkhmc = Title
-        End Function
-
-        Public Function MatchesTitleThird(p As DetailRecord) As Boolean
-            Return p.czkhmc = Title
-        End Function
-
-        Public Function MatchesTitleFourth(p As DetailRecord) As Boolean
+        Public Function MatchesTitle(p As DetailRecord) As Boolean
             Return p.czkhmc = Title
         End Function
     End Class

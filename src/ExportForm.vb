@@ -9,7 +9,7 @@ Partial Public NotInheritable Class ExportForm
         Try
             ' Exports go to the 导出 subfolder of the selected library, which must already exist; it
             ' is never created here.
-            Dim 货品专属库文件夹 = 原料库文件夹 + MainForm.COMBO_货品专属库.SelectedItem.ToString + "\导出"
+            Dim 货品专属库文件夹 = 原料库文件夹 + MainForm.DatabaseSelector.SelectedItem.ToString + "\导出"
             Dim excleStrPath As String = 货品专属库文件夹 + "\"
             Dim POFileInfo As New FileInfo(excleStrPath & TXT_文件名.Text & Now.ToString("H点m分s秒") & ".xlsx")
             If Not Directory.Exists(货品专属库文件夹) Then

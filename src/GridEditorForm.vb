@@ -38,7 +38,7 @@ Partial Public NotInheritable Class GridEditorForm
 
     Public Sub ExportToExcel()
         Try
-            Dim sqlbuilder As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim sqlbuilder As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim rooturl As String = "D:\2019YQ\" + sqlbuilder + "\"
 
             ' The timestamp only goes down to the minute, so two exports in the same minute with
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class GridEditorForm
             ' Blank Date and PayStatus cells take the form defaults before the date check, so they
             ' are checked and saved too.
             DataHelper.FillBlankDates(MainDataGrid, "Date", dtpDate.Value)
-            DataHelper.FillBlankTexts(MainDataGrid, "PayStatus", ApplicationHost.MainForm.GetInstance().cbPayStatus.Text)
+            DataHelper.FillBlankTexts(MainDataGrid, "PayStatus", ApplicationHost.MainForm.cbPayStatus.Text)
 
             Dim txtDates As Date = CDate(DataHelper.GetLatestDate())
 
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class GridEditorForm
     ''' </summary>
     Public Sub LoadTable()
         Try
-            Dim queryClass As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim queryClass As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim bz As String = "D:\2019YQ\" + queryClass + "/db"
             Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
             sa = New SQLite.SQLiteDataAdapter("Select * from 进货", "data source =" + bzdb + ";")

@@ -11,11 +11,11 @@ Partial Public NotInheritable Class LoginForm
     Private Sub CancelClicked(sender As Object, e As EventArgs) Handles CancelActionButton.Click
         ' Hide does not raise FormClosing, so the main window has to be shown here as well.
         Me.Hide()
-        ApplicationHost.MainForm.GetInstance().Show()
+        ApplicationHost.MainForm.Show()
     End Sub
 
     Private Sub ShowShellOnClose(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ApplicationHost.MainForm.GetInstance().Show()
+        ApplicationHost.MainForm.Show()
     End Sub
 
     ''' <summary>

@@ -23,7 +23,7 @@ Partial Public NotInheritable Class MonthlyReportForm
                 Exit Sub
             End If
             ClearMonthData()
-            货品专属库文件名 = MainForm.COMBO_货品专属库.SelectedItem.ToString
+            货品专属库文件名 = MainForm.DatabaseSelector.SelectedItem.ToString
             货品专属库地址 = 原料库文件夹 + 货品专属库文件名 + "\"
             数据库地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"
             副本地址 = Application.StartupPath + "\" + 货品专属库文件名 + ".bak"

@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 
 ''' <summary>
 ''' Stock-take screen; each database method opens the biz database of the entry currently selected
-''' in ApplicationHost.MainForm.ComboBox1.
+''' in ApplicationHost.MainForm.DatabaseSelector.
 ''' </summary>
 Partial Public NotInheritable Class MonthlyReportForm
     Public Sub New()
@@ -31,7 +31,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' </summary>
     Public Sub ClearMonthData()
         ' An item must be selected; a null SelectedItem makes ToString throw.
-        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -84,7 +84,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' False otherwise, including when no rows match.
     ''' </summary>
     Public Function ValidateNegativeAmounts() As Boolean
-        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -133,7 +133,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' Stores the picked day as yyyy-MM-dd, not the month end. Each call adds another row.
     ''' </summary>
     Public Sub SaveMonth()
-        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"
@@ -169,7 +169,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' midnight to 23:59:59 on the last day.
     ''' </summary>
     Public Sub ResetMonthData()
-        Dim baseName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
+        Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
         Dim bizConnString As String = "Data Source=|DataDirectory|\" + bizName + ";Version=3;"

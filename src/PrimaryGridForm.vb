@@ -32,7 +32,7 @@ Partial Public NotInheritable Class PrimaryGridForm
 
     Public Sub ExportToExcel()
         Try
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878330)
             Dim fi As New FileInfo(basePath + StringTable.GetString(-2089878487) + ComboBox1.Text + Now.ToString(StringTable.GetString(-2089878479)) + StringTable.GetString(-2089878528))
             ' The export folder must already exist; the check runs before anything is deleted or
@@ -62,7 +62,7 @@ Partial Public NotInheritable Class PrimaryGridForm
 
     Public Sub LoadFromDatabase()
         Try
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878848)
             Dim filename As String = basePath + StringTable.GetString(-2089878930) + period + StringTable.GetString(-2089878975)
             Dim str As String = StringTable.GetString(-2089878453) + filename + StringTable.GetString(-2089878440)
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class PrimaryGridForm
             ' Defaults are filled in before the date check, so defaulted dates are checked as
             ' well.
             DataHelper.FillBlankDates(Me.BindingGrid, StringTable.GetString(-2089880894), DateTimePicker1.Value)
-            DataHelper.FillBlankTexts(Me.BindingGrid, StringTable.GetString(-2089880875), ApplicationHost.MainForm.Instance().UnitComboBox.Text)
+            DataHelper.FillBlankTexts(Me.BindingGrid, StringTable.GetString(-2089880875), ApplicationHost.MainForm.OperatorBox.Text)
             Dim NowDateTime As Date
             NowDateTime = CDate(DataHelper.GetLatestDate())
             ' The save is refused if any row is dated before the latest date that GetLatestDate
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class PrimaryGridForm
             Dim dt As DataTable
             Dim ksize As Integer
             Dim drtemplate As DataRow
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878848)
             Dim filename As String = basePath + StringTable.GetString(-2089878930) + period + StringTable.GetString(-2089878975)
             Dim str As String = StringTable.GetString(-2089878453) + filename + StringTable.GetString(-2089878440)

@@ -48,7 +48,7 @@ Partial Public NotInheritable Class RecordEditorForm
     ''' </summary>
     Public Sub ExportGridToExcel()
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878330)
             Dim strFileName As String = strpath & StringTable.GetString(-2089878487) & Me.ToolStripTextBox1.Text & Now.ToString(StringTable.GetString(-2089878479)) & StringTable.GetString(-2089878528)
             Dim fileInfo As FileInfo = New FileInfo(strFileName)
@@ -82,7 +82,7 @@ Partial Public NotInheritable Class RecordEditorForm
 
     Public Sub LoadGridFromSqlite()
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878848)
             Dim strSqlPath As String = strpath & StringTable.GetString(-2089878930) & w & StringTable.GetString(-2089878975)
             Dim sqliteconstr As String = StringTable.GetString(-2089878453) & strSqlPath & StringTable.GetString(-2089878440)
@@ -150,7 +150,7 @@ Partial Public NotInheritable Class RecordEditorForm
             ' Blanks are filled before the date check, so default dates from the picker are
             ' validated too.
             DataHelper.FillBlankDates(Me.DataGridView1, StringTable.GetString(-2089880894), Me.DateTimePicker1.Value)
-            DataHelper.FillBlankTexts(Me.DataGridView1, StringTable.GetString(-2089880875), ApplicationHost.MainForm.GetInstance.ToolStripComboBox1.Text)
+            DataHelper.FillBlankTexts(Me.DataGridView1, StringTable.GetString(-2089880875), ApplicationHost.MainForm.OperatorBox.Text)
             Dim result1 As DateTime = CDate(DataHelper.GetLatestDate())
             If DataHelper.HasDateBefore(Me.DataGridView1, result1) Then
                 MsgBox(StringTable.GetString(-2089881056))
@@ -185,7 +185,7 @@ Partial Public NotInheritable Class RecordEditorForm
 
     Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs)
         Try
-            Dim w As String = ApplicationHost.MainForm.GetInstance.ComboBox3.SelectedItem.ToString
+            Dim w As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim strpath As String = StringTable.GetString(-2089878790) & w & StringTable.GetString(-2089878848)
             Dim strSqlPath As String = strpath & StringTable.GetString(-2089878930) & w & StringTable.GetString(-2089878975)
             Dim sqliteconstr As String = StringTable.GetString(-2089878453) & strSqlPath & StringTable.GetString(-2089878440)

@@ -3,7 +3,7 @@ Imports System.IO
 Imports OfficeOpenXml
 
 ''' <summary>
-''' Grid form for one store's records. The selected item of MainForm.listBox names the store, and
+''' Grid form for one store's records. The selected item of MainForm.DatabaseSelector names the store, and
 ''' that name picks both the folder and the .sqlite file.
 ''' </summary>
 Public NotInheritable Class RecordGridForm
@@ -42,7 +42,7 @@ Public NotInheritable Class RecordGridForm
 
     Public Sub ExportGridToExcel()
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878330)
             ' The timestamp runs to hundredths of a second, so the Delete below only matters for
             ' two exports within the same hundredth.
@@ -72,7 +72,7 @@ Public NotInheritable Class RecordGridForm
 
     Public Sub LoadGridFromDatabase()
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
             Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
@@ -126,7 +126,7 @@ Public NotInheritable Class RecordGridForm
             ' Blank dates and user names are filled in first, so the duplicate check sees complete
             ' rows.
             DataHelper.FillBlankDates(view, StringTable.yl(-2089880894), listDate.Value)
-            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.cbUser.Text)
+            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.OperatorBox.Text)
 
             ' If HasDateBefore reports a match against GetLatestDate, the save is abandoned with
             ' nothing written.
@@ -162,7 +162,7 @@ Public NotInheritable Class RecordGridForm
 
     Private Sub tsbAddRecord_Click(sender As Object, e As EventArgs)
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
             Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"

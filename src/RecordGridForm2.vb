@@ -34,7 +34,7 @@ Partial Public NotInheritable Class RecordGridForm2
 
     Public Sub ExportToExcel()
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim floderpath As String = "D:\原料库进销存\产品管理\" + kindname + "\原料消费流水\"
             ' The second-level timestamp keeps names unique, so the Delete below only fires on a
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class RecordGridForm2
     Dim da1shop As SQLiteDataAdapter
     Public Sub LoadTable()
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim Path As String = "D:\原料库进销存\产品管理\" + kindname + "\商品入库\"
             Dim Name As String = Path + "" + kindname + "入库"
             Dim conStr As String = "data source=" + Name + ".db"
@@ -143,7 +143,7 @@ Partial Public NotInheritable Class RecordGridForm2
             DataHelper.FillBlankDates(DataGridView1, "消费日期", DateTimePicker1.Value)
             ' The blanks are filled before the date check, so they stay in the grid even when the
             ' save is refused.
-            DataHelper.FillBlankTexts(DataGridView1, "仓库编号", MainForm.ComboBox2.Text)
+            DataHelper.FillBlankTexts(DataGridView1, "仓库编号", MainForm.DatabaseSelector.Text)
             Dim date1 As Date = CDate(DataHelper.GetLatestDate())
             If DataHelper.HasDateBefore(DataGridView1, date1) Then
                 MsgBox("消费日期重复，无法录入")
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class RecordGridForm2
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim Path As String = "D:\原料库进销存\产品管理\" + kindname + "\商品入库\"
             Dim Name As String = Path + "" + kindname + "入库"
             Dim conStr As String = "data source=" + Name + ".db"

@@ -35,7 +35,7 @@ Partial Public NotInheritable Class RecordsForm
 
     Public Sub ExportToExcel()
         Try
-            Dim sqlbuilder As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim sqlbuilder As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim rooturl As String = "D:\2019YQ\" + sqlbuilder + "\"
 
             ' There is no timestamp, so re-exporting the same txtno deletes and replaces the
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class RecordsForm
     ''' </summary>
     Public Sub LoadTable()
         Try
-            Dim rooturl As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim rooturl As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim bz As String = "D:\2019YQ\" + rooturl + "/db"
             Dim bzdb As String = bz + "/" + rooturl + ".sqlite"
             Dim sqlstring As String = "data source =" + bzdb + ";"
@@ -124,7 +124,7 @@ Partial Public NotInheritable Class RecordsForm
 
         Try
 
-            Dim queryClass As String = ApplicationHost.MainForm.GetInstance().cbClass.SelectedItem.ToString
+            Dim queryClass As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
             Dim bz As String = "D:\2019YQ\" + queryClass + "/db"
             Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
             Dim sqlstring As String = "data source =" + bzdb + ";"

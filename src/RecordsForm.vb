@@ -75,8 +75,8 @@ Public Class RecordsForm
         Me.ResumeLayout()
     End Sub
     Public Sub CreateTable()
-        ' ApplicationHost.MainForm.ComboBox1 must have an item selected, or ToString throws.
-        Dim selectedName As String = ApplicationHost.MainForm.ComboBox1.SelectedItem.ToString()
+        ' ApplicationHost.MainForm.DatabaseSelector must have an item selected, or ToString throws.
+        Dim selectedName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderPath As String = "" & selectedName & ""
         Dim dbPath As String = folderPath & "" & selectedName & ""
         Dim connectionString As String = "" & dbPath & ""

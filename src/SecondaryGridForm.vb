@@ -32,7 +32,7 @@ Partial Public NotInheritable Class SecondaryGridForm
 
     Public Sub ExportToExcelSecondary()
         Try
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878330)
             Dim fi As New FileInfo(basePath + StringTable.GetString(-2089878487) + ComboBox1.Text + Now.ToString(StringTable.GetString(-2089878479)) + StringTable.GetString(-2089878528))
             ' The export folder must exist; it is checked before any old file is deleted.
@@ -59,7 +59,7 @@ Partial Public NotInheritable Class SecondaryGridForm
 
     Public Sub LoadFromDatabaseSecondary()
         Try
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878848)
             Dim filename As String = basePath + StringTable.GetString(-2089878930) + period + StringTable.GetString(-2089878975)
             Dim str As String = StringTable.GetString(-2089878453) + filename + StringTable.GetString(-2089878440)
@@ -118,7 +118,7 @@ Partial Public NotInheritable Class SecondaryGridForm
             ' Blank dates and units get defaults before the date check, so defaulted rows are
             ' checked too.
             DataHelper.FillBlankDates(Me.BindingGrid, StringTable.GetString(-2089880894), DateTimePicker1.Value)
-            DataHelper.FillBlankTexts(Me.BindingGrid, StringTable.GetString(-2089880875), ApplicationHost.MainForm.Instance().UnitComboBox.Text)
+            DataHelper.FillBlankTexts(Me.BindingGrid, StringTable.GetString(-2089880875), ApplicationHost.MainForm.OperatorBox.Text)
             Dim NowDateTime As Date
             NowDateTime = CDate(DataHelper.GetLatestDate())
             ' Rows dated before the latest date from GetLatestDate block the whole save.
@@ -150,7 +150,7 @@ Partial Public NotInheritable Class SecondaryGridForm
             Dim dt As DataTable
             Dim ksize As Integer
             Dim drtemplate As DataRow
-            Dim period As String = ApplicationHost.MainForm.Instance().PeriodComboBox.SelectedItem.ToString()
+            Dim period As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim basePath As String = StringTable.GetString(-2089878790) + period + StringTable.GetString(-2089878848)
             Dim filename As String = basePath + StringTable.GetString(-2089878930) + period + StringTable.GetString(-2089878975)
             Dim str As String = StringTable.GetString(-2089878453) + filename + StringTable.GetString(-2089878440)

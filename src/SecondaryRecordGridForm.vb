@@ -40,7 +40,7 @@ Public NotInheritable Class SecondaryRecordGridForm
 
     Public Sub ExportGridToExcelFormatted()
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878330)
             ' The hundredths-of-a-second timestamp keeps repeated exports in separate files.
             Dim file = New FileInfo(mainPath & StringTable.yl(-2089878487) & cbNames.Text & Now.ToString("yyyyMMddHHmmssff") & ".xlsx")
@@ -69,7 +69,7 @@ Public NotInheritable Class SecondaryRecordGridForm
 
     Public Sub LoadSecondaryGridFromDatabase()
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
             Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
@@ -124,7 +124,7 @@ Public NotInheritable Class SecondaryRecordGridForm
 
             ' Blanks are filled before the duplicate check, so that check sees complete rows.
             DataHelper.FillBlankDates(view, StringTable.yl(-2089880894), listDate.Value)
-            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.cbUser.Text)
+            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.OperatorBox.Text)
             Dim dtNow = CDate(DataHelper.GetLatestDate())
             ' A match from HasDateBefore against GetLatestDate cancels the save with nothing
             ' written.
@@ -169,7 +169,7 @@ Public NotInheritable Class SecondaryRecordGridForm
 
     Private Sub tsbAddRecord_Click(sender As Object, e As EventArgs)
         Try
-            Dim strLibNm As String = MainForm.listBox.SelectedItem.ToString()
+            Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
             Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
             Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"

@@ -31,7 +31,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
 
     Public Sub ExportToExcel()
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
 
             Dim floderpath As String = "D:\原料库进销存\产品管理\" + kindname + "\原料消费流水\"
             ' The file and folder use the same names as the raw-material export. The per-second
@@ -71,7 +71,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
     Dim da1shop As SQLiteDataAdapter
     Public Sub LoadTable()
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim Path As String = "D:\原料库进销存\产品管理\" + kindname + "\商品入库\"
             Dim Name As String = Path + "" + kindname + "入库"
             Dim conStr As String = "data source=" + Name + ".db"
@@ -132,7 +132,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
             DataHelper.FillBlankDates(DataGridView2, "消费日期", DateTimePicker1.Value)
             ' Filling happens before the date check, so filled values remain even if saving is
             ' refused.
-            DataHelper.FillBlankTexts(DataGridView2, "仓库编号", MainForm.ComboBox2.Text)
+            DataHelper.FillBlankTexts(DataGridView2, "仓库编号", MainForm.DatabaseSelector.Text)
             Dim date1 As Date = CDate(DataHelper.GetLatestDate())
             If DataHelper.HasDateBefore(DataGridView2, date1) Then
                 MsgBox("消费日期重复，无法录入")
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         Try
-            Dim kindname As String = MainForm.ComboBox1.SelectedItem.ToString
+            Dim kindname As String = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim Path As String = "D:\原料库进销存\产品管理\" + kindname + "\商品入库\"
             Dim Name As String = Path + "" + kindname + "入库"
             Dim conStr As String = "data source=" + Name + ".db"

@@ -19,7 +19,7 @@ Public NotInheritable Class UserListForm
         Me.Hide()
 
 
-        ApplicationHost.MainForm.Instance.Show()
+        ApplicationHost.MainForm.Show()
     End Sub
 
     Private Sub LoadUserNames(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged

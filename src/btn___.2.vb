@@ -128,7 +128,7 @@ Partial Public NotInheritable Class DataEntryForm2
                 End If
             Next
             DataHelper.FillBlankDates(数据表格, "出库日期", DTP_出库日期.Value)
-            DataHelper.FillBlankTexts(数据表格, "经办人", MainForm.TXT_经办人.Text)
+            DataHelper.FillBlankTexts(数据表格, "经办人", MainForm.OperatorBox.Text)
             结算日期 = CDate(DataHelper.GetLatestDate())
             If DataHelper.HasDateBefore(数据表格, 结算日期) Then
                 MsgBox("存在早于结算日期的记录，不能保存")
@@ -163,7 +163,7 @@ Partial Public NotInheritable Class DataEntryForm2
         Dim 货品专属库文件名 As String
         Dim 原行数 As Integer
         Try
-            货品专属库文件名 = MainForm.COMBO_货品专属库.SelectedItem.ToString
+            货品专属库文件名 = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim 货品专属库地址 = 原料库文件夹 + 货品专属库文件名 + "\"
             Dim 入库表地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"
             Dim 全路径 = "Data Source=" & 入库表地址 & ";Version=3;UseUTF16Encoding=True"

@@ -9,7 +9,7 @@ Partial Public NotInheritable Class ExportForm
     ''' </summary>
     Public Sub LoadSqliteData()
         Try
-            Dim 货品专属库文件名 = MainForm.COMBO_货品专属库.SelectedItem.ToString
+            Dim 货品专属库文件名 = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim 货品专属库地址 = 原料库文件夹 + 货品专属库文件名 + "\"
             Dim 入库表地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"
             ' The database path is <library>\数据\<library>.db under 原料库文件夹. For library "A" that is
@@ -41,7 +41,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
     Public Sub LoadData()
         Try
-            Dim 货品专属库文件名 = MainForm.COMBO_货品专属库.SelectedItem.ToString
+            Dim 货品专属库文件名 = MainForm.DatabaseSelector.SelectedItem.ToString
             Dim 货品专属库地址 = 原料库文件夹 + 货品专属库文件名 + "\"
             Dim 入库表地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"
             Dim 全路径 = "Data Source=" & 入库表地址 & ";Version=3;UseUTF16Encoding=True"
