@@ -1,3 +1,4 @@
+#Const FAST_LOG = True
 Partial Public NotInheritable Class ErrorLogger
     ''' <summary>
     ''' Calls are compiled only in files that define FAST_LOG.
