@@ -8,7 +8,7 @@ Namespace My
         ''' no handler, one that escapes the load of a maximized form (室内零售, 客户零售统计报表)
         ''' leaves the program waiting with no window.
         ''' </summary>
-        Private Sub OnUnhandledException(sender As Object, e As ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+        Private Sub ShowUnhandledException(sender As Object, e As ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             e.ExitApplication = False
             MsgBox(e.Exception.Message)
             ErrorLogger.LogException(e.Exception)
