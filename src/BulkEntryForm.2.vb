@@ -48,7 +48,7 @@ Partial Public NotInheritable Class BulkEntryForm
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
-            Dim excelo_path = db_str & "\主表入库" & FractionsTextBox.Text & Now.ToString("yyyyMMddhhmmss") & ".xlsx"
+            Dim excelo_path = db_str & "\主表入库" & FractionsTextBox.Text & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             Dim fi As New System.IO.FileInfo(excelo_path)
 
             If Not System.IO.Directory.Exists(db_str) Then
@@ -60,22 +60,22 @@ Partial Public NotInheritable Class BulkEntryForm
                 fi.Delete()
             End If
 
-            Dim excel As ExcelPackage = New ExcelPackage(fi)
+            Using excel As ExcelPackage = New ExcelPackage(fi)
 
-            excel.Workbook.Worksheets.Add("数据")
-            Dim cellData As Object(,) = DataHelper.GridToArray(_dataGrid, True)
+                excel.Workbook.Worksheets.Add("数据")
+                Dim cellData As Object(,) = DataHelper.GridToArray(_dataGrid, True)
 
-            ' GridToArray returns a 0-based array while sheet cells are 1-based, so UBound + 1 is
-            ' the last row and column.
-            excel.Workbook.Worksheets(1).Cells(1, 1, UBound(cellData, 1) + 1, UBound(cellData, 2) + 1).Value = cellData
-            ' Sheet column 12 is shown as yyyy-MM-dd on every written row.
-            excel.Workbook.Worksheets(1).Cells(1, 12, UBound(cellData, 1) + 1, 12).Style.Numberformat.Format = "yyyy-MM-dd"
+                ' GridToArray returns a 0-based array while sheet cells are 1-based, so UBound + 1 is
+                ' the last row and column.
+                excel.Workbook.Worksheets(1).Cells(1, 1, UBound(cellData, 1) + 1, UBound(cellData, 2) + 1).Value = cellData
+                ' Sheet column 12 is shown as yyyy-MM-dd on every written row.
+                excel.Workbook.Worksheets(1).Cells(1, 12, UBound(cellData, 1) + 1, 12).Style.Numberformat.Format = "yyyy-MM-dd"
 
-            excel.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excel.Workbook.Worksheets(1).Cells.AutoFitColumns()
 
-            excel.Save()
-            MsgBox("已保存到" & fi.FullName)
-            excel.Dispose()
+                excel.Save()
+                MsgBox("已保存到" & fi.FullName)
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -150,6 +150,7 @@ Partial Public NotInheritable Class BulkEntryForm
     Private Sub SaveChanges(sender As Object, e As EventArgs)
 
         Try
+            FilterCompleteRows(sender, Nothing)
 
             Me.SuspendLayout()
 
@@ -210,11 +211,11 @@ Partial Public NotInheritable Class BulkEntryForm
             _busyLabel.Visible = False
             MsgBox("数据已经提交成功")
 
-            Me.ResumeLayout()
-
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            Me.ResumeLayout()
         End Try
 
     End Sub

@@ -6,8 +6,8 @@ Public NotInheritable Class BulkEntryForm
     Public Sub New()
         InitializeComponent()
         ' MouseDown fires before Click, so FilterCompleteRows runs ahead of SaveChanges on a mouse
-        ' press. Pressing the button from the keyboard raises Click alone, so the save then runs
-        ' without that filter.
+        ' press. Pressing the button from the keyboard raises Click alone, so SaveChanges runs that
+        ' filter itself first.
         AddHandler _leftButton.MouseDown, AddressOf FilterCompleteRows
         AddHandler _leftButton.Click, AddressOf SaveChanges
         AddHandler _middleButton.Click, AddressOf AppendBlankRows

@@ -46,7 +46,7 @@ Partial Public NotInheritable Class CellEntryForm
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
-            Dim excelo_path = db_str & "\主表入库" & FractionsTextBox.Text & Now.ToString("yyyyMMddhhmmss") & ".xlsx"
+            Dim excelo_path = db_str & "\主表入库" & FractionsTextBox.Text & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             Dim fi As New System.IO.FileInfo(excelo_path)
 
             If Not System.IO.Directory.Exists(db_str) Then
@@ -57,21 +57,21 @@ Partial Public NotInheritable Class CellEntryForm
             If fi.Exists Then
                 fi.Delete()
             End If
-            Dim excel As ExcelPackage = New ExcelPackage(fi)
-            excel.Workbook.Worksheets.Add("数据")
-            Dim cellData As Object(,) = DataHelper.GridToArray(DataGridView1, True)
+            Using excel As ExcelPackage = New ExcelPackage(fi)
+                excel.Workbook.Worksheets.Add("数据")
+                Dim cellData As Object(,) = DataHelper.GridToArray(DataGridView1, True)
 
-            ' GridToArray returns a 0-based array while sheet cells are 1-based, so UBound + 1 is
-            ' the last row and column. For example, 3 rows by 11 columns gives A1:K3.
-            excel.Workbook.Worksheets(1).Cells(1, 1, UBound(cellData, 1) + 1, UBound(cellData, 2) + 1).Value = cellData
-            ' Sheet column 8 is shown as yyyy-MM-dd on every written row.
-            excel.Workbook.Worksheets(1).Cells(1, 8, UBound(cellData, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
+                ' GridToArray returns a 0-based array while sheet cells are 1-based, so UBound + 1 is
+                ' the last row and column. For example, 3 rows by 11 columns gives A1:K3.
+                excel.Workbook.Worksheets(1).Cells(1, 1, UBound(cellData, 1) + 1, UBound(cellData, 2) + 1).Value = cellData
+                ' Sheet column 8 is shown as yyyy-MM-dd on every written row.
+                excel.Workbook.Worksheets(1).Cells(1, 8, UBound(cellData, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
 
-            excel.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excel.Workbook.Worksheets(1).Cells.AutoFitColumns()
 
-            excel.Save()
-            MsgBox("已保存到" & fi.FullName)
-            excel.Dispose()
+                excel.Save()
+                MsgBox("已保存到" & fi.FullName)
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -144,6 +144,8 @@ Partial Public NotInheritable Class CellEntryForm
     ''' </summary>
     Private Sub SaveChanges(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            FilterCompleteRows(sender, Nothing)
             Me.SuspendLayout()
 
             ' A row with a value in column 2 must also have column 4.
@@ -189,10 +191,11 @@ Partial Public NotInheritable Class CellEntryForm
             提交按钮.Visible = False
             MsgBox("数据已经提交成功")
 
-            Me.ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            Me.ResumeLayout()
         End Try
     End Sub
 

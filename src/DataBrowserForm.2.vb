@@ -15,7 +15,7 @@ Partial Class DataBrowserForm
             ' Only rows with an outbound quantity get a time. The other steps use the same test,
             ' so they touch the same rows.
             If Not row.Cells("出库净数").Value Is DBNull.Value Then
-                row.Cells("落料时间").Value = dtpYearMonth.Value.ToString(21)
+                row.Cells("落料时间").Value = dtpYearMonth.Value.ToString("yyyy-MM-dd HH:mm:ss")
             End If
         Next
     End Sub
@@ -39,7 +39,9 @@ Partial Class DataBrowserForm
                         If Not reader("in") Is DBNull.Value Then
                             record.Date = DirectCast(reader("in"), Date?)
                         End If
-                        record.Balance = DirectCast(reader(3), Double?)
+                        If Not reader(3) Is DBNull.Value Then
+                            record.Balance = CDbl(reader(3))
+                        End If
                         records.Add(record)
                     Loop
 
@@ -117,7 +119,7 @@ Partial Class DataBrowserForm
                         dr("落料日期") = Rw("落料日期")
                         ' CDate must parse the text that FormatDateColumn wrote, so a row needs a
                         ' stamp before it is saved.
-                        dr("in") = CDate(Rw("落料时间")).ToString(21)
+                        dr("in") = CDate(Rw("落料时间")).ToString("yyyy-MM-dd HH:mm:ss")
                         dr("Weight") = Rw("净料")
                         DT.Rows.Add(dr)
                     End If

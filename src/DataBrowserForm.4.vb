@@ -51,29 +51,29 @@ Partial Public Class DataBrowserForm
             If exportFile.Exists Then
                 exportFile.Delete()
             End If
-            Dim Excel As New ExcelPackage(exportFile)
+            Using Excel As New ExcelPackage(exportFile)
 
-            Excel.Workbook.Worksheets.Add("Data")
-            Dim Worksheet = Excel.Workbook.Worksheets(1)
+                Excel.Workbook.Worksheets.Add("Data")
+                Dim Worksheet = Excel.Workbook.Worksheets(1)
 
 
-            '将 dgvTani 中的数据传入工作表
-            Dim objData(,) As Object
+                '将 dgvTani 中的数据传入工作表
+                Dim objData(,) As Object
 
-            objData = DataHelper.GridToArray(dgvTani, True)
-            ' The array bounds are 0-based and EPPlus cells are 1-based. Bounds of (9, 4) fill A1
-            ' through row 10, column 5.
-            Worksheet.Cells(1, 1, UBound(objData, 1) + 1, UBound(objData, 2) + 1).Value = objData
+                objData = DataHelper.GridToArray(dgvTani, True)
+                ' The array bounds are 0-based and EPPlus cells are 1-based. Bounds of (9, 4) fill A1
+                ' through row 10, column 5.
+                Worksheet.Cells(1, 1, UBound(objData, 1) + 1, UBound(objData, 2) + 1).Value = objData
 
-            '自动调整所有列的宽度，使其适应内容
-            Worksheet.Cells.AutoFitColumns()
+                '自动调整所有列的宽度，使其适应内容
+                Worksheet.Cells.AutoFitColumns()
 
-            '保存到指定路径
-            Excel.Save()
+                '保存到指定路径
+                Excel.Save()
 
-            MsgBox("导出完成 " & exportFile.FullName)
-            '释放资源
-            Excel.Dispose()
+                MsgBox("导出完成 " & exportFile.FullName)
+                '释放资源
+            End Using
 
         Catch ex As Exception
 

@@ -400,7 +400,7 @@ Partial Public NotInheritable Class DataBrowserForm
         'dtpYearMonth
         '
         Me.dtpYearMonth.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.dtpYearMonth.CustomFormat = "年　M　月分"
+        Me.dtpYearMonth.CustomFormat = "yyyy年　M　月分"
         Me.dtpYearMonth.Font = New System.Drawing.Font("Meiryo UI", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.dtpYearMonth.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpYearMonth.Location = New System.Drawing.Point(511, 3)

@@ -52,14 +52,14 @@ Partial Public NotInheritable Class DataEntryForm
             If fileInfo.Exists Then
                 fileInfo.Delete()
             End If
-            Dim excelPackage As ExcelPackage = New ExcelPackage(fileInfo)
-            excelPackage.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
-            Dim data2(,) As Object = DataHelper.GridToArray(Me.DataGrid, True)
-            excelPackage.Workbook.Worksheets(1).Cells(1, 1, UBound(data2, 1) + 1, UBound(data2, 2) + 1).Value = data2
-            excelPackage.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            excelPackage.Save()
-            MsgBox(StringTable.GetString(-2089878410) & fileInfo.FullName)
-            excelPackage.Dispose()
+            Using excelPackage As ExcelPackage = New ExcelPackage(fileInfo)
+                excelPackage.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
+                Dim data2(,) As Object = DataHelper.GridToArray(Me.DataGrid, True)
+                excelPackage.Workbook.Worksheets(1).Cells(1, 1, UBound(data2, 1) + 1, UBound(data2, 2) + 1).Value = data2
+                excelPackage.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excelPackage.Save()
+                MsgBox(StringTable.GetString(-2089878410) & fileInfo.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -117,6 +117,8 @@ Partial Public NotInheritable Class DataEntryForm
 
     Private Sub ImportRecords(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            RefreshImportRows(sender, Nothing)
             Dim answer1 As MsgBoxResult = MsgBox(StringTable.GetString(-2089895571), MsgBoxStyle.OkCancel)
             If answer1 = MsgBoxResult.Cancel Then Exit Sub
             Dim x As DataGridViewRow

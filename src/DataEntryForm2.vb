@@ -20,23 +20,23 @@ Partial Public NotInheritable Class DataEntryForm2
             If POFileInfo.Exists Then
                 POFileInfo.Delete()
             End If
-            Dim package_切单 = New ExcelPackage(POFileInfo)
-            package_切单.Workbook.Worksheets.Add("bom")
+            Using package_切单 = New ExcelPackage(POFileInfo)
+                package_切单.Workbook.Worksheets.Add("bom")
 
 
-            Dim POsheet1ArrStatic1(,) As Object = DataHelper.GridToArray(数据表格, True)
+                Dim POsheet1ArrStatic1(,) As Object = DataHelper.GridToArray(数据表格, True)
 
-            With package_切单.Workbook.Worksheets(1)
-                ' Zero-based upper bounds become one-based cell counts: bounds 10 and 7 write rows
-                ' 1 to 11, columns 1 to 8.
-                .Cells(1, 1, UBound(POsheet1ArrStatic1, 1) + 1, UBound(POsheet1ArrStatic1, 2) + 1).Value = POsheet1ArrStatic1
-            End With
-            ' The date format covers the same rows as the written array, in column 8 only.
-            package_切单.Workbook.Worksheets(1).Cells(1, 8, UBound(POsheet1ArrStatic1, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
-            package_切单.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            package_切单.Save()
-            MsgBox("成功生成文件 " & POFileInfo.FullName)
-            package_切单.Dispose()
+                With package_切单.Workbook.Worksheets(1)
+                    ' Zero-based upper bounds become one-based cell counts: bounds 10 and 7 write rows
+                    ' 1 to 11, columns 1 to 8.
+                    .Cells(1, 1, UBound(POsheet1ArrStatic1, 1) + 1, UBound(POsheet1ArrStatic1, 2) + 1).Value = POsheet1ArrStatic1
+                End With
+                ' The date format covers the same rows as the written array, in column 8 only.
+                package_切单.Workbook.Worksheets(1).Cells(1, 8, UBound(POsheet1ArrStatic1, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
+                package_切单.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                package_切单.Save()
+                MsgBox("成功生成文件 " & POFileInfo.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)

@@ -122,7 +122,9 @@ Partial Public NotInheritable Class ErrorLogger
             End If
         Catch e As Exception
             '如果目录创建失败（没有权限之类的）
-            SetLogDirectory(Nothing)
+            ' Cleared here, as SetLogDirectory ignores an empty value, so the next message falls
+            ' back to the temp folder.
+            _logDirectory = Nothing
         End Try
 
         If Not String.IsNullOrEmpty(GetLogDirectory()) Then
@@ -130,6 +132,7 @@ Partial Public NotInheritable Class ErrorLogger
             Dim logpath As String = Path.Combine(GetLogDirectory(), DateTime.Now.ToString("yyyy-MM-dd") & ".log")
             If _currentWriter IsNot Nothing Then
                 _currentWriter.Dispose()
+                _currentWriter = Nothing
             End If
             Try
                 ' Append keeps earlier entries when the program restarts on the same day.
@@ -382,8 +385,8 @@ Partial Public NotInheritable Class ErrorLogger
 
     Public Shared Sub DeleteOldFiles(ByVal rootPath As String, ByVal days As Integer, ByVal countMore As Integer)
         Try
-            ' A days value below 1 deletes nothing.
-            If IO.Directory.Exists(rootPath) = False OrElse days < 1 Then
+            ' A negative days value deletes nothing; 0 deletes every file.
+            If IO.Directory.Exists(rootPath) = False OrElse days < 0 Then
                 Return
             End If
             ' With countMore 15, a folder of 14 files is left untouched.

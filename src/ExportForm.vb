@@ -21,22 +21,22 @@ Partial Public NotInheritable Class ExportForm
             If POFileInfo.Exists Then
                 POFileInfo.Delete()
             End If
-            Dim package_切单 = New ExcelPackage(POFileInfo)
-            package_切单.Workbook.Worksheets.Add("bom")
+            Using package_切单 = New ExcelPackage(POFileInfo)
+                package_切单.Workbook.Worksheets.Add("bom")
 
-            Dim POsheet1ArrStatic1(,) As Object = DataHelper.GridToArray(数据表格, True)
+                Dim POsheet1ArrStatic1(,) As Object = DataHelper.GridToArray(数据表格, True)
 
-            With package_切单.Workbook.Worksheets(1)
-                ' The array is zero-based and Excel cells are one-based; upper bounds 10 and 14
-                ' fill rows 1 to 11, columns 1 to 15.
-                .Cells(1, 1, UBound(POsheet1ArrStatic1, 1) + 1, UBound(POsheet1ArrStatic1, 2) + 1).Value = POsheet1ArrStatic1
-            End With
+                With package_切单.Workbook.Worksheets(1)
+                    ' The array is zero-based and Excel cells are one-based; upper bounds 10 and 14
+                    ' fill rows 1 to 11, columns 1 to 15.
+                    .Cells(1, 1, UBound(POsheet1ArrStatic1, 1) + 1, UBound(POsheet1ArrStatic1, 2) + 1).Value = POsheet1ArrStatic1
+                End With
 
-            package_切单.Workbook.Worksheets(1).Cells(1, 12, UBound(POsheet1ArrStatic1, 1) + 1, 12).Style.Numberformat.Format = "yyyy-MM-dd"
-            package_切单.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            package_切单.Save()
-            MsgBox("成功生成文件 " & POFileInfo.FullName)
-            package_切单.Dispose()
+                package_切单.Workbook.Worksheets(1).Cells(1, 12, UBound(POsheet1ArrStatic1, 1) + 1, 12).Style.Numberformat.Format = "yyyy-MM-dd"
+                package_切单.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                package_切单.Save()
+                MsgBox("成功生成文件 " & POFileInfo.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)

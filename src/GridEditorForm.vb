@@ -43,7 +43,7 @@ Partial Public NotInheritable Class GridEditorForm
 
             ' The timestamp only goes down to the minute, so two exports in the same minute with
             ' the same txtno share a name and the later one replaces the earlier.
-            Dim fileInfo As New FileInfo(rooturl + "" + txtno.Text + Now.ToString("yyyyMMddhhmm") + ".xlsx")
+            Dim fileInfo As New FileInfo(rooturl + "" + txtno.Text + Now.ToString("yyyyMMddHHmm") + ".xlsx")
             ' The folder is checked but never created.
             If Not Directory.Exists(rooturl) Then MsgBox("路径不存在" & rooturl) : Exit Sub
 
@@ -51,20 +51,20 @@ Partial Public NotInheritable Class GridEditorForm
                 fileInfo.Delete()
             End If
 
-            Dim excelPack As New OfficeOpenXml.ExcelPackage(fileInfo)
-            '使用第一张表
-            excelPack.Workbook.Worksheets.Add("进货")
-            Dim EA = DataHelper.GridToArray(MainDataGrid, True)
-            ' GridToArray bounds are zero-based and Excel cells one-based. An array of 0..10 by
-            ' 0..7 fills A1:H11.
-            excelPack.Workbook.Worksheets(1).Cells(1, 1, UBound(EA, 1) + 1, UBound(EA, 2) + 1).Value = EA
-            ' 设置格式
-            excelPack.Workbook.Worksheets(1).Cells(1, 8, UBound(EA, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
-            excelPack.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            excelPack.Save()
+            Using excelPack As New OfficeOpenXml.ExcelPackage(fileInfo)
+                '使用第一张表
+                excelPack.Workbook.Worksheets.Add("进货")
+                Dim EA = DataHelper.GridToArray(MainDataGrid, True)
+                ' GridToArray bounds are zero-based and Excel cells one-based. An array of 0..10 by
+                ' 0..7 fills A1:H11.
+                excelPack.Workbook.Worksheets(1).Cells(1, 1, UBound(EA, 1) + 1, UBound(EA, 2) + 1).Value = EA
+                ' 设置格式
+                excelPack.Workbook.Worksheets(1).Cells(1, 8, UBound(EA, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"
+                excelPack.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excelPack.Save()
 
-            MsgBox("表格导出成功，导出的excel是：" & fileInfo.FullName)
-            excelPack.Dispose()
+                MsgBox("表格导出成功，导出的excel是：" & fileInfo.FullName)
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -97,6 +97,8 @@ Partial Public NotInheritable Class GridEditorForm
 
     Private Sub SaveRows(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            FilterEmptyRows(sender, Nothing)
             SuspendLayout()
 
             ' A row with a Name but no Total stops the whole save before any cell is changed.

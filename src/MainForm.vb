@@ -114,6 +114,10 @@ Public NotInheritable Class MainForm
         If IsOk13 = False Then ApplicationHost.MainForm.MonthStatisticsForm.Close()
         Dim IsOk14 As Boolean = ApplicationHost.MainForm.PasswordDecryptForm.IsDisposed
         If IsOk14 = False Then ApplicationHost.MainForm.PasswordDecryptForm.Close()
+        Dim IsOk15 As Boolean = ApplicationHost.MainForm.QueryForm.IsDisposed
+        If IsOk15 = False Then ApplicationHost.MainForm.QueryForm.Close()
+        Dim IsOk16 As Boolean = ApplicationHost.MainForm.DecryptRestoreForm.IsDisposed
+        If IsOk16 = False Then ApplicationHost.MainForm.DecryptRestoreForm.Close()
         Me.Hide()
         ApplicationHost.MainForm.LoginForm.Show()
     End Sub
@@ -288,12 +292,13 @@ Public NotInheritable Class MainForm
                         InserCmdHbd.ExecuteNonQuery() '执行插入命令
                     Next
                     ' Commit runs only after every row is inserted; any failed insert rolls back
-                    ' the whole copy.
+                    ' the whole copy and ends the settlement without the completion message.
                     trans.Commit()
                 Catch ex As Exception
 
                     trans.Rollback()
                     MessageBox.Show(String.Format("因备份表不存在，无法进行当前点击2!请点击""创建表""创建备份表格。错误为{0}", ex.Message))
+                    Return
                 End Try
             End Using
         End Using

@@ -213,9 +213,10 @@ Partial Public NotInheritable Class MonthlyReportForm
         End Using
     End Sub
     Private Sub OnSaveMenuClick(sender As Object, e As EventArgs) Handles SaveMenuItem.Click
-        ResetMonthData()
-        ' Shown only after the reset commits; if it throws, no message appears.
-        MsgBox("将删除当月月末库存！")
+        ' Asked first; Cancel leaves the month's prices as they are.
+        If MsgBox("将删除当月月末库存！", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+            ResetMonthData()
+        End If
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load

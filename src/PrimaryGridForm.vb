@@ -41,19 +41,19 @@ Partial Public NotInheritable Class PrimaryGridForm
             ' A file with the same name is deleted first so the package starts from an empty
             ' workbook instead of opening the old one.
             If fi.Exists Then fi.Delete()
-            Dim package As New ExcelPackage(fi)
-            package.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
-            Dim myArray(,) As Object = DataHelper.GridToArray(BindingGrid, True)
-            ' The array is 0-based and EPPlus cells are 1-based, so an array of rows 0..10 and
-            ' columns 0..7 fills cells 1,1 to 11,8.
-            package.Workbook.Worksheets(1).Cells(1, 1, UBound(myArray, 1) + 1, UBound(myArray, 2) + 1).Value = myArray
-            ' Column 8 gets the same format string that 保存记录 applies to the date column before
-            ' writing.
-            package.Workbook.Worksheets(1).Cells(1, 8, UBound(myArray, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
-            package.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            package.Save()
-            MsgBox(StringTable.GetString(-2089878410) & fi.FullName)
-            package.Dispose()
+            Using package As New ExcelPackage(fi)
+                package.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
+                Dim myArray(,) As Object = DataHelper.GridToArray(BindingGrid, True)
+                ' The array is 0-based and EPPlus cells are 1-based, so an array of rows 0..10 and
+                ' columns 0..7 fills cells 1,1 to 11,8.
+                package.Workbook.Worksheets(1).Cells(1, 1, UBound(myArray, 1) + 1, UBound(myArray, 2) + 1).Value = myArray
+                ' Column 8 gets the same format string that 保存记录 applies to the date column before
+                ' writing.
+                package.Workbook.Worksheets(1).Cells(1, 8, UBound(myArray, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
+                package.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                package.Save()
+                MsgBox(StringTable.GetString(-2089878410) & fi.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -111,6 +111,8 @@ Partial Public NotInheritable Class PrimaryGridForm
 
     Private Sub 保存记录(ByVal sender As Object, ByVal e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            myDataGridView_MouseClick(sender, Nothing)
             '暂停布局元素
             Me.SuspendLayout()
             For Each row As DataGridViewRow In BindingGrid.Rows
@@ -150,6 +152,7 @@ Partial Public NotInheritable Class PrimaryGridForm
             '恢复布局元素
             Me.ResumeLayout()
         Catch ex As Exception
+            Me.ResumeLayout()
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
         End Try

@@ -59,19 +59,19 @@ Partial Public NotInheritable Class RecordEditorForm
             If fileInfo.Exists Then
                 fileInfo.Delete()
             End If
-            Dim excelPackage As ExcelPackage = New ExcelPackage(fileInfo)
-            excelPackage.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
-            Dim data2(,) As Object = DataHelper.GridToArray(Me.DataGridView1, True)
-            ' EPPlus cells are 1-based and the array is 0-based, hence the +1. A 0..10 by 0..7
-            ' array fills rows 1-11 and columns 1-8.
-            excelPackage.Workbook.Worksheets(1).Cells(1, 1, UBound(data2, 1) + 1, UBound(data2, 2) + 1).Value = data2
-            ' Column 8 uses the same format string that the save handler applies to the date
-            ' column.
-            excelPackage.Workbook.Worksheets(1).Cells(1, 8, UBound(data2, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
-            excelPackage.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            excelPackage.Save()
-            MsgBox(StringTable.GetString(-2089878410) & fileInfo.FullName)
-            excelPackage.Dispose()
+            Using excelPackage As ExcelPackage = New ExcelPackage(fileInfo)
+                excelPackage.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
+                Dim data2(,) As Object = DataHelper.GridToArray(Me.DataGridView1, True)
+                ' EPPlus cells are 1-based and the array is 0-based, hence the +1. A 0..10 by 0..7
+                ' array fills rows 1-11 and columns 1-8.
+                excelPackage.Workbook.Worksheets(1).Cells(1, 1, UBound(data2, 1) + 1, UBound(data2, 2) + 1).Value = data2
+                ' Column 8 uses the same format string that the save handler applies to the date
+                ' column.
+                excelPackage.Workbook.Worksheets(1).Cells(1, 8, UBound(data2, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
+                excelPackage.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excelPackage.Save()
+                MsgBox(StringTable.GetString(-2089878410) & fileInfo.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -175,10 +175,11 @@ Partial Public NotInheritable Class RecordEditorForm
             Me.DataGridView1.DataSource = temp
             Me.ToolStripComboBox1.Visible = False
             MsgBox(StringTable.GetString(-2089880971))
-            ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            ResumeLayout()
         End Try
     End Sub
 

@@ -52,18 +52,18 @@ Public NotInheritable Class RecordGridForm
                 Exit Sub
             End If
             If file.Exists Then file.Delete()
-            Dim excel As New OfficeOpenXml.ExcelPackage(file)
-            excel.Workbook.Worksheets.Add("Sheet1")
-            Dim tmp = DataHelper.GridToArray(view, True)
-            ' The range is sized as UBound + 1, which fits a zero-based array: an upper bound of
-            ' 10 fills sheet rows 1 to 11.
-            excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
-            ' Column 8 gets the same format string that saving uses to write dates as text.
-            excel.Workbook.Worksheets(1).Cells(1, 8, UBound(tmp, 1) + 1, 8).Style.Numberformat.Format = StringTable.yl(-2089879178)
-            excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
-            excel.Save()
-            MsgBox("导出成功:" & file.FullName)
-            excel.Dispose()
+            Using excel As New OfficeOpenXml.ExcelPackage(file)
+                excel.Workbook.Worksheets.Add("Sheet1")
+                Dim tmp = DataHelper.GridToArray(view, True)
+                ' The range is sized as UBound + 1, which fits a zero-based array: an upper bound of
+                ' 10 fills sheet rows 1 to 11.
+                excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
+                ' Column 8 gets the same format string that saving uses to write dates as text.
+                excel.Workbook.Worksheets(1).Cells(1, 8, UBound(tmp, 1) + 1, 8).Style.Numberformat.Format = StringTable.yl(-2089879178)
+                excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
+                excel.Save()
+                MsgBox("导出成功:" & file.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -153,10 +153,11 @@ Public NotInheritable Class RecordGridForm
             view.DataSource = dtt
             tsbSave.Visible = False
             MsgBox("保存成功")
-            ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            ResumeLayout()
         End Try
     End Sub
 

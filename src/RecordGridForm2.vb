@@ -46,27 +46,27 @@ Partial Public NotInheritable Class RecordGridForm2
             End If
 
             If fi.Exists Then fi.Delete()
-            Dim pck As New OfficeOpenXml.ExcelPackage(fi)
-            pck.Workbook.Worksheets.Add("sheet1")
+            Using pck As New OfficeOpenXml.ExcelPackage(fi)
+                pck.Workbook.Worksheets.Add("sheet1")
 
 
-            '添加数据
+                '添加数据
 
-            Dim DatatoArray(,) As Object = DataHelper.GridToArray(DataGridView1, True)
+                Dim DatatoArray(,) As Object = DataHelper.GridToArray(DataGridView1, True)
 
-            ' The array is zero-based, so UBound+1 is the count: a 0..100 by 0..11 array fills
-            ' rows 1-101, columns 1-12.
-            pck.Workbook.Worksheets(1).Cells(1, 1, UBound(DatatoArray) + 1, UBound(DatatoArray, 2) + 1).Value = DatatoArray
+                ' The array is zero-based, so UBound+1 is the count: a 0..100 by 0..11 array fills
+                ' rows 1-101, columns 1-12.
+                pck.Workbook.Worksheets(1).Cells(1, 1, UBound(DatatoArray) + 1, UBound(DatatoArray, 2) + 1).Value = DatatoArray
 
-            ' Only column 10 gets the date-time format, so this index must follow the grid's
-            ' column order.
-            pck.Workbook.Worksheets(1).Cells(1, 10, UBound(DatatoArray) + 1, 10).Style.Numberformat.Format = "yyyy-MM-dd HH:mm"
+                ' Only column 10 gets the date-time format, so this index must follow the grid's
+                ' column order.
+                pck.Workbook.Worksheets(1).Cells(1, 10, UBound(DatatoArray) + 1, 10).Style.Numberformat.Format = "yyyy-MM-dd HH:mm"
 
-            pck.Workbook.Worksheets(1).Cells.AutoFitColumns() '自动调整列宽
+                pck.Workbook.Worksheets(1).Cells.AutoFitColumns() '自动调整列宽
 
-            pck.Save()
-            MsgBox("导出完成" + vbCrLf + fi.FullName)
-            pck.Dispose()
+                pck.Save()
+                MsgBox("导出完成" + vbCrLf + fi.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -125,6 +125,8 @@ Partial Public NotInheritable Class RecordGridForm2
 
     Private Sub CheckSum(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            DataGridView1_MouseDown(sender, Nothing)
             Me.SuspendLayout()
             For Each row As DataGridViewRow In DataGridView1.Rows
                 ' Any row with an order number and no product code stops the save before anything

@@ -47,16 +47,16 @@ Partial Public NotInheritable Class RecordsForm
                 fileInfo.Delete()
             End If
 
-            Dim excelPack As New OfficeOpenXml.ExcelPackage(fileInfo)
-            '使用第一张表
-            excelPack.Workbook.Worksheets.Add("进货")
-            Dim EA = DataHelper.GridToArray(DataGrid, True)
-            ' The +1 converts the zero-based array bounds to one-based Excel cells.
-            excelPack.Workbook.Worksheets(1).Cells(1, 1, UBound(EA, 1) + 1, UBound(EA, 2) + 1).Value = EA
-            excelPack.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            excelPack.Save()
-            MsgBox("表格导出成功，导出的excel是：" & fileInfo.FullName)
-            excelPack.Dispose()
+            Using excelPack As New OfficeOpenXml.ExcelPackage(fileInfo)
+                '使用第一张表
+                excelPack.Workbook.Worksheets.Add("进货")
+                Dim EA = DataHelper.GridToArray(DataGrid, True)
+                ' The +1 converts the zero-based array bounds to one-based Excel cells.
+                excelPack.Workbook.Worksheets(1).Cells(1, 1, UBound(EA, 1) + 1, UBound(EA, 2) + 1).Value = EA
+                excelPack.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                excelPack.Save()
+                MsgBox("表格导出成功，导出的excel是：" & fileInfo.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -90,6 +90,8 @@ Partial Public NotInheritable Class RecordsForm
     Private Sub CheckDuplicatesAndReload(sender As Object, e As EventArgs)
 
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            FilterEmptyRows(sender, Nothing)
             Dim dt1 = DirectCast(DataGrid.DataSource, DataTable)
             ' Field(Of String) gives Nothing for an empty 品名. All such rows share that key, so two
             ' or more blank rows also count as a duplicate and block the save.

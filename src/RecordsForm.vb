@@ -84,8 +84,9 @@ Public Class RecordsForm
             conn.Open()
             Using trans As SQLiteTransaction = conn.BeginTransaction()
                 Try
-                    Dim cmd As New SQLiteCommand("", conn)
-                    cmd.ExecuteNonQuery()
+                    Using cmd As New SQLiteCommand("", conn)
+                        cmd.ExecuteNonQuery()
+                    End Using
                     trans.Commit()
                 Catch ex As Exception
                     If trans IsNot Nothing Then

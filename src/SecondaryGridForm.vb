@@ -39,18 +39,18 @@ Partial Public NotInheritable Class SecondaryGridForm
             If Not Directory.Exists(basePath) Then MsgBox(StringTable.GetString(-2089878516) & basePath) : Exit Sub
             ' An old file with the same name is removed so a new workbook is written.
             If fi.Exists Then fi.Delete()
-            Dim package As New ExcelPackage(fi)
-            package.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
-            Dim myArray(,) As Object = DataHelper.GridToArray(BindingGrid, True)
-            ' UBound is 0-based and EPPlus cells start at 1; a 0..10 by 0..7 array fills cells 1,1
-            ' to 11,8.
-            package.Workbook.Worksheets(1).Cells(1, 1, UBound(myArray, 1) + 1, UBound(myArray, 2) + 1).Value = myArray
-            ' Column 8 uses the same format string that the date column is given on save.
-            package.Workbook.Worksheets(1).Cells(1, 8, UBound(myArray, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
-            package.Workbook.Worksheets(1).Cells.AutoFitColumns()
-            package.Save()
-            MsgBox(StringTable.GetString(-2089878410) & fi.FullName)
-            package.Dispose()
+            Using package As New ExcelPackage(fi)
+                package.Workbook.Worksheets.Add(StringTable.GetString(-2089878421))
+                Dim myArray(,) As Object = DataHelper.GridToArray(BindingGrid, True)
+                ' UBound is 0-based and EPPlus cells start at 1; a 0..10 by 0..7 array fills cells 1,1
+                ' to 11,8.
+                package.Workbook.Worksheets(1).Cells(1, 1, UBound(myArray, 1) + 1, UBound(myArray, 2) + 1).Value = myArray
+                ' Column 8 uses the same format string that the date column is given on save.
+                package.Workbook.Worksheets(1).Cells(1, 8, UBound(myArray, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
+                package.Workbook.Worksheets(1).Cells.AutoFitColumns()
+                package.Save()
+                MsgBox(StringTable.GetString(-2089878410) & fi.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -106,6 +106,8 @@ Partial Public NotInheritable Class SecondaryGridForm
 
     Private Sub 保存记录(ByVal sender As Object, ByVal e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            myDataGridView_MouseClick(sender, Nothing)
             '暂停布局元素
             Me.SuspendLayout()
             For Each row As DataGridViewRow In BindingGrid.Rows
@@ -140,6 +142,7 @@ Partial Public NotInheritable Class SecondaryGridForm
             '恢复布局元素
             Me.ResumeLayout()
         Catch ex As Exception
+            Me.ResumeLayout()
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
         End Try

@@ -49,18 +49,18 @@ Public NotInheritable Class SecondaryRecordGridForm
                 Exit Sub
             End If
             If file.Exists Then file.Delete()
-            Dim excel As New OfficeOpenXml.ExcelPackage(file)
-            excel.Workbook.Worksheets.Add("Sheet1")
-            Dim tmp = DataHelper.GridToArray(view, True)
-            ' UBound + 1 matches a zero-based array: an upper bound of 10 fills sheet rows 1 to
-            ' 11.
-            excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
-            ' Here the date format goes on column 10 instead of column 8.
-            excel.Workbook.Worksheets(1).Cells(1, 10, UBound(tmp, 1) + 1, 10).Style.Numberformat.Format = StringTable.yl(-2089879178)
-            excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
-            excel.Save()
-            MsgBox("导出成功:" & file.FullName)
-            excel.Dispose()
+            Using excel As New OfficeOpenXml.ExcelPackage(file)
+                excel.Workbook.Worksheets.Add("Sheet1")
+                Dim tmp = DataHelper.GridToArray(view, True)
+                ' UBound + 1 matches a zero-based array: an upper bound of 10 fills sheet rows 1 to
+                ' 11.
+                excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
+                ' Here the date format goes on column 10 instead of column 8.
+                excel.Workbook.Worksheets(1).Cells(1, 10, UBound(tmp, 1) + 1, 10).Style.Numberformat.Format = StringTable.yl(-2089879178)
+                excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
+                excel.Save()
+                MsgBox("导出成功:" & file.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -160,10 +160,11 @@ Public NotInheritable Class SecondaryRecordGridForm
             view.DataSource = dtt
             tsbSave.Visible = False
             MsgBox("保存成功")
-            ResumeLayout()
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
+        Finally
+            ResumeLayout()
         End Try
     End Sub
 

@@ -43,25 +43,25 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
             End If
 
             If fi.Exists Then fi.Delete()
-            Dim pck As New OfficeOpenXml.ExcelPackage(fi)
-            pck.Workbook.Worksheets.Add("sheet1")
+            Using pck As New OfficeOpenXml.ExcelPackage(fi)
+                pck.Workbook.Worksheets.Add("sheet1")
 
 
-            '添加数据
+                '添加数据
 
-            Dim DatatoArray(,) As Object = DataHelper.GridToArray(DataGridView2, True)
+                Dim DatatoArray(,) As Object = DataHelper.GridToArray(DataGridView2, True)
 
-            ' UBound+1 turns zero-based bounds into row and column counts.
-            pck.Workbook.Worksheets(1).Cells(1, 1, UBound(DatatoArray) + 1, UBound(DatatoArray, 2) + 1).Value = DatatoArray
+                ' UBound+1 turns zero-based bounds into row and column counts.
+                pck.Workbook.Worksheets(1).Cells(1, 1, UBound(DatatoArray) + 1, UBound(DatatoArray, 2) + 1).Value = DatatoArray
 
-            ' Only column 8 gets the date-time format, so it must track the grid's column order.
-            pck.Workbook.Worksheets(1).Cells(1, 8, UBound(DatatoArray) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd HH:mm"
+                ' Only column 8 gets the date-time format, so it must track the grid's column order.
+                pck.Workbook.Worksheets(1).Cells(1, 8, UBound(DatatoArray) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd HH:mm"
 
-            pck.Workbook.Worksheets(1).Cells.AutoFitColumns() '自动调整列宽
+                pck.Workbook.Worksheets(1).Cells.AutoFitColumns() '自动调整列宽
 
-            pck.Save()
-            MsgBox("导出完成" + vbCrLf + fi.FullName)
-            pck.Dispose()
+                pck.Save()
+                MsgBox("导出完成" + vbCrLf + fi.FullName)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             ErrorLogger.LogException(ex)
@@ -116,6 +116,8 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
 
     Private Sub CheckSum(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            DataGridView2_MouseDown(sender, Nothing)
             Me.SuspendLayout()
             For Each row As DataGridViewRow In DataGridView2.Rows
                 ' A row with an order number but no product code aborts before any filling or

@@ -50,32 +50,32 @@ Partial Public Class StockListForm
             If exportFile.Exists Then
                 exportFile.Delete()
             End If
-            Dim Excel As New ExcelPackage(exportFile)
+            Using Excel As New ExcelPackage(exportFile)
 
-            Excel.Workbook.Worksheets.Add("Data")
-            Dim Worksheet = Excel.Workbook.Worksheets(1)
-
-
-            '将 DataGridView8 中的数据传入工作表
-            Dim objData(,) As Object
-
-            objData = DataHelper.GridToArray(DataGridView8, True)
-            Worksheet.Cells(1, 1, UBound(objData, 1) + 1, UBound(objData, 2) + 1).Value = objData
+                Excel.Workbook.Worksheets.Add("Data")
+                Dim Worksheet = Excel.Workbook.Worksheets(1)
 
 
-            ' Column 8 gets a date format. It must follow the value assignment, which covers the
-            ' same range.
-            Worksheet.Cells(1, 8, UBound(objData, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"    ' 单元格样式设置
+                '将 DataGridView8 中的数据传入工作表
+                Dim objData(,) As Object
 
-            '自动调整所有列的宽度，使其适应内容
-            Worksheet.Cells.AutoFitColumns()
+                objData = DataHelper.GridToArray(DataGridView8, True)
+                Worksheet.Cells(1, 1, UBound(objData, 1) + 1, UBound(objData, 2) + 1).Value = objData
 
-            '保存到指定路径
-            Excel.Save()
 
-            MsgBox("导出完成 " & exportFile.FullName)
-            '释放资源
-            Excel.Dispose()
+                ' Column 8 gets a date format. It must follow the value assignment, which covers the
+                ' same range.
+                Worksheet.Cells(1, 8, UBound(objData, 1) + 1, 8).Style.Numberformat.Format = "yyyy-MM-dd"    ' 单元格样式设置
+
+                '自动调整所有列的宽度，使其适应内容
+                Worksheet.Cells.AutoFitColumns()
+
+                '保存到指定路径
+                Excel.Save()
+
+                MsgBox("导出完成 " & exportFile.FullName)
+                '释放资源
+            End Using
 
         Catch ex As Exception
 
@@ -135,6 +135,8 @@ Partial Public Class StockListForm
     End Sub
     Private Sub YLSave2DB(sender As Object, e As EventArgs)
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            CompactEmptyRows(sender, Nothing)
 
             SuspendLayout()
 

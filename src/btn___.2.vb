@@ -56,8 +56,9 @@ Partial Public NotInheritable Class ExportForm
             For 表行号 = 0 To 原始表格.Rows.Count - 1
                 数据行 = 原始表格.Rows(表行号)
                 ' A unit price is only derived when quantity is nonzero and the price is empty, so
-                ' a price already entered is kept. Amount 120 and quantity 8 give 15.
-                If Not 数据行.IsNull("入库数量") AndAlso Convert.ToDouble(数据行("入库数量")) <> 0 Then
+                ' a price already entered is kept. Amount 120 and quantity 8 give 15. Deleted rows
+                ' are skipped because their values cannot be read.
+                If 数据行.RowState <> DataRowState.Deleted AndAlso Not 数据行.IsNull("入库数量") AndAlso Convert.ToDouble(数据行("入库数量")) <> 0 Then
                     If 数据行.IsNull("单价") Then
                         金额 = Convert.ToDouble(数据行("入库金额"))
                         数量 = Convert.ToDouble(数据行("入库数量"))
@@ -117,6 +118,8 @@ Partial Public NotInheritable Class DataEntryForm2
         Dim 新表格 As DataTable
         Dim 表格行 As DataGridViewRow
         Try
+            ' A press from the keyboard raises Click alone, without the MouseDown that trims.
+            清除多余空行(sender, Nothing)
             Me.SuspendLayout()
             Dim 结算日期 As Date
             For Each 表格行 In 数据表格.Rows

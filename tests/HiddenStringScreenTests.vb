@@ -48,6 +48,7 @@ Public Class HiddenStringScreenTests
         Press(Member(form, save))
         Assert.Equal(2, CType(grid.DataSource, DataTable).Rows.Count)
         Assert.Matches(HiddenString, MessageBoxes.Last)
+        AssertGridFollowsAResize(form, grid)
         For Each button In {add, export}
             MessageBoxes.Texts.Clear()
             Member(form, button).PerformClick()

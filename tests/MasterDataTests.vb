@@ -22,6 +22,7 @@ Public Class MasterDataTests
         Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
         Assert.Equal({2L, 1L}, Values(form.dgvTani, "序号"))
         Assert.Equal("Object reference not set to an instance of an object", MessageBoxes.Last)
+        Assert.StartsWith(form.dtpYearMonth.Value.ToString("yyyy年"), form.dtpYearMonth.Text)
     End Sub
 
     <Fact>
@@ -50,6 +51,21 @@ Public Class MasterDataTests
         form.btnGoToImport.PerformClick()
         Assert.Equal("-2089891508", MessageBoxes.Last)
         Assert.Equal({"L6", "L5"}, Query(Conn, "select 线号 from 配料 order by 序号 desc").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ProductsSaveStepsPriceStampAndCopyTheOutboundRows()
+        Execute(Conn, "insert into 购入信息 (落料日期, ""in"", 余量) values ('2026-12-01', '2026-11-01', 2.5), ('2026-12-01', '2026-10-01', null)")
+        Dim form As DataBrowserForm = Open(ApplicationHost.MainForm.ProductsForm)
+        ' As the load does once past its hidden column names.
+        form.dgvTani.AllowUserToAddRows = False
+        form.dgvTani.Rows(1).Cells("出库净数").Value = 12.5
+        form.FormatDateColumn()
+        form.LoadLatestValues()
+        form.SubtractColumns()
+        form.SaveRowsToDatabase()
+        Dim saved As DataRow = Query(Conn, "select 线号, ""in"", Weight from 出库信息").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"L1", form.dtpYearMonth.Value.ToString("yyyy-MM-dd HH:mm:ss"), 10R}, saved.ItemArray)
     End Sub
 
     <Fact>

@@ -92,6 +92,10 @@ Public Class StockDetailTests
         Assert.Equal(1002, CType(form.数据表格.DataSource, DataTable).Rows.Count)
         Press(form.SaveButton)
         Assert.Equal(2, CType(form.数据表格.DataSource, DataTable).Rows.Count)
+        ' From the keyboard a press raises Click alone, and the save trims all the same.
+        form.AddRowsButton.PerformClick()
+        form.SaveButton.PerformClick()
+        Assert.Equal(2, CType(form.数据表格.DataSource, DataTable).Rows.Count)
     End Sub
 
     <Fact>
@@ -146,6 +150,9 @@ Public Class MonthlyStockTakeTests
     <Fact>
     Public Sub ManualMonthEndClearsThePricesOfThePickedMonth()
         Execute(Biz, "update 原料入库登记单 set 库存单价 = 9")
+        MessageBoxes.Answers.Enqueue(DialogResult.Cancel)
+        Form.ContextMenuStrip.Items(0).PerformClick()
+        Assert.Equal({9R, 9R, 9R, 9R, 9R}, Prices())
         Form.ContextMenuStrip.Items(0).PerformClick()
         Assert.Equal({9R, DBNull.Value, DBNull.Value, DBNull.Value, 9R}, Prices())
         Assert.Equal("将删除当月月末库存！", MessageBoxes.Last)

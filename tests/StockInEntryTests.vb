@@ -36,6 +36,10 @@ Public Class StockInEntryTests
         Assert.Equal(5002, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
         Press(form._leftButton)
         Assert.Equal(2, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
+        ' From the keyboard a press raises Click alone, and the save trims all the same.
+        form._middleButton.PerformClick()
+        form._leftButton.PerformClick()
+        Assert.Equal(2, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
 
         form._rightButton.PerformClick()
         Assert.StartsWith("文件不存在", MessageBoxes.Last)
@@ -118,6 +122,7 @@ Public Class StockInEntryTests
         form.DataGridView1.Rows(0).Cells("商品名").Value = DBNull.Value
         Press(form.提交按钮)
         Assert.Equal("请选择商品名", MessageBoxes.Last)
+        AssertGridFollowsAResize(form, form.DataGridView1)
 
         form.DataGridView1.Rows(0).Cells("商品名").Value = "八角"
         Press(form.提交按钮)
