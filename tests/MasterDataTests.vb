@@ -102,6 +102,7 @@ Public Class MasterDataTests
         Assert.Equal(1002, table.Rows.Count)
         Press(form.SaveButton)
         Assert.Equal(2, CType(form.DataGridView8.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form.DataGridView8, form.SaveButton)
     End Sub
 
     <Fact>

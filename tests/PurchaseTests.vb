@@ -25,6 +25,7 @@ Public Class PurchaseTests
         Assert.Equal(5002, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
         MouseDownOn(form.FilterButton)
         Assert.Equal(2, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form.DataGrid, form.FilterButton)
 
         form.txtno.Text = "批次"
         form.ResetButton.PerformClick()
@@ -70,6 +71,7 @@ Public Class PurchaseTests
         table.Rows.Add(table.NewRow())
         MouseDownOn(form.SaveButton)
         Assert.Equal(2, CType(form.MainDataGrid.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form.MainDataGrid, form.SaveButton)
 
         Directory.CreateDirectory(Root & "\")
         form.txtno.Text = "进货"
@@ -123,6 +125,7 @@ Public Class ConsumptionTests
         Assert.Equal(appended, CType(grid.DataSource, DataTable).Rows.Count)
         MouseDownOn(form.Controls.Find("Button3", True)(0))
         Assert.Equal(2, CType(grid.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(grid, form.Controls.Find("Button3", True)(0))
 
         CType(form.Controls.Find("Button2", True)(0), Button).PerformClick()
         Dim file As String = MessageBoxes.Last.Substring(("导出完成" & vbCrLf).Length)

@@ -92,10 +92,7 @@ Public Class StockDetailTests
         Assert.Equal(1002, CType(form.数据表格.DataSource, DataTable).Rows.Count)
         Press(form.SaveButton)
         Assert.Equal(2, CType(form.数据表格.DataSource, DataTable).Rows.Count)
-        ' From the keyboard a press raises Click alone, and the save trims all the same.
-        form.AddRowsButton.PerformClick()
-        form.SaveButton.PerformClick()
-        Assert.Equal(2, CType(form.数据表格.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form.数据表格, form.SaveButton)
     End Sub
 
     <Fact>

@@ -36,10 +36,7 @@ Public Class StockInEntryTests
         Assert.Equal(5002, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
         Press(form._leftButton)
         Assert.Equal(2, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
-        ' From the keyboard a press raises Click alone, and the save trims all the same.
-        form._middleButton.PerformClick()
-        form._leftButton.PerformClick()
-        Assert.Equal(2, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form._dataGrid, form._leftButton)
 
         form._rightButton.PerformClick()
         Assert.StartsWith("文件不存在", MessageBoxes.Last)
@@ -106,6 +103,7 @@ Public Class StockInEntryTests
         Assert.Equal(1002, CType(form.DataGridView1.DataSource, DataTable).Rows.Count)
         Press(form.提交按钮)
         Assert.Equal(2, CType(form.DataGridView1.DataSource, DataTable).Rows.Count)
+        AssertKeyboardSaveTrims(form.DataGridView1, form.提交按钮)
 
         Directory.CreateDirectory(ExportFolder)
         form.ExportButton.PerformClick()

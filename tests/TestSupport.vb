@@ -148,6 +148,16 @@ Public MustInherit Class ProgramTest
         item.PerformClick()
     End Sub
 
+    ''' <summary>A press of the save button from the keyboard raises Click alone: two added blank rows go all the same.</summary>
+    Protected Shared Sub AssertKeyboardSaveTrims(grid As DataGridView, save As Object)
+        Dim table As DataTable = grid.DataSource
+        Dim count As Integer = table.Rows.Count
+        table.Rows.Add(table.NewRow())
+        table.Rows.Add(table.NewRow())
+        save.PerformClick()
+        Assert.Equal(count, CType(grid.DataSource, DataTable).Rows.Count)
+    End Sub
+
     ''' <summary>Widens the window: its grid follows unless the window's layout was left suspended.</summary>
     Protected Shared Sub AssertGridFollowsAResize(form As Form, grid As DataGridView)
         form.Width += 40
