@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Runtime.CompilerServices
 Imports System.Threading
 
 Partial Public NotInheritable Class ErrorLogger
@@ -314,7 +315,7 @@ Partial Public NotInheritable Class ErrorLogger
     End Sub
 
     <Conditional("FAST_TRACE")>
-    Public Shared Sub WriteTrace(ByVal message As String, <MemberName> ByVal memberName As String, <FilePath> ByVal filePath As String, <LineNumber> ByVal lineNumber As Integer)
+    Public Shared Sub WriteTrace(ByVal message As String, <CallerMemberName> ByVal memberName As String, <CallerFilePath> ByVal filePath As String, <CallerLineNumber> ByVal lineNumber As Integer)
         If Not IsTraceEnabled() OrElse _messageQueue.IsAddingCompleted Then
             Return
         End If
@@ -413,25 +414,6 @@ Partial Public NotInheritable Class ErrorLogger
             'Ignore
         End Try
     End Sub
-
-#End Region
-
-#Region "Attributes"
-
-    <AttributeUsage(AttributeTargets.Parameter, Inherited:=False)>
-    Public NotInheritable Class MemberNameAttribute
-        Inherits Attribute
-    End Class
-
-    <AttributeUsage(AttributeTargets.Parameter, Inherited:=False)>
-    Public NotInheritable Class FilePathAttribute
-        Inherits Attribute
-    End Class
-
-    <AttributeUsage(AttributeTargets.Parameter, Inherited:=False)>
-    Public NotInheritable Class LineNumberAttribute
-        Inherits Attribute
-    End Class
 
 #End Region
 
