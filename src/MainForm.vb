@@ -4,7 +4,7 @@
 ''' </summary>
 Public NotInheritable Class MainForm
     ''' <summary>
-    ''' Must be True for the window to close; see ResetPro_FormClosing.
+    ''' Must be True for the window to close; see MainForm_FormClosing.
     ''' </summary>
     Dim ExitCommand As Boolean = False
 #Region "打开其它窗体"
@@ -83,41 +83,24 @@ Public NotInheritable Class MainForm
     ''' Closes each child form that is not yet disposed, then hides the menu and shows LoginForm.
     ''' The IsDisposed check keeps Close from being called on a form that is already disposed.
     ''' </summary>
-    Private Sub Btn4_Click(sender As Object, e As EventArgs) Handles 年终结算ToolStripMenuItem.Click
-        Dim IsOk As Boolean = ApplicationHost.MainForm.CustomerListForm.IsDisposed
-        If IsOk = False Then ApplicationHost.MainForm.CustomerListForm.Close()
-        Dim IsOk1 As Boolean = ApplicationHost.MainForm.AddCustomerForm.IsDisposed
-        If IsOk1 = False Then ApplicationHost.MainForm.AddCustomerForm.Close()
-        Dim IsOk2 As Boolean = ApplicationHost.MainForm.PurchaseEntryForm.IsDisposed
-        If IsOk2 = False Then ApplicationHost.MainForm.PurchaseEntryForm.Close()
-        Dim IsOk3 As Boolean = ApplicationHost.MainForm.PurchaseDetailForm.IsDisposed
-        If IsOk3 = False Then ApplicationHost.MainForm.PurchaseDetailForm.Close()
-        Dim IsOk4 As Boolean = ApplicationHost.MainForm.StockInQueryForm.IsDisposed
-        If IsOk4 = False Then ApplicationHost.MainForm.StockInQueryForm.Close()
-        Dim IsOk5 As Boolean = ApplicationHost.MainForm.StockInRecordForm.IsDisposed
-        If IsOk5 = False Then ApplicationHost.MainForm.StockInRecordForm.Close()
-        Dim IsOk6 As Boolean = ApplicationHost.MainForm.StockInForm.IsDisposed
-        If IsOk6 = False Then ApplicationHost.MainForm.StockInForm.Close()
-        Dim IsOk7 As Boolean = ApplicationHost.MainForm.LooseShipmentForm.IsDisposed
-        If IsOk7 = False Then ApplicationHost.MainForm.LooseShipmentForm.Close()
-        Dim IsOk8 As Boolean = ApplicationHost.MainForm.WholeShipmentForm.IsDisposed
-        If IsOk8 = False Then ApplicationHost.MainForm.WholeShipmentForm.Close()
-        Dim IsOk9 As Boolean = ApplicationHost.MainForm.ShipmentEntryForm.IsDisposed
-        If IsOk9 = False Then ApplicationHost.MainForm.ShipmentEntryForm.Close()
-        Dim IsOk10 As Boolean = ApplicationHost.MainForm.ShipmentDetailForm.IsDisposed
-        If IsOk10 = False Then ApplicationHost.MainForm.ShipmentDetailForm.Close()
-        Dim IsOk11 As Boolean = ApplicationHost.MainForm.StockAlarmForm.IsDisposed
-        If IsOk11 = False Then ApplicationHost.MainForm.StockAlarmForm.Close()
-        Dim IsOk12 As Boolean = ApplicationHost.MainForm.SingleMonthStatisticsForm.IsDisposed
-        If IsOk12 = False Then ApplicationHost.MainForm.SingleMonthStatisticsForm.Close()
-        Dim IsOk13 As Boolean = ApplicationHost.MainForm.MonthStatisticsForm.IsDisposed
-        If IsOk13 = False Then ApplicationHost.MainForm.MonthStatisticsForm.Close()
-        Dim IsOk14 As Boolean = ApplicationHost.MainForm.PasswordDecryptForm.IsDisposed
-        If IsOk14 = False Then ApplicationHost.MainForm.PasswordDecryptForm.Close()
-        Dim IsOk15 As Boolean = ApplicationHost.MainForm.QueryForm.IsDisposed
-        If IsOk15 = False Then ApplicationHost.MainForm.QueryForm.Close()
-        Dim IsOk16 As Boolean = ApplicationHost.MainForm.DecryptRestoreForm.IsDisposed
-        If IsOk16 = False Then ApplicationHost.MainForm.DecryptRestoreForm.Close()
+    Private Sub 年终结算_Click(sender As Object, e As EventArgs) Handles 年终结算ToolStripMenuItem.Click
+        If Not ApplicationHost.MainForm.CustomerListForm.IsDisposed Then ApplicationHost.MainForm.CustomerListForm.Close()
+        If Not ApplicationHost.MainForm.AddCustomerForm.IsDisposed Then ApplicationHost.MainForm.AddCustomerForm.Close()
+        If Not ApplicationHost.MainForm.PurchaseEntryForm.IsDisposed Then ApplicationHost.MainForm.PurchaseEntryForm.Close()
+        If Not ApplicationHost.MainForm.PurchaseDetailForm.IsDisposed Then ApplicationHost.MainForm.PurchaseDetailForm.Close()
+        If Not ApplicationHost.MainForm.StockInQueryForm.IsDisposed Then ApplicationHost.MainForm.StockInQueryForm.Close()
+        If Not ApplicationHost.MainForm.StockInRecordForm.IsDisposed Then ApplicationHost.MainForm.StockInRecordForm.Close()
+        If Not ApplicationHost.MainForm.StockInForm.IsDisposed Then ApplicationHost.MainForm.StockInForm.Close()
+        If Not ApplicationHost.MainForm.LooseShipmentForm.IsDisposed Then ApplicationHost.MainForm.LooseShipmentForm.Close()
+        If Not ApplicationHost.MainForm.WholeShipmentForm.IsDisposed Then ApplicationHost.MainForm.WholeShipmentForm.Close()
+        If Not ApplicationHost.MainForm.ShipmentEntryForm.IsDisposed Then ApplicationHost.MainForm.ShipmentEntryForm.Close()
+        If Not ApplicationHost.MainForm.ShipmentDetailForm.IsDisposed Then ApplicationHost.MainForm.ShipmentDetailForm.Close()
+        If Not ApplicationHost.MainForm.StockAlarmForm.IsDisposed Then ApplicationHost.MainForm.StockAlarmForm.Close()
+        If Not ApplicationHost.MainForm.SingleMonthStatisticsForm.IsDisposed Then ApplicationHost.MainForm.SingleMonthStatisticsForm.Close()
+        If Not ApplicationHost.MainForm.MonthStatisticsForm.IsDisposed Then ApplicationHost.MainForm.MonthStatisticsForm.Close()
+        If Not ApplicationHost.MainForm.PasswordDecryptForm.IsDisposed Then ApplicationHost.MainForm.PasswordDecryptForm.Close()
+        If Not ApplicationHost.MainForm.QueryForm.IsDisposed Then ApplicationHost.MainForm.QueryForm.Close()
+        If Not ApplicationHost.MainForm.DecryptRestoreForm.IsDisposed Then ApplicationHost.MainForm.DecryptRestoreForm.Close()
         Me.Hide()
         ApplicationHost.MainForm.LoginForm.Show()
     End Sub
@@ -126,7 +109,7 @@ Public NotInheritable Class MainForm
     ''' Closing is cancelled unless ExitCommand is True, so the window stays alive and can only be
     ''' hidden.
     ''' </summary>
-    Private Sub ResetPro_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If ExitCommand = True Then
             Return
         Else
@@ -135,19 +118,19 @@ Public NotInheritable Class MainForm
     End Sub
     ''' <summary>
     ''' Returns a boxed Boolean that is True only when the latest AddTime in OutPutList is in
-    ''' December. An empty table or a NULL result gives False. YEAR is the selected item of
+    ''' December. An empty table or a NULL result gives False. 账户 is the selected item of
     ''' cbx_UserNames, so the database path depends on that choice. The selection must be set, or
     ''' ToString is called on Nothing.
     ''' </summary>
-    Function CheckHBDNOW() As Object
-        Dim ThisYear As Boolean = False
+    Function LatestShipmentInDecember() As Object
+        Dim InDecember As Boolean = False
         '赋值传递
-        Dim YEAR As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
+        Dim 账户 As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
         '连接数据库
         Dim st从ConText连接数据库 As String = "Data Source="
-        Dim st文件文件夹路径 As String = "<目录前缀>" + YEAR + "<目录后缀>"
+        Dim st文件文件夹路径 As String = "<目录前缀>" + 账户 + "<目录后缀>"
         Dim st文件后缀名称 As String = "数据库文件"
-        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + YEAR + st文件后缀名称
+        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + 账户 + st文件后缀名称
         Dim st文件名称带后缀 As String = st从ConText连接数据库 + st文件文件路径
         Dim st文件路径和密码 As String = ";Password=<数据库密码>"
         Dim ConText连接数据库 As String = st文件名称带后缀 + st文件路径和密码
@@ -159,24 +142,24 @@ Public NotInheritable Class MainForm
                     '返回时间表内提取的时间值
                     Dim NowTime As Date = CDate(Result4GetNowTime)
                     If NowTime.Month = 12 Then
-                        ThisYear = True
+                        InDecember = True
                     End If
                 End If
             End Using
         End Using
-        Return ThisYear
+        Return InDecember
     End Function
     ''' <summary>
     ''' Copies the user's database file into 产品数据库 under the startup folder. The copy is named from
-    ''' YEAR and the current time to the second.
+    ''' 账户 and the current time to the second.
     ''' </summary>
-    Public Sub BackdataPRO()
+    Public Sub BackupDatabaseFile()
         '赋值传递
-        Dim YEAR As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
-        Dim st文件文件夹路径 As String = "<目录前缀>" + YEAR + "<目录后缀>"
+        Dim 账户 As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
+        Dim st文件文件夹路径 As String = "<目录前缀>" + 账户 + "<目录后缀>"
         Dim st文件后缀名称 As String = "数据库文件"
-        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + YEAR + st文件后缀名称
-        Dim st备份文件的路径 As String = System.Windows.Forms.Application.StartupPath + "\产品数据库\" + YEAR + Now.ToString("yyyy年MM月dd日HH时mm分ss秒") + ".gzdb"
+        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + 账户 + st文件后缀名称
+        Dim st备份文件的路径 As String = System.Windows.Forms.Application.StartupPath + "\产品数据库\" + 账户 + Now.ToString("yyyy年MM月dd日HH时mm分ss秒") + ".gzdb"
         ' File.Copy without overwrite throws if the target exists, so a file with the same name is
         ' deleted first.
         If System.IO.File.Exists(st备份文件的路径) Then
@@ -184,14 +167,14 @@ Public NotInheritable Class MainForm
         End If
         System.IO.File.Copy(st文件文件路径, st备份文件的路径)
     End Sub
-    Public Sub BackTableNowPro()
+    Public Sub CreateSettlementTable()
         '赋值传递
-        Dim YEAR As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
+        Dim 账户 As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
         '连接数据库
         Dim st从ConText连接数据库 As String = "Data Source="
-        Dim st文件文件夹路径 As String = "<目录前缀>" + YEAR + "<目录后缀>"
+        Dim st文件文件夹路径 As String = "<目录前缀>" + 账户 + "<目录后缀>"
         Dim st文件后缀名称 As String = "数据库文件"
-        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + YEAR + st文件后缀名称
+        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + 账户 + st文件后缀名称
         Dim st文件名称带后缀 As String = st从ConText连接数据库 + st文件文件路径
         Dim st文件路径和密码 As String = ";Password=<数据库密码>"
         Dim ConText连接数据库 As String = st文件名称带后缀 + st文件路径和密码
@@ -207,14 +190,14 @@ Public NotInheritable Class MainForm
     ''' Returns the latest AddTime in OutPutList. With no rows, DTM stays at the default Date in
     ''' year 1, which would make YearLater 2.
     ''' </summary>
-    Function CHECKHBDYEAR() As Object
+    Function LatestShipmentTime() As Object
         '赋值传递
-        Dim YEAR As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
+        Dim 账户 As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
         '连接数据库
         Dim st从ConText连接数据库 As String = "Data Source="
-        Dim st文件文件夹路径 As String = "<目录前缀>" + YEAR + "<目录后缀>"
+        Dim st文件文件夹路径 As String = "<目录前缀>" + 账户 + "<目录后缀>"
         Dim st文件后缀名称 As String = "数据库文件"
-        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + YEAR + st文件后缀名称
+        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + 账户 + st文件后缀名称
         Dim st文件名称带后缀 As String = st从ConText连接数据库 + st文件文件路径
         Dim st文件路径和密码 As String = ";Password=<数据库密码>"
         Dim ConText连接数据库 As String = st文件名称带后缀 + st文件路径和密码
@@ -236,27 +219,27 @@ Public NotInheritable Class MainForm
     ''' confirm, require the latest shipment to be in December, copy the database file, make sure
     ''' the settlement table exists, then copy every OutPutList row inside one transaction.
     ''' </summary>
-    Private Sub Btn4_Click_add(sender As Object, e As EventArgs) Handles GiveMeAHintOfStringToolStripMenuItem.Click
+    Private Sub 年终数据结算备份_Click(sender As Object, e As EventArgs) Handles GiveMeAHintOfStringToolStripMenuItem.Click
         Dim btn带取消选项 As MsgBoxResult = MsgBox("确定要进行年终数据结算么？当前操作系统会对数据库里的数据进行结算并备份，然后清空原来的进货、出货、入库等所有数据库里的数据", MsgBoxStyle.OkCancel)
         If btn带取消选项 = MsgBoxResult.Cancel Then Return
-        If CheckHBDNOW() = False Then
+        If LatestShipmentInDecember() = False Then
             MsgBox("年终结算向导:因新年初的时候必须月进货表中必须录入有上年度的进货数据，您所录入数据表中缺乏上半年的数据并且是该年度最后一个月份！想要进行年终结算，那么你必须先在12月份的月进货量中进行数据录入！录入标准：根据当年12月份出货量，然后加上明年预计的进货量，再加上本年度还剩下的库存，也就是你的12月份进货量，包含下一年度的库存数量，这是因为下一年度一月份的库存和进货数据都是由本年度的12月份数据来决定的。做这一步完成之后，才可以进行年终数据结算！", MsgBoxStyle.OkOnly)
             Return
         End If
         '赋值传递
-        Dim YEAR As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
+        Dim 账户 As String = ApplicationHost.MainForm.LoginForm.cbx_UserNames.SelectedItem.ToString
         '年终数据结算
-        BackdataPRO()
+        BackupDatabaseFile()
         '连接数据库
         Dim st从ConText连接数据库 As String = "Data Source="
-        Dim st文件文件夹路径 As String = "<目录前缀>" + YEAR + "<目录后缀>"
+        Dim st文件文件夹路径 As String = "<目录前缀>" + 账户 + "<目录后缀>"
         Dim st文件后缀名称 As String = "数据库文件"
-        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + YEAR + st文件后缀名称
+        Dim st文件文件路径 As String = st文件文件夹路径 + "<文件名前缀>" + 账户 + st文件后缀名称
         Dim st文件名称带后缀 As String = st从ConText连接数据库 + st文件文件路径
         Dim st文件路径和密码 As String = ";Password=<数据库密码>"
         Dim ConText连接数据库 As String = st文件名称带后缀 + st文件路径和密码
         ' The year of the latest AddTime plus one; a latest AddTime in year Y gives Y+1.
-        Dim YearLater As Long = CType(CDate(CHECKHBDYEAR()).Year + 1, Long)
+        Dim YearLater As Integer = CDate(LatestShipmentTime()).Year + 1
         Using Sqliteconn As New Data.SQLite.SQLiteConnection(ConText连接数据库)
             ' Fill opens and closes a closed connection by itself, so the rows are read here
             ' before Open below.
@@ -266,18 +249,18 @@ Public NotInheritable Class MainForm
             SqliteAdptAllTable.Fill(SqliteTable) '获取所有表格数据然后进行循环插入
             ' The table must exist before the inserts start. This call uses its own connection, so
             ' it runs before Sqliteconn is opened.
-            BackTableNowPro()
+            CreateSettlementTable()
             Sqliteconn.Open()
             Using trans As SQLite.SQLiteTransaction = Sqliteconn.BeginTransaction()
                 Try
                     Dim InserCmdHbd As New SQLite.SQLiteCommand(Sqliteconn)
                     '生成测试时间，格式化存放部分 
-                    Dim SSTRTIME As String = New DateTime(CType(YearLater, Integer), 1, 1, 0, 0, 1).ToString("yyyy-MM-dd HH:mm:ss")
+                    Dim SSTRTIME As String = New DateTime(YearLater, 1, 1, 0, 0, 1).ToString("yyyy-MM-dd HH:mm:ss")
                     For Each row As DataRow In SqliteTable.Rows  '进行循环数据录入
                         ' With no column list, values land by position. OutPutListIndex,
                         ' OutputMoney, OutputPrice, FileName, InofNot, UserName and AddTime fill
                         ' 序号, 出货总量, 出货总额, 进货总量, 进货总额, 出公司总量 and 录入时间, so the settlement time is
-                        ' the 录入时间. Reordering the columns in BackTableNowPro changes this mapping.
+                        ' the 录入时间. Reordering the columns in CreateSettlementTable changes this mapping.
                         InserCmdHbd.CommandText = "INSERT INTO 年结算记录 VALUES(@OutPutListIndex,@OutputMoney,@OutputPrice,@FileName,@InofNot,@UserName,@AddTime)"
                         ' One command is reused for every row; without clearing, each row would
                         ' add another set of parameters with the same names.
@@ -306,7 +289,7 @@ Public NotInheritable Class MainForm
     End Sub
 
     '窗体加载函数
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '窗体置中
         FormHelper.CenterForm(Me)
     End Sub
@@ -314,7 +297,7 @@ Public NotInheritable Class MainForm
     ''' Opens the spreadsheet in the 产品数据库 folder next to the executing assembly. A missing file
     ''' does nothing, and any error is shown in a message box.
     ''' </summary>
-    Private Sub ResetPro_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub MainForm_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
         Try
             Dim StartupPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             Dim FilePath As String = StartupPath + "\产品数据库\直播箱规格记录单.xlsx"
