@@ -1,19 +1,19 @@
 Partial Class UserListForm
    Inherits System.Windows.Forms.Form
 
-   Private Sub OnConfirmClick(sender As Object, e As EventArgs)
+   Private Sub OnEnterClick(sender As Object, e As EventArgs)
       Try
          ' A name and a selected entry are both needed before the file check runs.
          If Me.NameTextBox.Text = String.Empty OrElse Me.UserList.SelectedItem Is Nothing Then
             MsgBox(StringTable.GetText(-2089898019))
             Exit Sub
          End If
-         ' This shares its leading piece with DataHelper's connection string, and codetyeA shares
+         ' This shares its leading piece with DataHelper's connection string, and accountFile shares
          ' its suffix, so keep them in step.
-         Dim dataTableName = StringTable.GetText(-2089878790) & Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089897992)
-         Dim codetyeA As String = Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089878975)
+         Dim accountFolder = StringTable.GetText(-2089878790) & Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089897992)
+         Dim accountFile As String = Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089878975)
 
-         If Not DataHelper.FileExistsIn(dataTableName, codetyeA) Then
+         If Not DataHelper.FileExistsIn(accountFolder, accountFile) Then
             MsgBox(StringTable.GetText(-2089898238))
             Exit Sub
          End If
@@ -40,8 +40,8 @@ Partial Class UserListForm
             lsr.Add(sitem)
          Next
          ' With no entries left, the saved value becomes an empty string.
-         Dim NewcodeAA = String.Join(StringTable.GetText(-2089878798), lsr)
-         My.Settings.userNames = NewcodeAA
+         Dim joinedNames = String.Join(StringTable.GetText(-2089878798), lsr)
+         My.Settings.userNames = joinedNames
          '手动调用保存
          My.Settings.Save()
          MsgBox(StringTable.GetText(-2089898176))

@@ -26,12 +26,12 @@ Partial Class UserListForm
         Me.TableLayout = New System.Windows.Forms.TableLayoutPanel()
         Me.TitleLabel = New System.Windows.Forms.Label()
         Me.ButtonPanel = New System.Windows.Forms.Panel()
-        Me.ConfirmButton = New System.Windows.Forms.Button()
+        Me.RemoveButton = New System.Windows.Forms.Button()
         Me.NameTextBox = New System.Windows.Forms.TextBox()
         Me.NameLabel = New System.Windows.Forms.Label()
         Me.ListLabel = New System.Windows.Forms.Label()
         Me.UserList = New System.Windows.Forms.ListBox()
-        Me.ExitButton = New System.Windows.Forms.Button()
+        Me.EnterButton = New System.Windows.Forms.Button()
         Me.OpenButton = New System.Windows.Forms.Button()
         Me.TableLayout.SuspendLayout()
         Me.ButtonPanel.SuspendLayout()
@@ -44,7 +44,7 @@ Partial Class UserListForm
         Me.TableLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33334!))
         Me.TableLayout.Controls.Add(Me.TitleLabel, 0, 0)
         Me.TableLayout.Controls.Add(Me.ButtonPanel, 0, 2)
-        Me.TableLayout.Controls.Add(Me.ExitButton, 0, 1)
+        Me.TableLayout.Controls.Add(Me.EnterButton, 0, 1)
         Me.TableLayout.Controls.Add(Me.OpenButton, 1, 1)
         Me.TableLayout.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayout.Location = New System.Drawing.Point(0, 0)
@@ -71,7 +71,7 @@ Partial Class UserListForm
         'panel1
         '
         Me.TableLayout.SetColumnSpan(Me.ButtonPanel, 2)
-        Me.ButtonPanel.Controls.Add(Me.ConfirmButton)
+        Me.ButtonPanel.Controls.Add(Me.RemoveButton)
         Me.ButtonPanel.Controls.Add(Me.NameTextBox)
         Me.ButtonPanel.Controls.Add(Me.NameLabel)
         Me.ButtonPanel.Controls.Add(Me.ListLabel)
@@ -84,13 +84,13 @@ Partial Class UserListForm
         '
         'button1
         '
-        Me.ConfirmButton.Font = New System.Drawing.Font("微软雅黑", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ConfirmButton.Location = New System.Drawing.Point(556, 113)
-        Me.ConfirmButton.Name = "button1"
-        Me.ConfirmButton.Size = New System.Drawing.Size(122, 23)
-        Me.ConfirmButton.TabIndex = 12
-        Me.ConfirmButton.Text = "button1"
-        Me.ConfirmButton.UseVisualStyleBackColor = True
+        Me.RemoveButton.Font = New System.Drawing.Font("微软雅黑", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.RemoveButton.Location = New System.Drawing.Point(556, 113)
+        Me.RemoveButton.Name = "button1"
+        Me.RemoveButton.Size = New System.Drawing.Size(122, 23)
+        Me.RemoveButton.TabIndex = 12
+        Me.RemoveButton.Text = "button1"
+        Me.RemoveButton.UseVisualStyleBackColor = True
         '
         'textBox2
         '
@@ -131,15 +131,15 @@ Partial Class UserListForm
         '
         'button3
         '
-        Me.ExitButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ExitButton.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ExitButton.Location = New System.Drawing.Point(70, 146)
-        Me.ExitButton.Margin = New System.Windows.Forms.Padding(70, 17, 70, 17)
-        Me.ExitButton.Name = "button3"
-        Me.ExitButton.Size = New System.Drawing.Size(206, 52)
-        Me.ExitButton.TabIndex = 2
-        Me.ExitButton.Text = "button3"
-        Me.ExitButton.UseVisualStyleBackColor = True
+        Me.EnterButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.EnterButton.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.EnterButton.Location = New System.Drawing.Point(70, 146)
+        Me.EnterButton.Margin = New System.Windows.Forms.Padding(70, 17, 70, 17)
+        Me.EnterButton.Name = "button3"
+        Me.EnterButton.Size = New System.Drawing.Size(206, 52)
+        Me.EnterButton.TabIndex = 2
+        Me.EnterButton.Text = "button3"
+        Me.EnterButton.UseVisualStyleBackColor = True
         '
         'button2
         '
@@ -174,11 +174,11 @@ Partial Class UserListForm
     Friend WithEvents TableLayout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents OpenButton As System.Windows.Forms.Button
-    Friend WithEvents ExitButton As System.Windows.Forms.Button
+    Friend WithEvents EnterButton As System.Windows.Forms.Button
     Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents UserList As System.Windows.Forms.ListBox
     Friend WithEvents ListLabel As System.Windows.Forms.Label
     Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents RemoveButton As System.Windows.Forms.Button
 End Class

@@ -9,8 +9,8 @@ Public NotInheritable Class UserListForm
         InitializeComponent()
 
         ' 在 InitializeComponent() 调用之后添加任何初始化。
-        AddHandler ExitButton.Click, AddressOf OnConfirmClick
-        AddHandler ConfirmButton.Click, AddressOf OnRemoveUserClick
+        AddHandler EnterButton.Click, AddressOf OnEnterClick
+        AddHandler RemoveButton.Click, AddressOf OnRemoveUserClick
     End Sub
 
     Private Sub OpenNextForm(ByVal sender As Object, ByVal e As EventArgs) Handles OpenButton.Click

@@ -18,31 +18,31 @@ Public Class StartTests
 
     <Fact>
     Public Sub RemovingTheSelectedAccountSavesTheShorterList()
-        My.Forms.UserListForm.ConfirmButton.PerformClick()
+        My.Forms.UserListForm.RemoveButton.PerformClick()
         Assert.Equal({"乙仓"}, My.Forms.UserListForm.UserList.Items.Cast(Of String)())
         Assert.Equal("乙仓", My.Settings.userNames)
         Assert.Equal("-2089898176", MessageBoxes.Last)
 
         My.Forms.UserListForm.UserList.SelectedItem = Nothing
-        My.Forms.UserListForm.ConfirmButton.PerformClick()
+        My.Forms.UserListForm.RemoveButton.PerformClick()
         Assert.Equal("-2089898135", MessageBoxes.Last)
     End Sub
 
     <Fact>
     Public Sub EnteringNeedsANameASelectionAndTheAccountFile()
         My.Forms.UserListForm.NameTextBox.Text = ""
-        My.Forms.UserListForm.ExitButton.PerformClick()
+        My.Forms.UserListForm.EnterButton.PerformClick()
         Assert.Equal("-2089898019", MessageBoxes.Last)
 
         My.Forms.UserListForm.NameTextBox.Text = "张三"
-        My.Forms.UserListForm.ExitButton.PerformClick()
+        My.Forms.UserListForm.EnterButton.PerformClick()
         Assert.Equal("-2089898238", MessageBoxes.Last)
         Assert.True(My.Forms.UserListForm.Visible)
 
         Dim folder As String = "-2089878790" & Account & "-2089897992"
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, Account & "-2089878975"), "")
-        My.Forms.UserListForm.ExitButton.PerformClick()
+        My.Forms.UserListForm.EnterButton.PerformClick()
         Assert.False(My.Forms.UserListForm.Visible)
         Assert.True(My.Forms.MainForm.Visible)
     End Sub
