@@ -27,12 +27,12 @@ Partial Class MonthlyReportForm
         Me.MonthPicker = New System.Windows.Forms.DateTimePicker()
         Me.MonthLabel = New System.Windows.Forms.Label()
         Me.TitleLabel = New System.Windows.Forms.Label()
-        Me.ClearButton = New System.Windows.Forms.Button()
-        Me.ContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StockTakeButton = New System.Windows.Forms.Button()
+        Me.MonthEndMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.MonthEndMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BackButton = New System.Windows.Forms.Button()
         Me.HintLabel = New System.Windows.Forms.Label()
-        Me.ContextMenu.SuspendLayout()
+        Me.MonthEndMenu.SuspendLayout()
         Me.SuspendLayout()
         '
         'MonthPicker
@@ -59,7 +59,7 @@ Partial Class MonthlyReportForm
         'TitleLabel
         '
         Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.ContextMenuStrip = Me.ContextMenu
+        Me.TitleLabel.ContextMenuStrip = Me.MonthEndMenu
         Me.TitleLabel.Font = New System.Drawing.Font("SimSun", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.TitleLabel.Location = New System.Drawing.Point(80, 21)
         Me.TitleLabel.Name = "TitleLabel"
@@ -67,27 +67,27 @@ Partial Class MonthlyReportForm
         Me.TitleLabel.TabIndex = 2
         Me.TitleLabel.Text = "月度盘点"
         '
-        'ClearButton
+        'StockTakeButton
         '
-        Me.ClearButton.Font = New System.Drawing.Font("SimSun", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ClearButton.Location = New System.Drawing.Point(6, 198)
-        Me.ClearButton.Name = "盘点"
-        Me.ClearButton.Size = New System.Drawing.Size(88, 32)
-        Me.ClearButton.TabIndex = 3
-        Me.ClearButton.Text = "盘点"
-        Me.ClearButton.UseVisualStyleBackColor = True
+        Me.StockTakeButton.Font = New System.Drawing.Font("SimSun", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.StockTakeButton.Location = New System.Drawing.Point(6, 198)
+        Me.StockTakeButton.Name = "盘点"
+        Me.StockTakeButton.Size = New System.Drawing.Size(88, 32)
+        Me.StockTakeButton.TabIndex = 3
+        Me.StockTakeButton.Text = "盘点"
+        Me.StockTakeButton.UseVisualStyleBackColor = True
         '
-        'ContextMenu
+        'MonthEndMenu
         '
-        Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveMenuItem})
-        Me.ContextMenu.Name = "ContextMenu"
-        Me.ContextMenu.Size = New System.Drawing.Size(161, 26)
+        Me.MonthEndMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MonthEndMenuItem})
+        Me.MonthEndMenu.Name = "ContextMenu"
+        Me.MonthEndMenu.Size = New System.Drawing.Size(161, 26)
         '
-        'SaveMenuItem
+        'MonthEndMenuItem
         '
-        Me.SaveMenuItem.Name = "SaveMenuItem"
-        Me.SaveMenuItem.Size = New System.Drawing.Size(160, 22)
-        Me.SaveMenuItem.Text = "手动执行月末处理"
+        Me.MonthEndMenuItem.Name = "SaveMenuItem"
+        Me.MonthEndMenuItem.Size = New System.Drawing.Size(160, 22)
+        Me.MonthEndMenuItem.Text = "手动执行月末处理"
         '
         'BackButton
         '
@@ -119,7 +119,7 @@ Partial Class MonthlyReportForm
         Me.ClientSize = New System.Drawing.Size(261, 251)
         Me.Controls.Add(Me.HintLabel)
         Me.Controls.Add(Me.BackButton)
-        Me.Controls.Add(Me.ClearButton)
+        Me.Controls.Add(Me.StockTakeButton)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.MonthLabel)
         Me.Controls.Add(Me.MonthPicker)
@@ -128,7 +128,7 @@ Partial Class MonthlyReportForm
         Me.MaximumSize = New System.Drawing.Size(277, 290)
         Me.Name = "月度盘点"
         Me.Text = "月度盘点"
-        Me.ContextMenu.ResumeLayout(False)
+        Me.MonthEndMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -136,9 +136,9 @@ Partial Class MonthlyReportForm
     Friend WithEvents MonthPicker As System.Windows.Forms.DateTimePicker
     Friend WithEvents MonthLabel As System.Windows.Forms.Label
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
-    Friend WithEvents ClearButton As System.Windows.Forms.Button
+    Friend WithEvents StockTakeButton As System.Windows.Forms.Button
     Friend WithEvents BackButton As System.Windows.Forms.Button
-    Friend WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthEndMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MonthEndMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HintLabel As System.Windows.Forms.Label
 End Class

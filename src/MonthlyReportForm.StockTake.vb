@@ -5,8 +5,8 @@ Partial Public NotInheritable Class MonthlyReportForm
     Inherits Form
 
     ''' <summary>
-    ''' If ValidateNegativeAmounts returns True, the run stops before month data is cleared and
-    ''' before the backup is made.
+    ''' If ValidateNegativeAmounts returns True, the run stops before the stocked receipts are
+    ''' priced and before the backup is made.
     ''' </summary>
     Private Sub RunSyncAndCopy(sender As Object, e As EventArgs)
         Dim 货品专属库文件名 As String
@@ -22,7 +22,7 @@ Partial Public NotInheritable Class MonthlyReportForm
             If ValidateNegativeAmounts() Then
                 Exit Sub
             End If
-            ClearMonthData()
+            PriceStockedReceipts()
             货品专属库文件名 = MainForm.DatabaseSelector.SelectedItem.ToString
             货品专属库地址 = 原料库文件夹 + 货品专属库文件名 + "\"
             数据库地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"

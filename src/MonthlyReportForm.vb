@@ -7,8 +7,8 @@ Imports System.Data.SQLite
 Partial Public NotInheritable Class MonthlyReportForm
     Public Sub New()
         InitializeComponents()
-        Me.ContextMenuStrip = Me.ContextMenu
-        AddHandler ClearButton.Click, AddressOf RunSyncAndCopy
+        Me.ContextMenuStrip = Me.MonthEndMenu
+        AddHandler StockTakeButton.Click, AddressOf RunSyncAndCopy
     End Sub
 
     ''' <summary>
@@ -29,7 +29,7 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' is set. Earlier months are included, rows with a null quantity are skipped, and the whole
     ''' run commits or rolls back as one.
     ''' </summary>
-    Public Sub ClearMonthData()
+    Public Sub PriceStockedReceipts()
         ' An item must be selected; a null SelectedItem makes ToString throw.
         Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
@@ -161,14 +161,14 @@ Partial Public NotInheritable Class MonthlyReportForm
     ''' MouseDown runs before Click, so the label shows as the press starts and is not hidden here
     ''' again.
     ''' </summary>
-    Private Sub OnClearMouseDown(sender As Object, e As MouseEventArgs) Handles ClearButton.MouseDown
+    Private Sub OnStockTakeMouseDown(sender As Object, e As MouseEventArgs) Handles StockTakeButton.MouseDown
         HintLabel.Visible = True
     End Sub
     ''' <summary>
     ''' Sets unit prices to null only for receipts inside the picked month, from the first at
     ''' midnight to 23:59:59 on the last day.
     ''' </summary>
-    Public Sub ResetMonthData()
+    Public Sub ClearMonthPrices()
         Dim baseName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString()
         Dim folderName As String = "db\" + baseName + "\"
         Dim bizName As String = folderName + "biz\" + baseName + "_biz.db"
@@ -212,10 +212,10 @@ Partial Public NotInheritable Class MonthlyReportForm
             End Using
         End Using
     End Sub
-    Private Sub OnSaveMenuClick(sender As Object, e As EventArgs) Handles SaveMenuItem.Click
+    Private Sub OnMonthEndMenuClick(sender As Object, e As EventArgs) Handles MonthEndMenuItem.Click
         ' Asked first; Cancel leaves the month's prices as they are.
         If MsgBox("将删除当月月末库存！", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-            ResetMonthData()
+            ClearMonthPrices()
         End If
     End Sub
 

@@ -133,14 +133,14 @@ Public Class MonthlyStockTakeTests
 
     <Fact>
     Public Sub StockTakeRunsTheMonthEndAloneAndStopsAtItsFirstHiddenStepBeforePricing()
-        Form.ClearButton.PerformClick()
+        Form.StockTakeButton.PerformClick()
         Assert.Equal({DBNull.Value, DBNull.Value, DBNull.Value, 7.5R, DBNull.Value}, Prices())
         Assert.StartsWith("处理失败：Invalid ConnectionString format", Assert.Single(MessageBoxes.Texts))
     End Sub
 
     <Fact>
     Public Sub PricingCoversEveryReceiptUpToMonthEndThatHasStock()
-        Form.ClearMonthData()
+        Form.PriceStockedReceipts()
         Assert.Equal({0R, 0R, DBNull.Value, 7.5R, DBNull.Value}, Prices())
     End Sub
 
