@@ -39,7 +39,7 @@ Partial Public Class DataBrowserForm
         '创建 ExcelPackage 实例
         Try
             Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
+            Dim dataPath As String = 小料文件夹 & DBname
             ' One file per day: Text2 plus the yyyy_MM_dd date, so exporting again the same day
             ' overwrites it.
             Dim exportFile As New FileInfo(dataPath & "\" & Text2.Text & Now.ToString("yyyy_MM_dd") & ".xlsx")
@@ -86,7 +86,7 @@ Partial Public Class DataBrowserForm
     Sub LoadGridFromDatabase()
         Try
             Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
+            Dim dataPath As String = 小料文件夹 & DBname
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"
             Dim sql As String = "select * from 配料 ORDER BY ABS(序号) desc "

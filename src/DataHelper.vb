@@ -8,6 +8,10 @@ Module DataHelper
     ''' 原料库根目录：每个货品专属库在 原料库文件夹 & 库名 & "\数据\" & 库名 & ".db"，导出在 库名 & "\导出"
     ''' </summary>
     Public 原料库文件夹 As String = "D:\原料库进销存\"
+    ''' <summary>
+    ''' 数据根目录：产品库与库存表都在 小料文件夹 & 账户名 & "\" & 账户名 & ".db"
+    ''' </summary>
+    Public 小料文件夹 As String = "小料\"
     Public SettingEntries As List(Of DetailRecord)
 
 

@@ -7,11 +7,6 @@ Partial Public NotInheritable Class ErrorLogger
 #Region "Private Fields"
 
     ''' <summary>
-    ''' 数据根目录：产品库与库存表都在 通用公用变量 & 账户名 & "\" & 账户名 & ".db"
-    ''' </summary>
-    Public Shared 通用公用变量 As String = "小料\"
-
-    ''' <summary>
     ''' 日志目录
     ''' </summary>
     Private Shared _logDirectory As String

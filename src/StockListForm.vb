@@ -41,7 +41,7 @@ Partial Public Class StockListForm
         '创建 ExcelPackage 实例
         Try
             Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
+            Dim dataPath As String = 小料文件夹 & DBname
             Dim exportFile As New FileInfo(dataPath & "\" & Text2.Text & Now.ToString("yyyy_MM_dd") & ".xlsx")
             If Not Directory.Exists(dataPath) Then
                 MsgBox("数据库目录不存在" & dataPath)
@@ -89,7 +89,7 @@ Partial Public Class StockListForm
         Try
 
             Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
+            Dim dataPath As String = 小料文件夹 & DBname
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"
             Dim sql As String = "select *  from 原料库  ORDER BY ABS(序号) desc"
@@ -218,7 +218,7 @@ Partial Public Class StockListForm
 
         Try
             Dim DBname As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim dataPath As String = ErrorLogger.通用公用变量 & DBname & ""
+            Dim dataPath As String = 小料文件夹 & DBname
             Dim databasePath As String = dataPath & "\" & DBname & ".db"
             Dim sourceConnectionString As String = "Data Source=" + databasePath + ";Version=3;New=False;Compress=True;"
             Dim sql As String = "select *  from 原料库  ORDER BY ABS(序号) desc"
