@@ -25,30 +25,30 @@ Partial Class BulkEntryForm
         Me._components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BulkEntryForm))
         Me._mainLayout = New System.Windows.Forms.TableLayoutPanel()
-        Me._rightButton = New System.Windows.Forms.Button()
-        Me._middleButton = New System.Windows.Forms.Button()
+        Me._exportButton = New System.Windows.Forms.Button()
+        Me._appendButton = New System.Windows.Forms.Button()
         Me._titleLabel = New System.Windows.Forms.Label()
         Me._filterPanel = New System.Windows.Forms.Panel()
         Me._datePicker = New System.Windows.Forms.DateTimePicker()
-        Me.FractionsTextBox = New System.Windows.Forms.TextBox()
+        Me.ExportNameTextBox = New System.Windows.Forms.TextBox()
         Me._filterLabel = New System.Windows.Forms.Label()
-        Me._leftButton = New System.Windows.Forms.Button()
+        Me._saveButton = New System.Windows.Forms.Button()
         Me._dataGrid = New System.Windows.Forms.DataGridView()
         Me._busyLabel = New System.Windows.Forms.Label()
         Me._contextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me._firstMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._secondMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._thirdMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._newRecordMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._exportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._fullImportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me._menuSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me._fourthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._fifthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._sixthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._seventhMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._eighthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._ninthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._tenthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._eleventhMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._twelfthMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._productsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._inventoryMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._costsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._expiryMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._alertsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._suppliersMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._casesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._pepperTypesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._unitMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me._mainLayout.SuspendLayout()
         Me._filterPanel.SuspendLayout()
         CType(Me._dataGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -61,11 +61,11 @@ Partial Class BulkEntryForm
         Me._mainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me._mainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me._mainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
-        Me._mainLayout.Controls.Add(Me._rightButton, 2, 2)
-        Me._mainLayout.Controls.Add(Me._middleButton, 1, 2)
+        Me._mainLayout.Controls.Add(Me._exportButton, 2, 2)
+        Me._mainLayout.Controls.Add(Me._appendButton, 1, 2)
         Me._mainLayout.Controls.Add(Me._titleLabel, 0, 0)
         Me._mainLayout.Controls.Add(Me._filterPanel, 0, 1)
-        Me._mainLayout.Controls.Add(Me._leftButton, 0, 2)
+        Me._mainLayout.Controls.Add(Me._saveButton, 0, 2)
         Me._mainLayout.Controls.Add(Me._dataGrid, 0, 3)
         Me._mainLayout.Controls.Add(Me._busyLabel, 1, 4)
         Me._mainLayout.Dock = System.Windows.Forms.DockStyle.Fill
@@ -80,29 +80,29 @@ Partial Class BulkEntryForm
         Me._mainLayout.Size = New System.Drawing.Size(800, 621)
         Me._mainLayout.TabIndex = 0
         '
-        '_rightButton
+        '_exportButton
         '
-        Me._rightButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._rightButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me._rightButton.Location = New System.Drawing.Point(562, 80)
-        Me._rightButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
-        Me._rightButton.Name = "需要预警的商品"
-        Me._rightButton.Size = New System.Drawing.Size(208, 30)
-        Me._rightButton.TabIndex = 4
-        Me._rightButton.Text = "需要预警的商品"
-        Me._rightButton.UseVisualStyleBackColor = True
+        Me._exportButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._exportButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me._exportButton.Location = New System.Drawing.Point(562, 80)
+        Me._exportButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
+        Me._exportButton.Name = "需要预警的商品"
+        Me._exportButton.Size = New System.Drawing.Size(208, 30)
+        Me._exportButton.TabIndex = 4
+        Me._exportButton.Text = "需要预警的商品"
+        Me._exportButton.UseVisualStyleBackColor = True
         '
-        '_middleButton
+        '_appendButton
         '
-        Me._middleButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._middleButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me._middleButton.Location = New System.Drawing.Point(296, 80)
-        Me._middleButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
-        Me._middleButton.Name = "nearExpiryCasesButton"
-        Me._middleButton.Size = New System.Drawing.Size(206, 30)
-        Me._middleButton.TabIndex = 3
-        Me._middleButton.Text = "近30天指标有效期产品"
-        Me._middleButton.UseVisualStyleBackColor = True
+        Me._appendButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._appendButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me._appendButton.Location = New System.Drawing.Point(296, 80)
+        Me._appendButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
+        Me._appendButton.Name = "nearExpiryCasesButton"
+        Me._appendButton.Size = New System.Drawing.Size(206, 30)
+        Me._appendButton.TabIndex = 3
+        Me._appendButton.Text = "近30天指标有效期产品"
+        Me._appendButton.UseVisualStyleBackColor = True
         '
         '_titleLabel
         '
@@ -120,10 +120,10 @@ Partial Class BulkEntryForm
         '
         Me._mainLayout.SetColumnSpan(Me._filterPanel, 3)
         Me._filterPanel.Controls.Add(Me._datePicker)
-        Me._filterPanel.Controls.Add(Me.FractionsTextBox)
-        Me.FractionsTextBox.Location = New System.Drawing.Point(712, 5)
-        Me.FractionsTextBox.Name = "FractionsTextBox"
-        Me.FractionsTextBox.Size = New System.Drawing.Size(76, 21)
+        Me._filterPanel.Controls.Add(Me.ExportNameTextBox)
+        Me.ExportNameTextBox.Location = New System.Drawing.Point(712, 5)
+        Me.ExportNameTextBox.Name = "FractionsTextBox"
+        Me.ExportNameTextBox.Size = New System.Drawing.Size(76, 21)
         Me._filterPanel.Controls.Add(Me._filterLabel)
         Me._filterPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me._filterPanel.Location = New System.Drawing.Point(3, 42)
@@ -153,17 +153,17 @@ Partial Class BulkEntryForm
         Me._filterLabel.TabIndex = 0
         Me._filterLabel.Text = "今天的日期：2023年2月17日"
         '
-        '_leftButton
+        '_saveButton
         '
-        Me._leftButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._leftButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me._leftButton.Location = New System.Drawing.Point(30, 80)
-        Me._leftButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
-        Me._leftButton.Name = "内销收入成本单"
-        Me._leftButton.Size = New System.Drawing.Size(206, 30)
-        Me._leftButton.TabIndex = 2
-        Me._leftButton.Text = "内销收入成本单"
-        Me._leftButton.UseVisualStyleBackColor = True
+        Me._saveButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._saveButton.Font = New System.Drawing.Font("Microsoft YaHei UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me._saveButton.Location = New System.Drawing.Point(30, 80)
+        Me._saveButton.Margin = New System.Windows.Forms.Padding(30, 3, 30, 3)
+        Me._saveButton.Name = "内销收入成本单"
+        Me._saveButton.Size = New System.Drawing.Size(206, 30)
+        Me._saveButton.TabIndex = 2
+        Me._saveButton.Text = "内销收入成本单"
+        Me._saveButton.UseVisualStyleBackColor = True
         '
         '_dataGrid
         '
@@ -193,86 +193,86 @@ Partial Class BulkEntryForm
         '
         '_contextMenu
         '
-        Me._contextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._firstMenuItem, Me._secondMenuItem, Me._thirdMenuItem, Me._menuSeparator, Me._twelfthMenuItem, Me._fourthMenuItem, Me._fifthMenuItem, Me._sixthMenuItem, Me._seventhMenuItem, Me._eighthMenuItem, Me._ninthMenuItem, Me._tenthMenuItem, Me._eleventhMenuItem})
+        Me._contextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._newRecordMenuItem, Me._exportMenuItem, Me._fullImportMenuItem, Me._menuSeparator, Me._unitMenuItem, Me._productsMenuItem, Me._inventoryMenuItem, Me._costsMenuItem, Me._expiryMenuItem, Me._alertsMenuItem, Me._suppliersMenuItem, Me._casesMenuItem, Me._pepperTypesMenuItem})
         Me._contextMenu.Name = "ListContextMenu"
         Me._contextMenu.Size = New System.Drawing.Size(221, 296)
         '
-        '_firstMenuItem
+        '_newRecordMenuItem
         '
-        Me._firstMenuItem.Name = "AddListItemToolStripMenuItem"
-        Me._firstMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._firstMenuItem.Text = "新建（生成一条新记录）"
+        Me._newRecordMenuItem.Name = "AddListItemToolStripMenuItem"
+        Me._newRecordMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._newRecordMenuItem.Text = "新建（生成一条新记录）"
         '
-        '_secondMenuItem
+        '_exportMenuItem
         '
-        Me._secondMenuItem.Name = "ExportToExcelToolStripMenuItem"
-        Me._secondMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._secondMenuItem.Text = "导出当前月份内容到Excel"
+        Me._exportMenuItem.Name = "ExportToExcelToolStripMenuItem"
+        Me._exportMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._exportMenuItem.Text = "导出当前月份内容到Excel"
         '
-        '_thirdMenuItem
+        '_fullImportMenuItem
         '
-        Me._thirdMenuItem.Name = "MakeUpYMInventoryToolStripMenuItem"
-        Me._thirdMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._thirdMenuItem.Text = "全量导入近三年所有进销存"
+        Me._fullImportMenuItem.Name = "MakeUpYMInventoryToolStripMenuItem"
+        Me._fullImportMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._fullImportMenuItem.Text = "全量导入近三年所有进销存"
         '
         '_menuSeparator
         '
         Me._menuSeparator.Name = "ToolStripSeparator1"
         Me._menuSeparator.Size = New System.Drawing.Size(217, 6)
         '
-        '_fourthMenuItem
+        '_productsMenuItem
         '
-        Me._fourthMenuItem.Name = "ProductsToolStripMenuItem"
-        Me._fourthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._fourthMenuItem.Text = "建立产品库"
+        Me._productsMenuItem.Name = "ProductsToolStripMenuItem"
+        Me._productsMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._productsMenuItem.Text = "建立产品库"
         '
-        '_fifthMenuItem
+        '_inventoryMenuItem
         '
-        Me._fifthMenuItem.Name = "InventoryToolStripMenuItem"
-        Me._fifthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._fifthMenuItem.Text = "建立库存表"
+        Me._inventoryMenuItem.Name = "InventoryToolStripMenuItem"
+        Me._inventoryMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._inventoryMenuItem.Text = "建立库存表"
         '
-        '_sixthMenuItem
+        '_costsMenuItem
         '
-        Me._sixthMenuItem.Name = "CostsToolStripMenuItem"
-        Me._sixthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._sixthMenuItem.Text = "生成收入成本单"
+        Me._costsMenuItem.Name = "CostsToolStripMenuItem"
+        Me._costsMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._costsMenuItem.Text = "生成收入成本单"
         '
-        '_seventhMenuItem
+        '_expiryMenuItem
         '
-        Me._seventhMenuItem.Name = "ExpireToolStripMenuItem"
-        Me._seventhMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._seventhMenuItem.Text = "即将到期产品表"
+        Me._expiryMenuItem.Name = "ExpireToolStripMenuItem"
+        Me._expiryMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._expiryMenuItem.Text = "即将到期产品表"
         '
-        '_eighthMenuItem
+        '_alertsMenuItem
         '
-        Me._eighthMenuItem.Name = "AlertsToolStripMenuItem"
-        Me._eighthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._eighthMenuItem.Text = "配置预警值"
+        Me._alertsMenuItem.Name = "AlertsToolStripMenuItem"
+        Me._alertsMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._alertsMenuItem.Text = "配置预警值"
         '
-        '_ninthMenuItem
+        '_suppliersMenuItem
         '
-        Me._ninthMenuItem.Name = "SuppliersToolStripMenuItem"
-        Me._ninthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._ninthMenuItem.Text = "供应商"
+        Me._suppliersMenuItem.Name = "SuppliersToolStripMenuItem"
+        Me._suppliersMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._suppliersMenuItem.Text = "供应商"
         '
-        '_tenthMenuItem
+        '_casesMenuItem
         '
-        Me._tenthMenuItem.Name = "CasesToolStripMenuItem"
-        Me._tenthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._tenthMenuItem.Text = "瓶子种类"
+        Me._casesMenuItem.Name = "CasesToolStripMenuItem"
+        Me._casesMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._casesMenuItem.Text = "瓶子种类"
         '
-        '_eleventhMenuItem
+        '_pepperTypesMenuItem
         '
-        Me._eleventhMenuItem.Name = "LapaoTypesToolStripMenuItem"
-        Me._eleventhMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._eleventhMenuItem.Text = "辣椒种类"
+        Me._pepperTypesMenuItem.Name = "LapaoTypesToolStripMenuItem"
+        Me._pepperTypesMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._pepperTypesMenuItem.Text = "辣椒种类"
         '
-        '_twelfthMenuItem
+        '_unitMenuItem
         '
-        Me._twelfthMenuItem.Name = "BulkMaterialTypesToolStripMenuItem"
-        Me._twelfthMenuItem.Size = New System.Drawing.Size(220, 22)
-        Me._twelfthMenuItem.Text = "单位：广东德赛"
+        Me._unitMenuItem.Name = "BulkMaterialTypesToolStripMenuItem"
+        Me._unitMenuItem.Size = New System.Drawing.Size(220, 22)
+        Me._unitMenuItem.Text = "单位：广东德赛"
         '
         'BulkEntryForm
         '
@@ -299,24 +299,24 @@ Partial Class BulkEntryForm
     Friend WithEvents _filterPanel As Panel
     Friend WithEvents _filterLabel As Label
     Friend WithEvents _datePicker As DateTimePicker
-    Friend WithEvents FractionsTextBox As TextBox
-    Friend WithEvents _leftButton As Button
-    Friend WithEvents _rightButton As Button
-    Friend WithEvents _middleButton As Button
+    Friend WithEvents ExportNameTextBox As TextBox
+    Friend WithEvents _saveButton As Button
+    Friend WithEvents _exportButton As Button
+    Friend WithEvents _appendButton As Button
     Friend WithEvents _dataGrid As DataGridView
     Friend WithEvents _contextMenu As ContextMenuStrip
-    Friend WithEvents _firstMenuItem As ToolStripMenuItem
-    Friend WithEvents _secondMenuItem As ToolStripMenuItem
-    Friend WithEvents _thirdMenuItem As ToolStripMenuItem
+    Friend WithEvents _newRecordMenuItem As ToolStripMenuItem
+    Friend WithEvents _exportMenuItem As ToolStripMenuItem
+    Friend WithEvents _fullImportMenuItem As ToolStripMenuItem
     Friend WithEvents _menuSeparator As ToolStripSeparator
-    Friend WithEvents _fourthMenuItem As ToolStripMenuItem
-    Friend WithEvents _fifthMenuItem As ToolStripMenuItem
-    Friend WithEvents _sixthMenuItem As ToolStripMenuItem
-    Friend WithEvents _seventhMenuItem As ToolStripMenuItem
-    Friend WithEvents _eighthMenuItem As ToolStripMenuItem
-    Friend WithEvents _ninthMenuItem As ToolStripMenuItem
-    Friend WithEvents _tenthMenuItem As ToolStripMenuItem
-    Friend WithEvents _eleventhMenuItem As ToolStripMenuItem
+    Friend WithEvents _productsMenuItem As ToolStripMenuItem
+    Friend WithEvents _inventoryMenuItem As ToolStripMenuItem
+    Friend WithEvents _costsMenuItem As ToolStripMenuItem
+    Friend WithEvents _expiryMenuItem As ToolStripMenuItem
+    Friend WithEvents _alertsMenuItem As ToolStripMenuItem
+    Friend WithEvents _suppliersMenuItem As ToolStripMenuItem
+    Friend WithEvents _casesMenuItem As ToolStripMenuItem
+    Friend WithEvents _pepperTypesMenuItem As ToolStripMenuItem
     Friend WithEvents _busyLabel As Label
-    Friend WithEvents _twelfthMenuItem As ToolStripMenuItem
+    Friend WithEvents _unitMenuItem As ToolStripMenuItem
 End Class

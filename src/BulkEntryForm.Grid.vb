@@ -48,7 +48,7 @@ Partial Public NotInheritable Class BulkEntryForm
 
             Dim db_str = My.Application.Info.DirectoryPath & "\database\" & sn_str & "\原料入库存管理"
 
-            Dim excelo_path = db_str & "\主表入库" & FractionsTextBox.Text & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
+            Dim excelo_path = db_str & "\主表入库" & ExportNameTextBox.Text & Now.ToString("yyyyMMddHHmmss") & ".xlsx"
             Dim fi As New System.IO.FileInfo(excelo_path)
 
             If Not System.IO.Directory.Exists(db_str) Then

@@ -8,9 +8,9 @@ Public NotInheritable Class BulkEntryForm
         ' MouseDown fires before Click, so FilterCompleteRows runs ahead of SaveChanges on a mouse
         ' press. Pressing the button from the keyboard raises Click alone, so SaveChanges runs that
         ' filter itself first.
-        AddHandler _leftButton.MouseDown, AddressOf FilterCompleteRows
-        AddHandler _leftButton.Click, AddressOf SaveChanges
-        AddHandler _middleButton.Click, AddressOf AppendBlankRows
+        AddHandler _saveButton.MouseDown, AddressOf FilterCompleteRows
+        AddHandler _saveButton.Click, AddressOf SaveChanges
+        AddHandler _appendButton.Click, AddressOf AppendBlankRows
         AddHandler _dataGrid.KeyDown, AddressOf HandlePasteKey
     End Sub
 
@@ -30,15 +30,15 @@ Public NotInheritable Class BulkEntryForm
         ApplicationHost.MainForm.Show()
     End Sub
 
-    Private Sub ShowBusyLabel(sender As Object, e As EventArgs) Handles _leftButton.MouseEnter
+    Private Sub ShowBusyLabel(sender As Object, e As EventArgs) Handles _saveButton.MouseEnter
         _busyLabel.Visible = True
     End Sub
 
-    Private Sub HideBusyLabel(sender As Object, e As EventArgs) Handles _leftButton.MouseLeave
+    Private Sub HideBusyLabel(sender As Object, e As EventArgs) Handles _saveButton.MouseLeave
         _busyLabel.Visible = False
     End Sub
 
-    Private Sub HandleRightButtonClick(sender As Object, e As EventArgs) Handles _rightButton.Click
+    Private Sub HandleExportButtonClick(sender As Object, e As EventArgs) Handles _exportButton.Click
         ExportToExcel()
     End Sub
 
@@ -78,59 +78,59 @@ Public NotInheritable Class BulkEntryForm
         End If
     End Sub
 
-    Private Sub HandleFirstMenuItemClick(sender As Object, e As EventArgs) Handles _firstMenuItem.Click
+    Private Sub HandleNewRecordMenuItemClick(sender As Object, e As EventArgs) Handles _newRecordMenuItem.Click
         ' The form is hidden rather than closed, so FormClosing does not run: the adapter stays
         ' alive and the home form is not shown.
         Me.Hide()
         ApplicationHost.MainForm.NewRecordForm.Show()
     End Sub
 
-    Private Sub HandleSecondMenuItemClick(sender As Object, e As EventArgs) Handles _secondMenuItem.Click
+    Private Sub HandleExportMenuItemClick(sender As Object, e As EventArgs) Handles _exportMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.ExportForm.Show()
     End Sub
 
-    Private Sub HandleThirdMenuItemClick(sender As Object, e As EventArgs) Handles _thirdMenuItem.Click
+    Private Sub HandleFullImportMenuItemClick(sender As Object, e As EventArgs) Handles _fullImportMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.FullImportForm.Show()
     End Sub
 
-    Private Sub HandleFourthMenuItemClick(sender As Object, e As EventArgs) Handles _fourthMenuItem.Click
+    Private Sub HandleProductsMenuItemClick(sender As Object, e As EventArgs) Handles _productsMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.ProductsForm.Show()
     End Sub
 
-    Private Sub HandleFifthMenuItemClick(sender As Object, e As EventArgs) Handles _fifthMenuItem.Click
+    Private Sub HandleInventoryMenuItemClick(sender As Object, e As EventArgs) Handles _inventoryMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.InventoryForm.Show()
     End Sub
 
-    Private Sub HandleSixthMenuItemClick(sender As Object, e As EventArgs) Handles _sixthMenuItem.Click
+    Private Sub HandleCostsMenuItemClick(sender As Object, e As EventArgs) Handles _costsMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.CostsForm.Show()
     End Sub
 
-    Private Sub HandleSeventhMenuItemClick(sender As Object, e As EventArgs) Handles _seventhMenuItem.Click
+    Private Sub HandleExpiryMenuItemClick(sender As Object, e As EventArgs) Handles _expiryMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.ExpiryForm.Show()
     End Sub
 
-    Private Sub HandleEighthMenuItemClick(sender As Object, e As EventArgs) Handles _eighthMenuItem.Click
+    Private Sub HandleAlertsMenuItemClick(sender As Object, e As EventArgs) Handles _alertsMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.AlertsForm.Show()
     End Sub
 
-    Private Sub HandleNinthMenuItemClick(sender As Object, e As EventArgs) Handles _ninthMenuItem.Click
+    Private Sub HandleSuppliersMenuItemClick(sender As Object, e As EventArgs) Handles _suppliersMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.SuppliersForm.Show()
     End Sub
 
-    Private Sub HandleTenthMenuItemClick(sender As Object, e As EventArgs) Handles _tenthMenuItem.Click
+    Private Sub HandleCasesMenuItemClick(sender As Object, e As EventArgs) Handles _casesMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.CasesForm.Show()
     End Sub
 
-    Private Sub HandleEleventhMenuItemClick(sender As Object, e As EventArgs) Handles _eleventhMenuItem.Click
+    Private Sub HandlePepperTypesMenuItemClick(sender As Object, e As EventArgs) Handles _pepperTypesMenuItem.Click
         Me.Hide()
         ApplicationHost.MainForm.PepperTypesForm.Show()
     End Sub
@@ -150,7 +150,7 @@ Public NotInheritable Class BulkEntryForm
         Me.ResumeLayout()
     End Sub
 
-    Private Sub HandleTwelfthMenuItemClick(sender As Object, e As EventArgs) Handles _twelfthMenuItem.Click
+    Private Sub HandleUnitMenuItemClick(sender As Object, e As EventArgs) Handles _unitMenuItem.Click
 
     End Sub
 End Class

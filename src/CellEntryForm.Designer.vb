@@ -20,7 +20,7 @@ Partial Class CellEntryForm
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.提交按钮 = New System.Windows.Forms.Button()
         Me.AddRowsButton = New System.Windows.Forms.Button()
-        Me.FractionsTextBox = New System.Windows.Forms.TextBox()
+        Me.ExportNameTextBox = New System.Windows.Forms.TextBox()
         Me.ExportButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -54,11 +54,11 @@ Partial Class CellEntryForm
         Me.AddRowsButton.Text = "添加空行"
         Me.AddRowsButton.AutoSize = True
         '
-        'FractionsTextBox
+        'ExportNameTextBox
         '
-        Me.FractionsTextBox.Name = "FractionsTextBox"
-        Me.ButtonBar.Controls.Add(Me.FractionsTextBox)
-        Me.FractionsTextBox.Width = 160
+        Me.ExportNameTextBox.Name = "FractionsTextBox"
+        Me.ButtonBar.Controls.Add(Me.ExportNameTextBox)
+        Me.ExportNameTextBox.Width = 160
         '
         'ExportButton
         '
@@ -84,7 +84,7 @@ Partial Class CellEntryForm
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents 提交按钮 As System.Windows.Forms.Button
     Friend WithEvents AddRowsButton As System.Windows.Forms.Button
-    Friend WithEvents FractionsTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ExportNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ExportButton As System.Windows.Forms.Button
     Private mydataadapter As System.Data.SQLite.SQLiteDataAdapter
 End Class

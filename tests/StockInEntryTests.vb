@@ -32,17 +32,17 @@ Public Class StockInEntryTests
         PasteInto(form._dataGrid, "7" & vbTab & "x" & Environment.NewLine & "8", 0, 9)
         Assert.Equal({7R, 8R}, Values(form._dataGrid, "数量"))
 
-        form._middleButton.PerformClick()
+        form._appendButton.PerformClick()
         Assert.Equal(5002, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
-        Press(form._leftButton)
+        Press(form._saveButton)
         Assert.Equal(2, CType(form._dataGrid.DataSource, DataTable).Rows.Count)
-        AssertKeyboardSaveTrims(form._dataGrid, form._leftButton)
+        AssertKeyboardSaveTrims(form._dataGrid, form._saveButton)
 
-        form._rightButton.PerformClick()
+        form._exportButton.PerformClick()
         Assert.StartsWith("文件不存在", MessageBoxes.Last)
         Directory.CreateDirectory(ExportFolder)
-        form.FractionsTextBox.Text = "检验"
-        form._rightButton.PerformClick()
+        form.ExportNameTextBox.Text = "检验"
+        form._exportButton.PerformClick()
         Dim file As String = MessageBoxes.Last.Substring("已保存到".Length)
         Dim cells = New ExcelPackage(New FileInfo(file)).Workbook.Worksheets("数据").Cells
         Assert.Equal("有效期", cells(1, 12).Value)
@@ -55,7 +55,7 @@ Public Class StockInEntryTests
     Public Sub BulkEntrySaveRefusesACodeWithoutAName()
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
         form._dataGrid.Rows(1).Cells("商品名").Value = DBNull.Value
-        Press(form._leftButton)
+        Press(form._saveButton)
         Assert.Equal("请选择商品名", MessageBoxes.Last)
     End Sub
 
@@ -63,7 +63,7 @@ Public Class StockInEntryTests
     Public Sub BulkEntrySaveFillsDateAndOperatorThenStopsAtTheLatestDate()
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
         form._dataGrid.Rows(0).Cells("入库日期").Value = DBNull.Value
-        Press(form._leftButton)
+        Press(form._saveButton)
         Assert.Equal(form._datePicker.Value.Date, CDate(form._dataGrid.Rows(0).Cells("入库日期").Value).Date)
         Assert.Equal("张三", form._dataGrid.Rows(1).Cells("经办人").Value)
         Assert.StartsWith("Invalid ConnectionString format", MessageBoxes.Last)
@@ -74,10 +74,10 @@ Public Class StockInEntryTests
         Dim form As BulkEntryForm = Open(ApplicationHost.MainForm.StockAlarmForm)
         Dim menu = ApplicationHost.MainForm
         Dim targets As New Dictionary(Of ToolStripMenuItem, Form) From {
-            {form._firstMenuItem, menu.NewRecordForm}, {form._secondMenuItem, menu.ExportForm}, {form._thirdMenuItem, menu.FullImportForm},
-            {form._fourthMenuItem, menu.ProductsForm}, {form._fifthMenuItem, menu.InventoryForm}, {form._sixthMenuItem, menu.CostsForm},
-            {form._seventhMenuItem, menu.ExpiryForm}, {form._eighthMenuItem, menu.AlertsForm}, {form._ninthMenuItem, menu.SuppliersForm},
-            {form._tenthMenuItem, menu.CasesForm}, {form._eleventhMenuItem, menu.PepperTypesForm}}
+            {form._newRecordMenuItem, menu.NewRecordForm}, {form._exportMenuItem, menu.ExportForm}, {form._fullImportMenuItem, menu.FullImportForm},
+            {form._productsMenuItem, menu.ProductsForm}, {form._inventoryMenuItem, menu.InventoryForm}, {form._costsMenuItem, menu.CostsForm},
+            {form._expiryMenuItem, menu.ExpiryForm}, {form._alertsMenuItem, menu.AlertsForm}, {form._suppliersMenuItem, menu.SuppliersForm},
+            {form._casesMenuItem, menu.CasesForm}, {form._pepperTypesMenuItem, menu.PepperTypesForm}}
         For Each item In targets
             form.Show()
             item.Key.PerformClick()
