@@ -82,7 +82,7 @@ Partial Public NotInheritable Class PrimaryGridForm
         End Try
     End Sub
 
-    Private Sub myDataGridView_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub FilterEmptyRows(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim dt As DataTable
         Dim count As Integer
         Const rowcount = 2
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class PrimaryGridForm
     Private Sub 保存记录(ByVal sender As Object, ByVal e As EventArgs)
         Try
             ' A press from the keyboard raises Click alone, without the MouseDown that trims.
-            myDataGridView_MouseClick(sender, Nothing)
+            FilterEmptyRows(sender, Nothing)
             '暂停布局元素
             Me.SuspendLayout()
             For Each row As DataGridViewRow In BindingGrid.Rows

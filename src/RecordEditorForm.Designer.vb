@@ -4,7 +4,7 @@ Partial Class RecordEditorForm
     Public Sub New()
         InitializeComponent()
         AddHandler DataGridView1.KeyDown, AddressOf PasteClipboardIntoGrid
-        AddHandler ToolStripButton7.MouseDown, AddressOf DataGridView1_MouseWheel
+        AddHandler ToolStripButton7.MouseDown, AddressOf FilterEmptyRows
         AddHandler ToolStripButton7.Click, AddressOf ToolStripButton7_Click
         AddHandler ToolStripButton9.Click, AddressOf ToolStripButton9_Click
         AddHandler ToolStripButton1.Click, Sub() ExportGridToExcel()

@@ -107,7 +107,7 @@ Partial Public NotInheritable Class RecordEditorForm
     End Sub
 
 
-    Private Sub DataGridView1_MouseWheel(sender As Object, e As MouseEventArgs)
+    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs)
         Try
             SuspendLayout()
             Dim rowCount As Integer

@@ -90,7 +90,7 @@ Public NotInheritable Class RecordGridForm
         End Try
     End Sub
 
-    Private Sub view_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs)
         Try
             SuspendLayout()
             Dim src = CType(view.DataSource, DataTable)

@@ -4,8 +4,8 @@ Partial Class RecordGridForm2
     Public Sub New()
         InitializeComponent()
         AddHandler DataGridView1.KeyDown, AddressOf PasteClipboardCells
-        AddHandler Button3.MouseDown, AddressOf DataGridView1_MouseDown
-        AddHandler Button3.Click, AddressOf CheckSum
+        AddHandler Button3.MouseDown, AddressOf FilterEmptyRows
+        AddHandler Button3.Click, AddressOf SaveChanges
         AddHandler Button1.Click, AddressOf Button1_Click
         AddHandler Button2.Click, Sub() ExportToExcel()
         AddHandler Me.Load, Sub() LoadTable()

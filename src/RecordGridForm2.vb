@@ -80,7 +80,7 @@ Partial Public NotInheritable Class RecordGridForm2
             Dim Path As String = "D:\原料库进销存\产品管理\" + kindname + "\商品入库\"
             Dim Name As String = Path + "" + kindname + "入库"
             Dim conStr As String = "data source=" + Name + ".db"
-            ' The adapter stays in a field so CheckSum updates through this same SELECT.
+            ' The adapter stays in a field so SaveChanges updates through this same SELECT.
             da1shop = New SQLiteDataAdapter("SELECT * FROM 原料消费", conStr)
             ' Creating the builder attaches generated INSERT/UPDATE/DELETE commands to the
             ' adapter; the variable itself is never read.
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class RecordGridForm2
     End Sub
 
 
-    Private Sub DataGridView1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs)
         Try
             Me.SuspendLayout()
             Dim dt As DataTable = CType(DataGridView1.DataSource, DataTable)
@@ -123,10 +123,10 @@ Partial Public NotInheritable Class RecordGridForm2
     End Sub
 
 
-    Private Sub CheckSum(sender As Object, e As EventArgs)
+    Private Sub SaveChanges(sender As Object, e As EventArgs)
         Try
             ' A press from the keyboard raises Click alone, without the MouseDown that trims.
-            DataGridView1_MouseDown(sender, Nothing)
+            FilterEmptyRows(sender, Nothing)
             Me.SuspendLayout()
             For Each row As DataGridViewRow In DataGridView1.Rows
                 ' Any row with an order number and no product code stops the save before anything

@@ -5,7 +5,7 @@ Partial Class SecondaryGridForm
     Public Sub New()
         InitializeComponent()
         AddHandler BindingGrid.KeyDown, AddressOf PasteFromClipboardSecondary
-        AddHandler BS1.MouseDown, AddressOf myDataGridView_MouseClick
+        AddHandler BS1.MouseDown, AddressOf FilterEmptyRows
         AddHandler BS1.Click, AddressOf 保存记录
         AddHandler AddRowsButton.Click, AddressOf 新增记录
         AddHandler ExportButton.Click, Sub() ExportToExcelSecondary()

@@ -78,7 +78,7 @@ Partial Public NotInheritable Class SecondaryGridForm
         End Try
     End Sub
 
-    Private Sub myDataGridView_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub FilterEmptyRows(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim dt As DataTable
         Dim count As Integer
         Const rowcount = 2
@@ -107,7 +107,7 @@ Partial Public NotInheritable Class SecondaryGridForm
     Private Sub 保存记录(ByVal sender As Object, ByVal e As EventArgs)
         Try
             ' A press from the keyboard raises Click alone, without the MouseDown that trims.
-            myDataGridView_MouseClick(sender, Nothing)
+            FilterEmptyRows(sender, Nothing)
             '暂停布局元素
             Me.SuspendLayout()
             For Each row As DataGridViewRow In BindingGrid.Rows

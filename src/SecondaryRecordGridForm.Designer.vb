@@ -5,7 +5,7 @@ Partial Class SecondaryRecordGridForm
     Public Sub New()
         InitializeComponent()
         AddHandler view.KeyDown, AddressOf PasteClipboardValues
-        AddHandler tsbSave.MouseDown, AddressOf view_MouseClick
+        AddHandler tsbSave.MouseDown, AddressOf FilterEmptyRows
         AddHandler tsbSave.Click, AddressOf tsbSave_Click
         AddHandler tsbAddRecord.Click, AddressOf tsbAddRecord_Click
         AddHandler tsbExport.Click, Sub() ExportGridToExcelFormatted()

@@ -90,7 +90,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
     End Sub
 
 
-    Private Sub DataGridView2_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs)
         Try
             Me.SuspendLayout()
             Dim dt As DataTable = CType(DataGridView2.DataSource, DataTable)
@@ -114,10 +114,10 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
 
     End Sub
 
-    Private Sub CheckSum(sender As Object, e As EventArgs)
+    Private Sub SaveChanges(sender As Object, e As EventArgs)
         Try
             ' A press from the keyboard raises Click alone, without the MouseDown that trims.
-            DataGridView2_MouseDown(sender, Nothing)
+            FilterEmptyRows(sender, Nothing)
             Me.SuspendLayout()
             For Each row As DataGridViewRow In DataGridView2.Rows
                 ' A row with an order number but no product code aborts before any filling or
@@ -184,7 +184,7 @@ Partial Public NotInheritable Class SecondaryRecordGridForm2
             da1shop.Fill(dt)
             Dim iStartRow As Integer = dt.Rows.Count
             ' This pads 1000 rows, all in Added state, and they are inserted if still bound when
-            ' CheckSum runs Update.
+            ' SaveChanges runs Update.
             For i As Integer = iStartRow To iStartRow + 1000 - 1
                 dt.Rows.Add(dt.NewRow)
             Next
