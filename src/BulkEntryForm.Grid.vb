@@ -97,7 +97,7 @@ Partial Public NotInheritable Class BulkEntryForm
             ' The command builder derives the insert, update and delete commands that SaveChanges
             ' relies on from this select on itemlist入库检验.
             mydataadapter = New SQLite.SQLiteDataAdapter("select * from itemlist入库检验", constr)
-            Dim mydata = New SQLite.SQLiteCommandBuilder(mydataadapter)
+            Dim builder = New SQLite.SQLiteCommandBuilder(mydataadapter)
             Dim mytable As New DataTable
             mydataadapter.Fill(mytable)
             _dataGrid.DataSource = mytable
@@ -236,15 +236,14 @@ Partial Public NotInheritable Class BulkEntryForm
             Dim db_file_path = db_str & "\" & sn_str & ".db3" '数据表文件
             Dim constr As String = "Data Source=" & db_file_path '数据库连接地址
             mydataadapter = New SQLite.SQLiteDataAdapter("select * from itemlist入库检验", constr)
-            Dim data = New SQLite.SQLiteCommandBuilder(mydataadapter)
+            Dim builder = New SQLite.SQLiteCommandBuilder(mydataadapter)
 
             Dim dt As New DataTable
             mydataadapter.Fill(dt)
 
             Dim lineCountBeforeAdd = dt.Rows.Count
-            Dim addLinecount = lineCountBeforeAdd
 
-            For i As Integer = addLinecount To (lineCountBeforeAdd + 5000 - 1)
+            For i As Integer = lineCountBeforeAdd To (lineCountBeforeAdd + 5000 - 1)
 
                 Dim dr As DataRow = dt.NewRow()
                 dt.Rows.Add(dr)

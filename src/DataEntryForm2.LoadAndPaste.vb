@@ -12,7 +12,7 @@ Partial Public NotInheritable Class DataEntryForm2
             Dim 全路径 = "Data Source=" & 入库表地址 & ";Version=3;UseUTF16Encoding=True"
             ' Stock-out loads every row of 出库明细, with no date filter.
             dataAdapter_查询出库 = New SQLiteDataAdapter("SELECT * FROM 出库明细", 全路径)
-            Dim foo1 As New SQLiteCommandBuilder(dataAdapter_查询出库)
+            Dim builder As New SQLiteCommandBuilder(dataAdapter_查询出库)
             Dim dataTable_出库 As New DataTable
             dataAdapter_查询出库.Fill(dataTable_出库)
             数据表格.DataSource = dataTable_出库

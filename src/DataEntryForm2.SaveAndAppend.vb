@@ -67,7 +67,7 @@ Partial Public NotInheritable Class DataEntryForm2
             Dim 入库表地址 = 货品专属库地址 + "数据\" + 货品专属库文件名 + ".db"
             Dim 全路径 = "Data Source=" & 入库表地址 & ";Version=3;UseUTF16Encoding=True"
             dataAdapter_查询出库 = New SQLiteDataAdapter("SELECT * FROM 出库明细", 全路径)
-            Dim foo1 As New SQLiteCommandBuilder(dataAdapter_查询出库)
+            Dim builder As New SQLiteCommandBuilder(dataAdapter_查询出库)
             dataTable_出库 = New DataTable
             dataAdapter_查询出库.Fill(dataTable_出库)
             原行数 = dataTable_出库.Rows.Count

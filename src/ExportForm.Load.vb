@@ -23,7 +23,7 @@ Partial Public NotInheritable Class ExportForm
             dataAdapter_查询入库.SelectCommand.Parameters.AddWithValue("@value1", 当天)
             ' The builder attaches itself to the adapter and supplies the insert, update and
             ' delete commands that Update uses.
-            Dim foo1 As New SQLiteCommandBuilder(dataAdapter_查询入库)
+            Dim builder As New SQLiteCommandBuilder(dataAdapter_查询入库)
             Dim dataTable_入库 As New DataTable
             dataAdapter_查询入库.Fill(dataTable_入库)
             数据表格.DataSource = dataTable_入库

@@ -160,7 +160,7 @@ Partial Public NotInheritable Class GridEditorForm
             Dim bz As String = "D:\2019YQ\" + queryClass + "/db"
             Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
             sa = New SQLite.SQLiteDataAdapter("Select * from 进货", "data source =" + bzdb + ";")
-            Dim t = New SQLite.SQLiteCommandBuilder(sa)
+            Dim builder = New SQLite.SQLiteCommandBuilder(sa)
             Dim ds As New DataTable
             sa.Fill(ds)
             MainDataGrid.DataSource = ds

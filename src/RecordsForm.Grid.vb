@@ -76,7 +76,7 @@ Partial Public NotInheritable Class RecordsForm
             _dataAdapter = New SQLite.SQLiteDataAdapter("Select *  from 入库", sqlstring)
             ' Creating the command builder attaches it to the adapter, so Update can generate
             ' insert, update and delete commands even though t is never read.
-            Dim t = New SQLite.SQLiteCommandBuilder(_dataAdapter)
+            Dim builder = New SQLite.SQLiteCommandBuilder(_dataAdapter)
             Dim ds As New DataTable
             _dataAdapter.Fill(ds)
             DataGrid.DataSource = ds
@@ -131,7 +131,7 @@ Partial Public NotInheritable Class RecordsForm
             Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
             Dim sqlstring As String = "data source =" + bzdb + ";"
             _dataAdapter = New SQLite.SQLiteDataAdapter("Select *  from 入库", sqlstring)
-            Dim t = New SQLite.SQLiteCommandBuilder(_dataAdapter)
+            Dim builder = New SQLite.SQLiteCommandBuilder(_dataAdapter)
 
             Dim ds As New DataTable
             _dataAdapter.Fill(ds)
