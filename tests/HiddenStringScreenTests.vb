@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 8: the screens whose SQL, column names and paths all come from the hidden string table.
+''' The screens whose SQL, column names and paths all come from the hidden string table.
 ''' Each opens from its menu item, pastes and trims on its grid, runs load, save, add-rows and export
 ''' up to the first hidden string, and closes back to the menu.
 ''' </summary>

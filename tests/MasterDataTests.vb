@@ -1,6 +1,6 @@
 Imports OfficeOpenXml
 
-''' <summary>Issue 4: master data (DataBrowserForm) and raw-material stock (StockListForm).</summary>
+''' <summary>Master data (DataBrowserForm) and raw-material stock (StockListForm).</summary>
 Public Class MasterDataTests
     Inherits ProgramTest
 

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Reflection
 
-''' <summary>Issue 3: the main menu, registration and the year-end settlement.</summary>
+''' <summary>The main menu, registration and the year-end settlement.</summary>
 Public Class MenuTests
     Inherits ProgramTest
 

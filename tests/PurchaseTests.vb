@@ -1,6 +1,6 @@
 Imports OfficeOpenXml
 
-''' <summary>Issue 7: batch print (RecordsForm), purchases (GridEditorForm) and consumption (RecordGridForm2, SecondaryRecordGridForm2).</summary>
+''' <summary>Batch print (RecordsForm), purchases (GridEditorForm) and consumption (RecordGridForm2, SecondaryRecordGridForm2).</summary>
 Public Class PurchaseTests
     Inherits ProgramTest
 

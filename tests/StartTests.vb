@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Runtime.InteropServices
 
-''' <summary>Issue 2: the start on the account list.</summary>
+''' <summary>The start on the account list.</summary>
 Public Class StartTests
     Inherits ProgramTest
 

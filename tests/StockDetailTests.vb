@@ -1,6 +1,6 @@
 Imports OfficeOpenXml
 
-''' <summary>Issue 5: stock-in and stock-out detail (ExportForm, DataEntryForm2) and the monthly stock-take.</summary>
+''' <summary>Stock-in and stock-out detail (ExportForm, DataEntryForm2) and the monthly stock-take.</summary>
 Public Class StockDetailTests
     Inherits ProgramTest
 

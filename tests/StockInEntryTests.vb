@@ -1,6 +1,6 @@
 Imports OfficeOpenXml
 
-''' <summary>Issue 6: the stock-in entry screens, BulkEntryForm (室内零售) and CellEntryForm (录入入库).</summary>
+''' <summary>The stock-in entry screens, BulkEntryForm (室内零售) and CellEntryForm (录入入库).</summary>
 Public Class StockInEntryTests
     Inherits ProgramTest
 
