@@ -9,21 +9,21 @@ Partial Module DataHelper
          Dim codetypName = My.Forms.UserListForm.UserList.SelectedItem.ToString()
          ' The connection string is built from the selected list entry. UserListForm's confirm
          ' check uses the same leading piece and suffix, so change them together.
-         Dim sqlcreateTemp As String = StringTable.GetText(-2089878790) & codetypName & StringTable.GetText(-2089878848)
-         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetText(-2089878930) & codetypName & StringTable.GetText(-2089878975)
-         Dim sql = StringTable.GetText(-2089878453) & sqlcreateTemp2 & StringTable.GetText(-2089878440)
+         Dim sqlcreateTemp As String = StringTable.GetString(-2089878790) & codetypName & StringTable.GetString(-2089878848)
+         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetString(-2089878930) & codetypName & StringTable.GetString(-2089878975)
+         Dim sql = StringTable.GetString(-2089878453) & sqlcreateTemp2 & StringTable.GetString(-2089878440)
          Using conn As New SQLite.SQLiteConnection(sql)
             conn.Open()
-            Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetText(-2089898982), conn)
+            Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetString(-2089898982), conn)
                Using reader As SQLite.SQLiteDataReader = sqLiteCommand.ExecuteReader()
                   While reader.Read
                      Dim person As New ItemRecord
                      ' Reading by column name and calling ToString turns a database NULL into an
                      ' empty string.
-                     person.userid = reader(StringTable.GetText(-2089894716)).ToString()
-                     person.usernames = reader(StringTable.GetText(-2089894886)).ToString()
-                     person.employeenames = reader(StringTable.GetText(-2089894793)).ToString()
-                     person.phonenumbers = reader(StringTable.GetText(-2089894840)).ToString()
+                     person.userid = reader(StringTable.GetString(-2089894716)).ToString()
+                     person.usernames = reader(StringTable.GetString(-2089894886)).ToString()
+                     person.employeenames = reader(StringTable.GetString(-2089894793)).ToString()
+                     person.phonenumbers = reader(StringTable.GetString(-2089894840)).ToString()
                      LookupItems.Add(person)
                   End While
                End Using
@@ -44,25 +44,25 @@ Partial Module DataHelper
          Dim dr2 As New LabelFilter
          ' An empty key cell makes ToString throw. The catch then shows the message, and the
          ' lookup cells keep their old values.
-         dr2.Label = dr.Cells(StringTable.GetText(-2089894716)).Value.ToString()
+         dr2.Label = dr.Cells(StringTable.GetString(-2089894716)).Value.ToString()
          Dim queryList = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.usernames).ToList()
          Dim queryList2 = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.employeenames).ToList()
          Dim queryList3 = cards.Where(AddressOf dr2.MatchesLabel).Select(Function(p) p.phonenumbers).ToList()
          If queryList.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089894886)).Value = queryList(0)
+            dr.Cells(StringTable.GetString(-2089894886)).Value = queryList(0)
          Else
             ' Clearing the cell on no match stops a value from an earlier key staying in the row.
-            dr.Cells(StringTable.GetText(-2089894886)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089894886)).Value = String.Empty
          End If
          If queryList2.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089894793)).Value = queryList2(0)
+            dr.Cells(StringTable.GetString(-2089894793)).Value = queryList2(0)
          Else
-            dr.Cells(StringTable.GetText(-2089894793)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089894793)).Value = String.Empty
          End If
          If queryList3.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089894840)).Value = queryList3(0)
+            dr.Cells(StringTable.GetString(-2089894840)).Value = queryList3(0)
          Else
-            dr.Cells(StringTable.GetText(-2089894840)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089894840)).Value = String.Empty
          End If
       Catch ex As Exception
          MsgBox(ex.Message)
@@ -75,12 +75,12 @@ Partial Module DataHelper
          ' As in LoadItems, a failed read leaves a partial or empty list.
          SettingEntries = New List(Of DetailRecord)
          Dim codetypName = My.Forms.UserListForm.UserList.SelectedItem.ToString()
-         Dim sqlcreateTemp As String = StringTable.GetText(-2089878790) & codetypName & StringTable.GetText(-2089878848)
-         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetText(-2089878930) & codetypName & StringTable.GetText(-2089878975)
-         Dim sql = StringTable.GetText(-2089878453) & sqlcreateTemp2 & StringTable.GetText(-2089878440)
+         Dim sqlcreateTemp As String = StringTable.GetString(-2089878790) & codetypName & StringTable.GetString(-2089878848)
+         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetString(-2089878930) & codetypName & StringTable.GetString(-2089878975)
+         Dim sql = StringTable.GetString(-2089878453) & sqlcreateTemp2 & StringTable.GetString(-2089878440)
          Using conn As New SQLite.SQLiteConnection(sql)
             conn.Open()
-            Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetText(-2089898921), conn)
+            Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetString(-2089898921), conn)
                Using reader As SQLite.SQLiteDataReader = sqLiteCommand.ExecuteReader()
                   While reader.Read
                      Dim person As New DetailRecord
@@ -105,31 +105,31 @@ Partial Module DataHelper
    Public Sub FillItemRow(ByVal dgv As DataGridView, ByVal dr As DataGridViewRow, ByVal cards As List(Of DetailRecord))
       Try
          Dim dr2 As New FilterState
-         dr2.Target = dr.Cells(StringTable.GetText(-2089885173)).Value.ToString()
+         dr2.Target = dr.Cells(StringTable.GetString(-2089885173)).Value.ToString()
          ' An empty target skips the search, and all four cells below are cleared.
          Dim queryList = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhid).ToList())
          Dim queryList2 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhmc).ToList())
          Dim queryList3 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhdj).ToList())
          Dim queryList4 = If(dr2.Target = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTarget).Select(Function(p) p.czkhlxr).ToList())
          If queryList.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089880903)).Value = queryList(0)
+            dr.Cells(StringTable.GetString(-2089880903)).Value = queryList(0)
          Else
-            dr.Cells(StringTable.GetText(-2089880903)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089880903)).Value = String.Empty
          End If
          If queryList2.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089880997)).Value = queryList2(0)
+            dr.Cells(StringTable.GetString(-2089880997)).Value = queryList2(0)
          Else
-            dr.Cells(StringTable.GetText(-2089880997)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089880997)).Value = String.Empty
          End If
          If queryList3.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089881170)).Value = queryList3(0)
+            dr.Cells(StringTable.GetString(-2089881170)).Value = queryList3(0)
          Else
-            dr.Cells(StringTable.GetText(-2089881170)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089881170)).Value = String.Empty
          End If
          If queryList4.Count > 0 Then
-            dr.Cells(StringTable.GetText(-2089881153)).Value = queryList4(0)
+            dr.Cells(StringTable.GetString(-2089881153)).Value = queryList4(0)
          Else
-            dr.Cells(StringTable.GetText(-2089881153)).Value = String.Empty
+            dr.Cells(StringTable.GetString(-2089881153)).Value = String.Empty
          End If
       Catch ex As Exception
          MsgBox(ex.Message)
@@ -144,8 +144,8 @@ Partial Module DataHelper
    Public Sub FillDetailRow(ByVal dgv As DataGridView, ByVal dr As DataGridViewRow, ByVal cards As List(Of DetailRecord))
       Try
          Dim dr2 As New CodeTitleFilter
-         dr2.Code = dr.Cells(StringTable.GetText(-2089890157)).Value.ToString()
-         dr2.Title = dr.Cells(StringTable.GetText(-2089890778)).Value.ToString()
+         dr2.Code = dr.Cells(StringTable.GetString(-2089890157)).Value.ToString()
+         dr2.Title = dr.Cells(StringTable.GetString(-2089890778)).Value.ToString()
          If dr2.Code IsNot Nothing Then
             ' As in FillItemRow, an empty code clears this group instead of searching.
             Dim queryList = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhid).ToList())
@@ -153,24 +153,24 @@ Partial Module DataHelper
             Dim queryList3 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhdj).ToList())
             Dim queryList4 = If(dr2.Code = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesCode).Select(Function(p) p.czkhlxr).ToList())
             If queryList.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890074)).Value = queryList(0)
+               dr.Cells(StringTable.GetString(-2089890074)).Value = queryList(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890074)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890074)).Value = String.Empty
             End If
             If queryList2.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890055)).Value = queryList2(0)
+               dr.Cells(StringTable.GetString(-2089890055)).Value = queryList2(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890055)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890055)).Value = String.Empty
             End If
             If queryList3.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890100)).Value = queryList3(0)
+               dr.Cells(StringTable.GetString(-2089890100)).Value = queryList3(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890100)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890100)).Value = String.Empty
             End If
             If queryList4.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890116)).Value = queryList4(0)
+               dr.Cells(StringTable.GetString(-2089890116)).Value = queryList4(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890116)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890116)).Value = String.Empty
             End If
          End If
          If dr2.Title IsNot Nothing Then
@@ -180,24 +180,24 @@ Partial Module DataHelper
             Dim queryList3 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhdj).ToList())
             Dim queryList4 = If(dr2.Title = String.Empty, New List(Of String), cards.Where(AddressOf dr2.MatchesTitle).Select(Function(p) p.czkhlxr).ToList())
             If queryList.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890804)).Value = queryList(0)
+               dr.Cells(StringTable.GetString(-2089890804)).Value = queryList(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890804)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890804)).Value = String.Empty
             End If
             If queryList2.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890690)).Value = queryList2(0)
+               dr.Cells(StringTable.GetString(-2089890690)).Value = queryList2(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890690)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890690)).Value = String.Empty
             End If
             If queryList3.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089892954)).Value = queryList3(0)
+               dr.Cells(StringTable.GetString(-2089892954)).Value = queryList3(0)
             Else
-               dr.Cells(StringTable.GetText(-2089892954)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089892954)).Value = String.Empty
             End If
             If queryList4.Count > 0 Then
-               dr.Cells(StringTable.GetText(-2089890564)).Value = queryList4(0)
+               dr.Cells(StringTable.GetString(-2089890564)).Value = queryList4(0)
             Else
-               dr.Cells(StringTable.GetText(-2089890564)).Value = String.Empty
+               dr.Cells(StringTable.GetString(-2089890564)).Value = String.Empty
             End If
          End If
 

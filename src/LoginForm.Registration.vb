@@ -28,16 +28,16 @@ Partial Public NotInheritable Class LoginForm
             My.Settings.userNames = strUserNames
             My.Settings.Save()
 
-            Dim userFolder As String = StringTable.yl(-2089878790) & FirstInputBox.Text.Trim & StringTable.yl(-2089878848)
+            Dim userFolder As String = StringTable.GetString(-2089878790) & FirstInputBox.Text.Trim & StringTable.GetString(-2089878848)
             ' Subfolders are created only together with a new user folder.
             If Not Directory.Exists(userFolder) Then
                 Directory.CreateDirectory(userFolder)
-                Directory.CreateDirectory(userFolder & StringTable.yl(-2089878821))
-                Directory.CreateDirectory(userFolder & StringTable.yl(-2089879000))
+                Directory.CreateDirectory(userFolder & StringTable.GetString(-2089878821))
+                Directory.CreateDirectory(userFolder & StringTable.GetString(-2089879000))
             End If
             Dim mainPath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
             Dim srcDbPath As String = mainPath & "\Lib.sqlite"
-            Dim destDbPath As String = userFolder & StringTable.yl(-2089878930) & FirstInputBox.Text.Trim & ".sqlite"
+            Dim destDbPath As String = userFolder & StringTable.GetString(-2089878930) & FirstInputBox.Text.Trim & ".sqlite"
             ' An existing database is never overwritten; a repeat registration only reports that
             ' it exists.
             If Not File.Exists(destDbPath) Then

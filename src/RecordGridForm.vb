@@ -43,10 +43,10 @@ Public NotInheritable Class RecordGridForm
     Public Sub ExportGridToExcel()
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878330)
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878330)
             ' The timestamp runs to hundredths of a second, so the Delete below only matters for
             ' two exports within the same hundredth.
-            Dim file = New FileInfo(mainPath & StringTable.yl(-2089878487) & cbNames.Text & Now.ToString("yyyyMMddHHmmssff") & ".xlsx")
+            Dim file = New FileInfo(mainPath & StringTable.GetString(-2089878487) & cbNames.Text & Now.ToString("yyyyMMddHHmmssff") & ".xlsx")
             If Not Directory.Exists(mainPath) Then
                 MsgBox("出错了，文件夹丢了:" & mainPath)
                 Exit Sub
@@ -59,7 +59,7 @@ Public NotInheritable Class RecordGridForm
                 ' 10 fills sheet rows 1 to 11.
                 excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
                 ' Column 8 gets the same format string that saving uses to write dates as text.
-                excel.Workbook.Worksheets(1).Cells(1, 8, UBound(tmp, 1) + 1, 8).Style.Numberformat.Format = StringTable.yl(-2089879178)
+                excel.Workbook.Worksheets(1).Cells(1, 8, UBound(tmp, 1) + 1, 8).Style.Numberformat.Format = StringTable.GetString(-2089879178)
                 excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
                 excel.Save()
                 MsgBox("导出成功:" & file.FullName)
@@ -73,12 +73,12 @@ Public NotInheritable Class RecordGridForm
     Public Sub LoadGridFromDatabase()
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
-            Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878848)
+            Dim fullPath As String = mainPath & StringTable.GetString(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
             ' The adapter is kept in SQLAdp so saving can Update and refill through the same
             ' SELECT. The command builder supplies its insert, update and delete commands.
-            SQLAdp = New SQLiteDataAdapter(StringTable.yl(-2089883459), dataSource)
+            SQLAdp = New SQLiteDataAdapter(StringTable.GetString(-2089883459), dataSource)
             Dim cmdBuilder = New SQLiteCommandBuilder(SQLAdp)
             Dim dta As New DataTable
             SQLAdp.Fill(dta)
@@ -118,15 +118,15 @@ Public NotInheritable Class RecordGridForm
             For Each dgvr As DataGridViewRow In view.Rows
                 ' One row with the first column filled and the second empty stops the whole save
                 ' before anything is written.
-                If Not dgvr.Cells(StringTable.yl(-2089880903)).Value Is DBNull.Value AndAlso dgvr.Cells(StringTable.yl(-2089881711)).Value Is DBNull.Value Then
+                If Not dgvr.Cells(StringTable.GetString(-2089880903)).Value Is DBNull.Value AndAlso dgvr.Cells(StringTable.GetString(-2089881711)).Value Is DBNull.Value Then
                     MsgBox("请填入分类")
                     Exit Sub
                 End If
             Next
             ' Blank dates and user names are filled in first, so the duplicate check sees complete
             ' rows.
-            DataHelper.FillBlankDates(view, StringTable.yl(-2089880894), listDate.Value)
-            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.OperatorBox.Text)
+            DataHelper.FillBlankDates(view, StringTable.GetString(-2089880894), listDate.Value)
+            DataHelper.FillBlankTexts(view, StringTable.GetString(-2089880875), MainForm.OperatorBox.Text)
 
             ' If HasDateBefore reports a match against GetLatestDate, the save is abandoned with
             ' nothing written.
@@ -139,10 +139,10 @@ Public NotInheritable Class RecordGridForm
             Dim dst = CType(view.DataSource, DataTable)
             For Each dr As DataRow In dst.Rows
                 If dr.RowState <> DataRowState.Deleted Then
-                    If Not dr.IsNull(StringTable.yl(-2089880894)) Then
+                    If Not dr.IsNull(StringTable.GetString(-2089880894)) Then
                         ' Dates are rewritten as text in one fixed format before Update, so every
                         ' stored row uses the same layout.
-                        dr(StringTable.yl(-2089880894)) = CDate(dr(StringTable.yl(-2089880894))).ToString(StringTable.yl(-2089879178))
+                        dr(StringTable.GetString(-2089880894)) = CDate(dr(StringTable.GetString(-2089880894))).ToString(StringTable.GetString(-2089879178))
                     End If
                 End If
             Next
@@ -164,10 +164,10 @@ Public NotInheritable Class RecordGridForm
     Private Sub tsbAddRecord_Click(sender As Object, e As EventArgs)
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
-            Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878848)
+            Dim fullPath As String = mainPath & StringTable.GetString(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
-            SQLAdp = New SQLiteDataAdapter(StringTable.yl(-2089883459), dataSource)
+            SQLAdp = New SQLiteDataAdapter(StringTable.GetString(-2089883459), dataSource)
             Dim cmdBuilder = New SQLiteCommandBuilder(SQLAdp)
             Dim dst As New DataTable
             SQLAdp.Fill(dst)

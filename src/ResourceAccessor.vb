@@ -22,7 +22,7 @@ Friend Module ResourceAccessor
         ' Built on the first call and reused after that; the base name and this assembly decide
         ' which embedded resources are found.
         If Object.ReferenceEquals(cachedResourceManager, Nothing) Then
-            Dim resourceManager As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(StringTable.Decode(-2089898995), GetType(ResourceAccessor).Assembly)
+            Dim resourceManager As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(StringTable.GetString(-2089898995), GetType(ResourceAccessor).Assembly)
             cachedResourceManager = resourceManager
         End If
         Return cachedResourceManager

@@ -41,9 +41,9 @@ Public NotInheritable Class SecondaryRecordGridForm
     Public Sub ExportGridToExcelFormatted()
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878330)
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878330)
             ' The hundredths-of-a-second timestamp keeps repeated exports in separate files.
-            Dim file = New FileInfo(mainPath & StringTable.yl(-2089878487) & cbNames.Text & Now.ToString("yyyyMMddHHmmssff") & ".xlsx")
+            Dim file = New FileInfo(mainPath & StringTable.GetString(-2089878487) & cbNames.Text & Now.ToString("yyyyMMddHHmmssff") & ".xlsx")
             If Not Directory.Exists(mainPath) Then
                 MsgBox("出错了，文件夹丢了:" & mainPath)
                 Exit Sub
@@ -56,7 +56,7 @@ Public NotInheritable Class SecondaryRecordGridForm
                 ' 11.
                 excel.Workbook.Worksheets(1).Cells(1, 1, UBound(tmp, 1) + 1, UBound(tmp, 2) + 1).Value = tmp
                 ' Here the date format goes on column 10 instead of column 8.
-                excel.Workbook.Worksheets(1).Cells(1, 10, UBound(tmp, 1) + 1, 10).Style.Numberformat.Format = StringTable.yl(-2089879178)
+                excel.Workbook.Worksheets(1).Cells(1, 10, UBound(tmp, 1) + 1, 10).Style.Numberformat.Format = StringTable.GetString(-2089879178)
                 excel.Workbook.Worksheets(1).Cells().AutoFitColumns()
                 excel.Save()
                 MsgBox("导出成功:" & file.FullName)
@@ -70,12 +70,12 @@ Public NotInheritable Class SecondaryRecordGridForm
     Public Sub LoadSecondaryGridFromDatabase()
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
-            Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878848)
+            Dim fullPath As String = mainPath & StringTable.GetString(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
             ' SQLAdp keeps this SELECT so saving updates and refills the same table. The command
             ' builder supplies the write commands.
-            SQLAdp = New SQLiteDataAdapter(StringTable.yl(-2089897026), dataSource)
+            SQLAdp = New SQLiteDataAdapter(StringTable.GetString(-2089897026), dataSource)
             Dim cmdBuilder = New SQLiteCommandBuilder(SQLAdp)
             Dim dta As New DataTable
             SQLAdp.Fill(dta)
@@ -116,15 +116,15 @@ Public NotInheritable Class SecondaryRecordGridForm
             For Each dgvr As DataGridViewRow In view.Rows
                 ' A filled first column with an empty second column blocks the whole save before
                 ' any write.
-                If Not dgvr.Cells(StringTable.yl(-2089880903)).Value Is DBNull.Value AndAlso dgvr.Cells(StringTable.yl(-2089897246)).Value Is DBNull.Value Then
+                If Not dgvr.Cells(StringTable.GetString(-2089880903)).Value Is DBNull.Value AndAlso dgvr.Cells(StringTable.GetString(-2089897246)).Value Is DBNull.Value Then
                     MsgBox("请填入验证商")
                     Exit Sub
                 End If
             Next
 
             ' Blanks are filled before the duplicate check, so that check sees complete rows.
-            DataHelper.FillBlankDates(view, StringTable.yl(-2089880894), listDate.Value)
-            DataHelper.FillBlankTexts(view, StringTable.yl(-2089880875), MainForm.OperatorBox.Text)
+            DataHelper.FillBlankDates(view, StringTable.GetString(-2089880894), listDate.Value)
+            DataHelper.FillBlankTexts(view, StringTable.GetString(-2089880875), MainForm.OperatorBox.Text)
             Dim dtNow = CDate(DataHelper.GetLatestDate())
             ' A match from HasDateBefore against GetLatestDate cancels the save with nothing
             ' written.
@@ -136,9 +136,9 @@ Public NotInheritable Class SecondaryRecordGridForm
             For Each dgvr As DataGridViewRow In view.Rows
                 ' When the second checked column has a value, both further columns must also be
                 ' filled, or the save stops.
-                If Not dgvr.Cells(StringTable.yl(-2089897246)).Value Is DBNull.Value Then
-                    If dgvr.Cells(StringTable.yl(-2089897440)).Value Is DBNull.Value Or dgvr.Cells(StringTable.yl(-2089897421)).Value Is DBNull.Value Then
-                        MsgBox(StringTable.yl(-2089897412))
+                If Not dgvr.Cells(StringTable.GetString(-2089897246)).Value Is DBNull.Value Then
+                    If dgvr.Cells(StringTable.GetString(-2089897440)).Value Is DBNull.Value Or dgvr.Cells(StringTable.GetString(-2089897421)).Value Is DBNull.Value Then
+                        MsgBox(StringTable.GetString(-2089897412))
                         Exit Sub
                     End If
                 End If
@@ -146,9 +146,9 @@ Public NotInheritable Class SecondaryRecordGridForm
             Dim dst = CType(view.DataSource, DataTable)
             For Each dr As DataRow In dst.Rows
                 If dr.RowState <> DataRowState.Deleted Then
-                    If Not dr.IsNull(StringTable.yl(-2089880894)) Then
+                    If Not dr.IsNull(StringTable.GetString(-2089880894)) Then
                         ' Dates are stored as text in one fixed format.
-                        dr(StringTable.yl(-2089880894)) = CDate(dr(StringTable.yl(-2089880894))).ToString(StringTable.yl(-2089879178))
+                        dr(StringTable.GetString(-2089880894)) = CDate(dr(StringTable.GetString(-2089880894))).ToString(StringTable.GetString(-2089879178))
                     End If
                 End If
             Next
@@ -171,10 +171,10 @@ Public NotInheritable Class SecondaryRecordGridForm
     Private Sub tsbAddRecord_Click(sender As Object, e As EventArgs)
         Try
             Dim strLibNm As String = MainForm.DatabaseSelector.SelectedItem.ToString()
-            Dim mainPath As String = StringTable.yl(-2089878790) & strLibNm & StringTable.yl(-2089878848)
-            Dim fullPath As String = mainPath & StringTable.yl(-2089878930) & strLibNm & ".sqlite"
+            Dim mainPath As String = StringTable.GetString(-2089878790) & strLibNm & StringTable.GetString(-2089878848)
+            Dim fullPath As String = mainPath & StringTable.GetString(-2089878930) & strLibNm & ".sqlite"
             Dim dataSource As String = "Data Source=" & fullPath & ";"
-            SQLAdp = New SQLiteDataAdapter(StringTable.yl(-2089897026), dataSource)
+            SQLAdp = New SQLiteDataAdapter(StringTable.GetString(-2089897026), dataSource)
             Dim cmdBuilder = New SQLiteCommandBuilder(SQLAdp)
             Dim dst As New DataTable
             SQLAdp.Fill(dst)

@@ -5,16 +5,16 @@ Partial Class UserListForm
       Try
          ' A name and a selected entry are both needed before the file check runs.
          If Me.NameTextBox.Text = String.Empty OrElse Me.UserList.SelectedItem Is Nothing Then
-            MsgBox(StringTable.GetText(-2089898019))
+            MsgBox(StringTable.GetString(-2089898019))
             Exit Sub
          End If
          ' This shares its leading piece with DataHelper's connection string, and accountFile shares
          ' its suffix, so keep them in step.
-         Dim accountFolder = StringTable.GetText(-2089878790) & Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089897992)
-         Dim accountFile As String = Me.UserList.SelectedItem.ToString() & StringTable.GetText(-2089878975)
+         Dim accountFolder = StringTable.GetString(-2089878790) & Me.UserList.SelectedItem.ToString() & StringTable.GetString(-2089897992)
+         Dim accountFile As String = Me.UserList.SelectedItem.ToString() & StringTable.GetString(-2089878975)
 
          If Not DataHelper.FileExistsIn(accountFolder, accountFile) Then
-            MsgBox(StringTable.GetText(-2089898238))
+            MsgBox(StringTable.GetString(-2089898238))
             Exit Sub
          End If
          ' Hiding instead of closing keeps this form and its selection alive, because DataHelper's
@@ -30,7 +30,7 @@ Partial Class UserListForm
    Private Sub OnRemoveUserClick(sender As Object, e As EventArgs)
       Try
          If Me.UserList.SelectedItem Is Nothing Then
-            MsgBox(StringTable.GetText(-2089898135))
+            MsgBox(StringTable.GetString(-2089898135))
             Return
          End If
          ' If the list holds duplicates, only the first equal entry is removed.
@@ -40,11 +40,11 @@ Partial Class UserListForm
             lsr.Add(sitem)
          Next
          ' With no entries left, the saved value becomes an empty string.
-         Dim joinedNames = String.Join(StringTable.GetText(-2089878798), lsr)
+         Dim joinedNames = String.Join(StringTable.GetString(-2089878798), lsr)
          My.Settings.userNames = joinedNames
          '手动调用保存
          My.Settings.Save()
-         MsgBox(StringTable.GetText(-2089898176))
+         MsgBox(StringTable.GetString(-2089898176))
       Catch ex As Exception
          MsgBox(ex.Message)
          Call ErrorLogger.LogException(ex)
