@@ -4,10 +4,10 @@ Partial Public NotInheritable Class DataBrowserForm
 
     Public Sub SaveValueToDatabase()
 
-        ' Throws if no table is selected, since SelectedItem is then Nothing.
-        Dim tableName As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-        Dim basePath As String = StringTable.GetString(-2089878790) & tableName & StringTable.GetString(-2089878848)
-        Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & tableName & StringTable.GetString(-2089878975)
+        ' Throws if no database is selected, since SelectedItem is then Nothing.
+        Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
+        Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+        Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
         Dim connectionString As String = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
         Using connection As New SQLiteConnection(connectionString)
 

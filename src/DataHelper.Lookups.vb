@@ -6,13 +6,13 @@ Partial Module DataHelper
          LookupItems = New List(Of ItemRecord)
          ' With no entry selected this throws, and the catch reports it and leaves LookupItems
          ' empty.
-         Dim codetypName = My.Forms.UserListForm.UserList.SelectedItem.ToString()
-         ' The connection string is built from the selected list entry. UserListForm's confirm
+         Dim db = My.Forms.UserListForm.UserList.SelectedItem.ToString()
+         ' The connection string is built from the selected list entry. UserListForm's entry
          ' check uses the same leading piece and suffix, so change them together.
-         Dim sqlcreateTemp As String = StringTable.GetString(-2089878790) & codetypName & StringTable.GetString(-2089878848)
-         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetString(-2089878930) & codetypName & StringTable.GetString(-2089878975)
-         Dim sql = StringTable.GetString(-2089878453) & sqlcreateTemp2 & StringTable.GetString(-2089878440)
-         Using conn As New SQLite.SQLiteConnection(sql)
+         Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+         Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
+         Dim cnn = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
+         Using conn As New SQLite.SQLiteConnection(cnn)
             conn.Open()
             Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetString(-2089898982), conn)
                Using reader As SQLite.SQLiteDataReader = sqLiteCommand.ExecuteReader()
@@ -74,11 +74,11 @@ Partial Module DataHelper
       Try
          ' As in LoadItems, a failed read leaves a partial or empty list.
          SettingEntries = New List(Of DetailRecord)
-         Dim codetypName = My.Forms.UserListForm.UserList.SelectedItem.ToString()
-         Dim sqlcreateTemp As String = StringTable.GetString(-2089878790) & codetypName & StringTable.GetString(-2089878848)
-         Dim sqlcreateTemp2 As String = sqlcreateTemp & StringTable.GetString(-2089878930) & codetypName & StringTable.GetString(-2089878975)
-         Dim sql = StringTable.GetString(-2089878453) & sqlcreateTemp2 & StringTable.GetString(-2089878440)
-         Using conn As New SQLite.SQLiteConnection(sql)
+         Dim db = My.Forms.UserListForm.UserList.SelectedItem.ToString()
+         Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+         Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
+         Dim cnn = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
+         Using conn As New SQLite.SQLiteConnection(cnn)
             conn.Open()
             Using sqLiteCommand = New SQLite.SQLiteCommand(StringTable.GetString(-2089898921), conn)
                Using reader As SQLite.SQLiteDataReader = sqLiteCommand.ExecuteReader()

@@ -67,9 +67,9 @@ Module DataHelper
         ' This throws if no database is selected. The same connection string is built in the two
         ' methods below.
         Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-        Dim pay_cnn As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
-        Dim pod_cnn As String = pay_cnn & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
-        Dim cnn As String = StringTable.GetString(-2089878453) & pod_cnn & StringTable.GetString(-2089878440)
+        Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+        Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
+        Dim cnn As String = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
         Using c1 As New SQLiteConnection(cnn)
             c1.Open()
             Using cmd As New SQLiteCommand(StringTable.GetString(-2089881649), c1)
@@ -151,9 +151,9 @@ Module DataHelper
     ''' <remarks>如果出错则回滚所有数据</remarks>
     Friend Sub RecalculateBudget()
         Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-        Dim pay_cnn As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
-        Dim pod_cnn As String = pay_cnn & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
-        Dim cnn As String = StringTable.GetString(-2089878453) & pod_cnn & StringTable.GetString(-2089878440)
+        Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+        Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
+        Dim cnn As String = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
         Using c1 As New SQLiteConnection(cnn)
             c1.Open()
             Using c2 As SQLiteTransaction = c1.BeginTransaction
@@ -248,9 +248,9 @@ Module DataHelper
     ''' <remarks>如果出错则回滚所有数据</remarks>
     Friend Sub ExecuteSchemaCommand()
         Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-        Dim pay_cnn As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
-        Dim pod_cnn As String = pay_cnn & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
-        Dim cnn As String = StringTable.GetString(-2089878453) & pod_cnn & StringTable.GetString(-2089878440)
+        Dim basePath As String = StringTable.GetString(-2089878790) & db & StringTable.GetString(-2089878848)
+        Dim databasePath As String = basePath & StringTable.GetString(-2089878930) & db & StringTable.GetString(-2089878975)
+        Dim cnn As String = StringTable.GetString(-2089878453) & databasePath & StringTable.GetString(-2089878440)
         Using c1 As New SQLiteConnection(cnn)
             c1.Open()
             Using c2 As SQLiteTransaction = c1.BeginTransaction
