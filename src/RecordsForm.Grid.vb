@@ -35,8 +35,8 @@ Partial Public NotInheritable Class RecordsForm
 
     Public Sub ExportToExcel()
         Try
-            Dim sqlbuilder As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim rooturl As String = "D:\2019YQ\" + sqlbuilder + "\"
+            Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
+            Dim rooturl As String = "D:\2019YQ\" + db + "\"
 
             ' There is no timestamp, so re-exporting the same txtno deletes and replaces the
             ' previous file.
@@ -64,18 +64,18 @@ Partial Public NotInheritable Class RecordsForm
     End Sub
 
     ''' <summary>
-    ''' The database is D:\2019YQ\&lt;class&gt;\db\&lt;class&gt;.sqlite and depends on the class
+    ''' The database is D:\2019YQ\&lt;db&gt;\db\&lt;db&gt;.sqlite and depends on the database
     ''' selected on the main form.
     ''' </summary>
     Public Sub LoadTable()
         Try
-            Dim rooturl As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim bz As String = "D:\2019YQ\" + rooturl + "/db"
-            Dim bzdb As String = bz + "/" + rooturl + ".sqlite"
+            Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
+            Dim bz As String = "D:\2019YQ\" + db + "/db"
+            Dim bzdb As String = bz + "/" + db + ".sqlite"
             Dim sqlstring As String = "data source =" + bzdb + ";"
             _dataAdapter = New SQLite.SQLiteDataAdapter("Select *  from 入库", sqlstring)
             ' Creating the command builder attaches it to the adapter, so Update can generate
-            ' insert, update and delete commands even though t is never read.
+            ' insert, update and delete commands even though builder is never read.
             Dim builder = New SQLite.SQLiteCommandBuilder(_dataAdapter)
             Dim ds As New DataTable
             _dataAdapter.Fill(ds)
@@ -126,9 +126,9 @@ Partial Public NotInheritable Class RecordsForm
 
         Try
 
-            Dim queryClass As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
-            Dim bz As String = "D:\2019YQ\" + queryClass + "/db"
-            Dim bzdb As String = bz + "/" + queryClass + ".sqlite"
+            Dim db As String = ApplicationHost.MainForm.DatabaseSelector.SelectedItem.ToString
+            Dim bz As String = "D:\2019YQ\" + db + "/db"
+            Dim bzdb As String = bz + "/" + db + ".sqlite"
             Dim sqlstring As String = "data source =" + bzdb + ";"
             _dataAdapter = New SQLite.SQLiteDataAdapter("Select *  from 入库", sqlstring)
             Dim builder = New SQLite.SQLiteCommandBuilder(_dataAdapter)

@@ -1,4 +1,4 @@
--- 小料\<账户>\<账户>.db (ErrorLogger.通用公用变量): master data and raw-material stock.
+-- 小料\<账户>\<账户>.db (DataHelper.小料文件夹): master data and raw-material stock.
 -- 配料: DataBrowserForm (客户零售统计报表 / 建立产品库). Column 1 is matched with 购入信息.落料日期,
 -- column 4 takes the latest purchase balance, column 7 is the outbound quantity.
 CREATE TABLE 配料 (
