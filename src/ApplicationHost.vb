@@ -82,19 +82,9 @@ Partial Public NotInheritable Class MainForm
             Return My.Forms.SecondaryRecordGridForm2
         End Get
     End Property
-    Public ReadOnly Property QueryForm As StockListForm
-        Get
-            Return My.Forms.StockListForm
-        End Get
-    End Property
-    Public ReadOnly Property DecryptRestoreForm As RecordEditorForm
+    Public ReadOnly Property StockReminderForm As RecordEditorForm
         Get
             Return My.Forms.RecordEditorForm
-        End Get
-    End Property
-    Public ReadOnly Property PasswordDecryptForm As DataBrowserForm
-        Get
-            Return My.Forms.DataBrowserForm
         End Get
     End Property
     Public ReadOnly Property LoginForm As LoginForm

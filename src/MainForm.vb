@@ -69,15 +69,15 @@ Public NotInheritable Class MainForm
     End Sub
     Private Sub 查询_Click(sender As Object, e As EventArgs) Handles 库存查询ToolStripMenuItem.Click
         Me.Hide()
-        ApplicationHost.MainForm.QueryForm.Show()
+        ApplicationHost.MainForm.InventoryForm.Show()
     End Sub
-    Private Sub 解密恢复_Click(sender As Object, e As EventArgs) Handles 库存报警ToolStripMenuItem.Click
+    Private Sub 库存报警_Click(sender As Object, e As EventArgs) Handles 库存报警ToolStripMenuItem.Click
         Me.Hide()
-        ApplicationHost.MainForm.DecryptRestoreForm.Show()
+        ApplicationHost.MainForm.StockReminderForm.Show()
     End Sub
-    Private Sub 密码解密_Click(sender As Object, e As EventArgs) Handles 统计报表ToolStripMenuItem.Click
+    Private Sub 统计报表_Click(sender As Object, e As EventArgs) Handles 统计报表ToolStripMenuItem.Click
         Me.Hide()
-        ApplicationHost.MainForm.PasswordDecryptForm.Show()
+        ApplicationHost.MainForm.ProductsForm.Show()
     End Sub
     ''' <summary>
     ''' Closes each child form that is not yet disposed, then hides the menu and shows LoginForm.
@@ -98,9 +98,9 @@ Public NotInheritable Class MainForm
         If Not ApplicationHost.MainForm.StockAlarmForm.IsDisposed Then ApplicationHost.MainForm.StockAlarmForm.Close()
         If Not ApplicationHost.MainForm.SingleMonthStatisticsForm.IsDisposed Then ApplicationHost.MainForm.SingleMonthStatisticsForm.Close()
         If Not ApplicationHost.MainForm.MonthStatisticsForm.IsDisposed Then ApplicationHost.MainForm.MonthStatisticsForm.Close()
-        If Not ApplicationHost.MainForm.PasswordDecryptForm.IsDisposed Then ApplicationHost.MainForm.PasswordDecryptForm.Close()
-        If Not ApplicationHost.MainForm.QueryForm.IsDisposed Then ApplicationHost.MainForm.QueryForm.Close()
-        If Not ApplicationHost.MainForm.DecryptRestoreForm.IsDisposed Then ApplicationHost.MainForm.DecryptRestoreForm.Close()
+        If Not ApplicationHost.MainForm.ProductsForm.IsDisposed Then ApplicationHost.MainForm.ProductsForm.Close()
+        If Not ApplicationHost.MainForm.InventoryForm.IsDisposed Then ApplicationHost.MainForm.InventoryForm.Close()
+        If Not ApplicationHost.MainForm.StockReminderForm.IsDisposed Then ApplicationHost.MainForm.StockReminderForm.Close()
         Me.Hide()
         ApplicationHost.MainForm.LoginForm.Show()
     End Sub

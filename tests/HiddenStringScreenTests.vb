@@ -61,7 +61,7 @@ Public Class HiddenStringScreenTests
 
     <Fact>
     Public Sub TheStockReminderExportNameCanBeTyped()
-        Dim form As RecordEditorForm = Open(ApplicationHost.MainForm.DecryptRestoreForm)
+        Dim form As RecordEditorForm = Open(ApplicationHost.MainForm.StockReminderForm)
         Assert.True(form.ToolStripTextBox1.Width >= 100, form.ToolStripTextBox1.Width.ToString())
     End Sub
 End Class

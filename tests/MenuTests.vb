@@ -17,8 +17,8 @@ Public Class MenuTests
             {Menu.整件出货ToolStripMenuItem, Menu.WholeShipmentForm}, {Menu.录入出货ToolStripMenuItem, Menu.ShipmentEntryForm},
             {Menu.出货明细ToolStripMenuItem, Menu.ShipmentDetailForm}, {Menu.室内零售ToolStripMenuItem, Menu.StockAlarmForm},
             {Menu.一月统计ToolStripMenuItem, Menu.SingleMonthStatisticsForm}, {Menu.月进货总量ToolStripMenuItem, Menu.MonthStatisticsForm},
-            {Menu.库存查询ToolStripMenuItem, Menu.QueryForm}, {Menu.库存报警ToolStripMenuItem, Menu.DecryptRestoreForm},
-            {Menu.统计报表ToolStripMenuItem, Menu.PasswordDecryptForm}}
+            {Menu.库存查询ToolStripMenuItem, Menu.InventoryForm}, {Menu.库存报警ToolStripMenuItem, Menu.StockReminderForm},
+            {Menu.统计报表ToolStripMenuItem, Menu.ProductsForm}}
         For Each item In items
             Menu.Show()
             item.Key.PerformClick()
