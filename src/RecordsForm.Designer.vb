@@ -24,10 +24,10 @@ Partial Class RecordsForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RecordsForm))
         Me.LayoutPanel = New System.Windows.Forms.TableLayoutPanel()
-        Me.ResetButton = New System.Windows.Forms.Button()
-        Me.SaveButton = New System.Windows.Forms.Button()
+        Me.ExportButton = New System.Windows.Forms.Button()
+        Me.AppendButton = New System.Windows.Forms.Button()
         Me.TitleLabel = New System.Windows.Forms.Label()
-        Me.FilterButton = New System.Windows.Forms.Button()
+        Me.SaveButton = New System.Windows.Forms.Button()
         Me.DataGrid = New System.Windows.Forms.DataGridView()
         Me.HintLabel = New System.Windows.Forms.Label()
         Me.txtno = New System.Windows.Forms.TextBox()
@@ -41,10 +41,10 @@ Partial Class RecordsForm
         Me.LayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me.LayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me.LayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
-        Me.LayoutPanel.Controls.Add(Me.ResetButton, 2, 1)
-        Me.LayoutPanel.Controls.Add(Me.SaveButton, 1, 1)
+        Me.LayoutPanel.Controls.Add(Me.ExportButton, 2, 1)
+        Me.LayoutPanel.Controls.Add(Me.AppendButton, 1, 1)
         Me.LayoutPanel.Controls.Add(Me.TitleLabel, 0, 0)
-        Me.LayoutPanel.Controls.Add(Me.FilterButton, 0, 1)
+        Me.LayoutPanel.Controls.Add(Me.SaveButton, 0, 1)
         Me.LayoutPanel.Controls.Add(Me.DataGrid, 0, 2)
         Me.LayoutPanel.Controls.Add(Me.HintLabel, 1, 3)
         Me.LayoutPanel.Controls.Add(Me.txtno, 2, 3)
@@ -59,30 +59,30 @@ Partial Class RecordsForm
         Me.LayoutPanel.Size = New System.Drawing.Size(800, 608)
         Me.LayoutPanel.TabIndex = 0
         '
-        'ResetButton
+        'ExportButton
         '
-        Me.ResetButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ResetButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ResetButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.ResetButton.Location = New System.Drawing.Point(602, 44)
-        Me.ResetButton.Margin = New System.Windows.Forms.Padding(70, 7, 70, 7)
-        Me.ResetButton.Name = "ResetButton"
-        Me.ResetButton.Size = New System.Drawing.Size(128, 30)
-        Me.ResetButton.TabIndex = 3
-        Me.ResetButton.Text = "确认"
-        Me.ResetButton.UseVisualStyleBackColor = True
+        Me.ExportButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ExportButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ExportButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.ExportButton.Location = New System.Drawing.Point(602, 44)
+        Me.ExportButton.Margin = New System.Windows.Forms.Padding(70, 7, 70, 7)
+        Me.ExportButton.Name = "ResetButton"
+        Me.ExportButton.Size = New System.Drawing.Size(128, 30)
+        Me.ExportButton.TabIndex = 3
+        Me.ExportButton.Text = "确认"
+        Me.ExportButton.UseVisualStyleBackColor = True
         '
-        'SaveButton
+        'AppendButton
         '
-        Me.SaveButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SaveButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.SaveButton.Location = New System.Drawing.Point(316, 44)
-        Me.SaveButton.Margin = New System.Windows.Forms.Padding(50, 7, 50, 7)
-        Me.SaveButton.Name = "SaveButton"
-        Me.SaveButton.Size = New System.Drawing.Size(166, 30)
-        Me.SaveButton.TabIndex = 2
-        Me.SaveButton.Text = "添加数据"
-        Me.SaveButton.UseVisualStyleBackColor = True
+        Me.AppendButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.AppendButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.AppendButton.Location = New System.Drawing.Point(316, 44)
+        Me.AppendButton.Margin = New System.Windows.Forms.Padding(50, 7, 50, 7)
+        Me.AppendButton.Name = "SaveButton"
+        Me.AppendButton.Size = New System.Drawing.Size(166, 30)
+        Me.AppendButton.TabIndex = 2
+        Me.AppendButton.Text = "添加数据"
+        Me.AppendButton.UseVisualStyleBackColor = True
         '
         'TitleLabel
         '
@@ -96,17 +96,17 @@ Partial Class RecordsForm
         Me.TitleLabel.TabIndex = 0
         Me.TitleLabel.Text = "原料单批打印"
         '
-        'FilterButton
+        'SaveButton
         '
-        Me.FilterButton.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FilterButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.FilterButton.Location = New System.Drawing.Point(70, 44)
-        Me.FilterButton.Margin = New System.Windows.Forms.Padding(70, 7, 70, 7)
-        Me.FilterButton.Name = "FilterButton"
-        Me.FilterButton.Size = New System.Drawing.Size(126, 30)
-        Me.FilterButton.TabIndex = 1
-        Me.FilterButton.Text = "打印"
-        Me.FilterButton.UseVisualStyleBackColor = True
+        Me.SaveButton.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SaveButton.Font = New System.Drawing.Font("宋体", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.SaveButton.Location = New System.Drawing.Point(70, 44)
+        Me.SaveButton.Margin = New System.Windows.Forms.Padding(70, 7, 70, 7)
+        Me.SaveButton.Name = "FilterButton"
+        Me.SaveButton.Size = New System.Drawing.Size(126, 30)
+        Me.SaveButton.TabIndex = 1
+        Me.SaveButton.Text = "打印"
+        Me.SaveButton.UseVisualStyleBackColor = True
         '
         'DataGrid
         '
@@ -156,9 +156,9 @@ Partial Class RecordsForm
     End Sub
     Friend WithEvents LayoutPanel As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
-    Friend WithEvents ResetButton As System.Windows.Forms.Button
+    Friend WithEvents ExportButton As System.Windows.Forms.Button
+    Friend WithEvents AppendButton As System.Windows.Forms.Button
     Friend WithEvents SaveButton As System.Windows.Forms.Button
-    Friend WithEvents FilterButton As System.Windows.Forms.Button
     Friend WithEvents DataGrid As System.Windows.Forms.DataGridView
     Friend WithEvents txtno As System.Windows.Forms.TextBox
     Friend WithEvents HintLabel As System.Windows.Forms.Label

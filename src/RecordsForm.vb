@@ -5,10 +5,10 @@ Public Class RecordsForm
 
     Public Sub New()
         InitializeComponent()
-        AddHandler SaveButton.Click, AddressOf AppendBlankRows
-        ' FilterButton also handles MouseDown, MouseEnter and MouseLeave below. MouseDown fires
+        AddHandler AppendButton.Click, AddressOf AppendBlankRows
+        ' SaveButton also handles MouseDown, MouseEnter and MouseLeave below. MouseDown fires
         ' before this Click.
-        AddHandler FilterButton.Click, AddressOf CheckDuplicatesAndReload
+        AddHandler SaveButton.Click, AddressOf CheckDuplicatesAndReload
         AddHandler DataGrid.KeyDown, AddressOf PasteClipboardRows
     End Sub
 
@@ -29,10 +29,10 @@ Public Class RecordsForm
         _dataAdapter?.Dispose()
         ApplicationHost.MainForm.Show()
     End Sub
-    Private Sub ShowHint(sender As Object, e As EventArgs) Handles FilterButton.MouseEnter
+    Private Sub ShowHint(sender As Object, e As EventArgs) Handles SaveButton.MouseEnter
         Me.HintLabel.Visible = True
     End Sub
-    Private Sub HideHint(sender As Object, e As EventArgs) Handles FilterButton.MouseLeave
+    Private Sub HideHint(sender As Object, e As EventArgs) Handles SaveButton.MouseLeave
         Me.HintLabel.Visible = False
     End Sub
     ''' <summary>
@@ -40,7 +40,7 @@ Public Class RecordsForm
     ''' grid. Deleted rows are skipped because their ItemArray cannot be read, and DBNull counts as
     ''' empty because its ToString is empty.
     ''' </summary>
-    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs) Handles FilterButton.MouseDown
+    Private Sub FilterEmptyRows(sender As Object, e As MouseEventArgs) Handles SaveButton.MouseDown
         Me.SuspendLayout()
         Dim dtble As DataTable = DirectCast(DataGrid.DataSource, DataTable)
         Dim num_of_selected As Integer
@@ -56,9 +56,9 @@ Public Class RecordsForm
         Me.ResumeLayout()
     End Sub
     ''' <summary>
-    ''' The ResetButton click runs ExportToExcel.
+    ''' The ExportButton click runs ExportToExcel.
     ''' </summary>
-    Private Sub HideHintOnClick(sender As Object, e As EventArgs) Handles ResetButton.Click
+    Private Sub ExportOnClick(sender As Object, e As EventArgs) Handles ExportButton.Click
         ExportToExcel()
     End Sub
     Private Sub HandleLoad(sender As Object, e As EventArgs) Handles MyBase.Load

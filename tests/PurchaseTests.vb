@@ -21,17 +21,17 @@ Public Class PurchaseTests
         Assert.Equal({9R, 4R}, Values(form.DataGrid, "数量"))
 
         ' Appending reloads the table first, so the pasted edits go.
-        form.SaveButton.PerformClick()
+        form.AppendButton.PerformClick()
         Assert.Equal(5002, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
-        MouseDownOn(form.FilterButton)
+        MouseDownOn(form.SaveButton)
         Assert.Equal(2, CType(form.DataGrid.DataSource, DataTable).Rows.Count)
-        AssertKeyboardSaveTrims(form.DataGrid, form.FilterButton)
+        AssertKeyboardSaveTrims(form.DataGrid, form.SaveButton)
 
         form.txtno.Text = "批次"
-        form.ResetButton.PerformClick()
+        form.ExportButton.PerformClick()
         Assert.StartsWith("路径不存在", MessageBoxes.Last)
         Directory.CreateDirectory(Root & "\")
-        form.ResetButton.PerformClick()
+        form.ExportButton.PerformClick()
         Dim cells = New ExcelPackage(New FileInfo(Root & "\批次.xlsx")).Workbook.Worksheets("进货").Cells
         Assert.Equal("品名", cells(1, 2).Value)
         Assert.Equal("花椒", cells(3, 2).Value)
@@ -45,7 +45,7 @@ Public Class PurchaseTests
     Public Sub BatchPrintRefusesDuplicateNames()
         Dim form As RecordsForm = Open(ApplicationHost.MainForm.StockInQueryForm)
         form.DataGrid.Rows(1).Cells("品名").Value = "辣椒"
-        Press(form.FilterButton)
+        Press(form.SaveButton)
         Assert.Equal("品名辣椒重复！！", MessageBoxes.Last)
         Assert.Equal({"辣椒", "花椒"}, Query(Conn, "select 品名 from 入库 order by 编号").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
@@ -54,7 +54,7 @@ Public Class PurchaseTests
     Public Sub BatchPrintSaveWritesTheRowsThenCreateTableStopsAtItsBlankConnection()
         Dim form As RecordsForm = Open(ApplicationHost.MainForm.StockInQueryForm)
         form.DataGrid.Rows(1).Cells("品名").Value = "八角"
-        Press(form.FilterButton)
+        Press(form.SaveButton)
         Assert.Equal({"辣椒", "八角"}, Query(Conn, "select 品名 from 入库 order by 编号").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.StartsWith("Invalid ConnectionString format for part ""甲仓甲仓""", MessageBoxes.Last)
     End Sub
