@@ -45,7 +45,7 @@ Partial Public NotInheritable Class DataBrowserForm
 
     End Sub
 
-    Private Sub OnRefreshClick(sender As Object, e As EventArgs)
+    Private Sub OnExportClick(sender As Object, e As EventArgs)
         ExportToExcel()
     End Sub
 

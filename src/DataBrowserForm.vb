@@ -79,7 +79,7 @@ Partial NotInheritable Class DataBrowserForm
         AddHandler btnReload.MouseDown, AddressOf ShowPanelOnMouseDown
         AddHandler btnReload.Click, AddressOf SaveGridChanges
         AddHandler btnGoToImport.Click, AddressOf OnUpdateClick
-        AddHandler btnGoToSearch.Click, AddressOf OnRefreshClick
+        AddHandler btnGoToSearch.Click, AddressOf OnExportClick
     End Sub
 
     ''' <summary>

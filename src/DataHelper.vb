@@ -54,8 +54,7 @@ Module DataHelper
     ''' <param name="file1">文件名</param>
     ''' <returns></returns>
     Public Function FileExistsIn(path1 As String, file1 As String) As Boolean
-        Dim full1 As String = Path.Combine(path1, file1)
-        Return File.Exists(full1)
+        Return File.Exists(Path.Combine(path1, file1))
     End Function
 
 
@@ -129,19 +128,19 @@ Module DataHelper
     ''' <param name="v1"></param>
     ''' <returns></returns>
     Public Function HasDateBefore(dv As DataGridView, v1 As Date) As Boolean
-        Dim cnt As Boolean = False
+        Dim found As Boolean = False
         For Each Row As DataGridViewRow In dv.Rows
             ' New rows, DBNull and Nothing are skipped. A non-date value still makes CDate throw.
             If (Row.IsNewRow = False) AndAlso (IsDBNull(Row.Cells(StringTable.GetString(-2089880894)).Value) = False) AndAlso (Row.Cells(StringTable.GetString(-2089880894)).Value IsNot Nothing) Then
                 Dim d1 As Date = CDate(Row.Cells(StringTable.GetString(-2089880894)).Value)
                 If d1 < v1 Then
-                    cnt = True
+                    found = True
                     ' The first earlier date is enough, so the rest of the grid is not read.
                     Exit For
                 End If
             End If
         Next
-        Return cnt
+        Return found
     End Function
 
 
@@ -281,16 +280,16 @@ Module DataHelper
         For Each v As DataRow In dt.Rows
             ' Reading the fields of a deleted row throws, so deleted rows are skipped.
             If v.RowState <> DataRowState.Deleted Then
-                Dim cnt As Boolean = True
+                Dim isEmpty As Boolean = True
                 For Each c As DataColumn In dt.Columns
                     ' A field counts as filled only if it is neither DBNull nor empty text. A
                     ' table with no columns marks every row as empty.
                     If (IsDBNull(v.Item(c)) = False) AndAlso (String.IsNullOrEmpty(v.Item(c).ToString) = False) Then
-                        cnt = False
+                        isEmpty = False
                         Exit For
                     End If
                 Next
-                If cnt = True Then 删除集合.Add(v)
+                If isEmpty = True Then 删除集合.Add(v)
             End If
         Next
         '删除datatable中无效的记录数据

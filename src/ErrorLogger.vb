@@ -208,8 +208,7 @@ Partial Public NotInheritable Class ErrorLogger
         ' CodeBase is a file URI. Converting it to a local path first and then taking its folder
         ' gives the executable's own location; the folder of the URI text itself is no valid URI
         ' on Linux ("file:/...").
-        Dim appPath As String = Path.GetDirectoryName(New Uri(codeBase).LocalPath)
-        Return appPath
+        Return Path.GetDirectoryName(New Uri(codeBase).LocalPath)
     End Function
 
 #End Region
